@@ -13,6 +13,21 @@ Public Class DosBoxLauncher
     Friend DOSBOXProcStartInfo As ProcessStartInfo
 
     ''' <summary>
+    ''' Copies the DOSBOX folder that ships beside the program into a new folder under the temp
+    ''' path and writes font there as the TheDraw fonts file TDFONTS.TDF. bReady is set only when
+    ''' DOSBOX.EXE made it into that folder; without the shipped folder nothing is created.
+    ''' </summary>
+    Public Sub New(font As FENVALINFont)
+        Dim sShipped As String = Path.Combine(Application.StartupPath, "DOSBOX")
+        DOSBOXDIR = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        If File.Exists(Path.Combine(sShipped, "DOSBOX.EXE")) Then
+            Microsoft.VisualBasic.FileIO.FileSystem.CopyDirectory(sShipped, DOSBOXDIR)
+            File.WriteAllBytes(Path.Combine(DOSBOXDIR, "TDFONTS.TDF"), BinFunctions.MergeByteArrays(Globals.FENVALINFileHead, FontFile.PrepareFontOutput(font)))
+            bReady = File.Exists(Path.Combine(DOSBOXDIR, "DOSBOX.EXE"))
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Returns False and starts nothing unless bReady is set. Otherwise DOSBOX.EXE is run from
     ''' DOSBOXDIR, which is also its working directory.
     ''' </summary>

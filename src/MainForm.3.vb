@@ -42,16 +42,16 @@ Partial Public Class MainForm
     Dim bDropping As Boolean = False
     Dim curEdit As Integer = -1
     Dim lastDragOverIdx As Integer = -1
-    Dim toProcCount As Integer = 0
-    Dim procedCount As Integer = 0
+    Friend toProcCount As Integer = 0
+    Friend procedCount As Integer = 0
     Dim bMoving As Boolean = False
     Dim bMultiSelected As Boolean = False
     Public ReadOnly Property Target As System.ComponentModel.ISynchronizeInvoke
 #End Region
 
 #Region "Xplat Stuff"
-    Dim lstCols As New List(Of CheckBox)
-    Dim lstChars As New List(Of CheckBox)
+    Friend lstCols As New List(Of CheckBox)
+    Friend lstChars As New List(Of CheckBox)
     Dim bXLoading As Boolean = True
 #End Region
 
@@ -77,7 +77,6 @@ Partial Public Class MainForm
     ''' </summary>
     Dim LastKeyInput As Int64 = -1
     Dim SearchString As String = ""
-    Dim SearchTimer As New Timer
 #End Region
 
 #Region "Zoom"

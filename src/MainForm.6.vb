@@ -598,7 +598,7 @@ Partial Public Class MainForm
             Dim sw As New System.Diagnostics.Stopwatch
             sw.Start()
 
-            Dim ta As New FontTextAssembler.TextFontAssembler
+            Dim ta As New FontTextAssembler.TextFontAssembler(sFile)
             Try
                 ' Producer and consumer run concurrently. WaitAll blocks this background thread
                 ' until both finish, and any exception they raise is swallowed.
@@ -618,6 +618,16 @@ Partial Public Class MainForm
             End Try
             sw.Stop()
         End If
+        ' As ReadFile's Finally does, the count LoadFiles raised drops and the last file pulses
+        ' WaitObject.
+        SyncLock NumFilesMutex
+            Interlocked.Decrement(iItemProc)
+            If iItemProc = 0 Then
+                Monitor.Enter(WaitObject)
+                Monitor.Pulse(WaitObject)
+                Monitor.Exit(WaitObject)
+            End If
+        End SyncLock
     End Sub
 
     Public Sub RefreshForm()
@@ -629,7 +639,7 @@ Partial Public Class MainForm
     End Sub
 
     Private WithEvents lblS As Windows.Forms.Label
-    Private WithEvents SearchTimer As Windows.Forms.Timer
+    Private WithEvents SearchTimer As New Windows.Forms.Timer
 
     Public Sub FireAsync(ByVal dlg As [Delegate], ByVal ParamArray pList As Object())
         If Not (dlg Is Nothing) Then
@@ -721,6 +731,79 @@ Partial Public Class MainForm
 
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' The saver thread's body: writes Fonts to the file the save dialog chose, as a collection
+    ''' for .TDFX and as a TheDraw fonts file otherwise. Both count procedCount up to toProcCount.
+    ''' </summary>
+    Private Sub PackSaver()
+        Dim fName As String = SaveFileDialog1.FileName
+        If Path.GetExtension(fName).ToUpper = ".TDFX" Then
+            FileSystem.SaveFontsCollection(Fonts, fName)
+        Else
+            FileSystem.SaveFENVALINFontsCollection(Fonts, fName)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A left press on the form's background or the preview starts a window drag, which
+    ''' Me_MouseMove continues: mouseStartPos is the negated point Me_MouseMove measures.
+    ''' </summary>
+    Private Sub Me_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseDown, preview.MouseDown
+        If e.Button = MouseButtons.Left Then
+            Dim oScreenPos As Point = Me.PointToClient(sender.PointToScreen(Control.MousePosition))
+            mouseStartPos = New Point(-oScreenPos.X, -oScreenPos.Y)
+            formStartLoc = Me.Location
+            bMoving = True
+            Me.Cursor = Cursors.SizeAll
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A left press on a row arms a row drag: grdFonts_MouseMove starts it once the pointer
+    ''' leaves dragRect. A press anywhere else disarms it.
+    ''' </summary>
+    Private Sub grdFonts_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Dim iRow As Integer = grdFonts.HitTest(e.X, e.Y).RowIndex
+        If e.Button = MouseButtons.Left And iRow <> -1 Then
+            fromIndex = iRow
+            Dim oDragSize As Size = SystemInformation.DragSize
+            dragRect = New Rectangle(New Point(e.X - (oDragSize.Width \ 2), e.Y - (oDragSize.Height \ 2)), oDragSize)
+            DragCursor = Cursors.SizeNS
+        Else
+            fromIndex = -1
+            dragRect = Rectangle.Empty
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Printable characters typed in the list build SearchString, and the first font whose title
+    ''' starts with it is selected; SearchTimer ends the search.
+    ''' </summary>
+    Private Sub grdFonts_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles grdFonts.KeyPress
+        If Char.IsControl(e.KeyChar) Then Exit Sub
+        SearchTimer.Stop()
+        LastKeyInput = Environment.TickCount
+        SearchString &= e.KeyChar
+        lblS.Text = SearchString
+        lblS.Visible = True
+        lblS.BringToFront()
+        For i As Integer = 0 To Fonts.Count - 1
+            If Fonts(i).Title.StartsWith(SearchString, StringComparison.OrdinalIgnoreCase) Then
+                SelectGridRow(i)
+                RowChange(Nothing, EventArgs.Empty)
+                Exit For
+            End If
+        Next
+        e.Handled = True
+        SearchTimer.Start()
+    End Sub
+
+    Private Sub SearchTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles SearchTimer.Tick
+        SearchTimer.Stop()
+        SearchString = ""
+        lblS.Visible = False
     End Sub
 
     Private Sub btnSysTools_Click(sender As Object, e As EventArgs) Handles btnSysTools.Click

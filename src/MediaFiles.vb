@@ -338,7 +338,7 @@ Public Module MediaFiles
 
         For X As Integer = Globals.minX To Globals.maxX
             For Y As Integer = Globals.minY To Globals.MaxY
-                Globals.Screen(X, Y) = New ScreenChar(X)
+                Globals.Screen(X, Y) = New ScreenChar()
             Next
         Next
 

@@ -130,6 +130,10 @@ Partial Public Class TextBlock
         End If
     End Sub
 
+    Public Sub New()
+        _Font = Control.DefaultFont
+    End Sub
+
     Public Sub New(ByVal t As String)
         MyClass.New()
         _Text = t

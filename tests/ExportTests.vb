@@ -1,0 +1,61 @@
+<Collection("MainWindow")>
+Public Class ExportTests
+    Public Sub New(ByVal fixture As MainWindowFixture)
+        ClearFonts()
+        oSett.DefaultPreview = "f"
+        oSett.DefaultExists = "d"
+        Globals.bForceOverwrite = True
+    End Sub
+
+    ''' <summary>
+    ''' Prepares the screen as btnExport_Click does before it writes a file.
+    ''' </summary>
+    Private Function Prepare() As FENVALINFont
+        Dim fnt As FENVALINFont = MakeFont("Exp", eFontType.Color)
+        MediaFiles.DetermineImageHeight(fnt, 8, 16, 640)
+        MediaFiles.ScreenFromFont(fnt)
+        Return fnt
+    End Function
+
+    <Fact>
+    Public Sub FontAndImageExportsReadBack()
+        Dim fnt As FENVALINFont = Prepare()
+        Dim sDir As String = NewFolder()
+        Dim sFont As String = Path.Combine(sDir, "exp.FENVALIN")
+        Dim outVal As String() = FileSystem.WriteFile(sFont, BinFunctions.MergeByteArrays(FENVALINFileHead, FontFile.PrepareFontOutput(fnt)), True, 0, False, True)
+        Assert.Equal("0", outVal(0))
+        oMain.LoadFiles({sFont})
+        Assert.Equal(219, CInt(Fonts.Single().Chars(32).CharData(2, 1).Character))
+
+        For Each sExt As String In {"png", "bmp", "gif", "tif", "jpg"}
+            Dim sImage As String = Path.Combine(sDir, "exp." & sExt)
+            Assert.Equal("0", FileSystem.WriteFile(sImage, MediaFiles.ScreenToBitmap(False, False), True, 0, False, True)(0))
+            Using img As New Bitmap(sImage)
+                Assert.Equal(640, img.Width)
+                Assert.True(img.GetPixel(20, 20).R > 200, sExt)
+            End Using
+        Next
+        ' An export over an existing file overwrites it when forced, as the Export button does.
+        Assert.Equal("1", FileSystem.WriteFile(sFont, New Byte() {1}, True, 0, False, True)(0))
+        Assert.Equal(1L, New FileInfo(sFont).Length)
+    End Sub
+
+    <Fact>
+    Public Sub TextExportsCarryTheCharactersAndColours()
+        Prepare()
+        Dim sDir As String = NewFolder()
+        MediaFiles.OutputANS(Path.Combine(sDir, "e.ans"))
+        Dim bAns As Byte() = File.ReadAllBytes(Path.Combine(sDir, "e.ans"))
+        Dim sAns As String = System.Text.Encoding.GetEncoding(28591).GetString(bAns)
+        Assert.Contains(ChrW(220), sAns)
+        Assert.Contains(ChrW(27) & "[", sAns)
+        Assert.Contains("44", sAns)
+
+        MediaFiles.OutputPCB(Path.Combine(sDir, "e.pcb"))
+        Dim sPcb As String = System.Text.Encoding.GetEncoding(28591).GetString(File.ReadAllBytes(Path.Combine(sDir, "e.pcb")))
+        Assert.StartsWith("@X07@X1C" & ChrW(220), sPcb)
+
+        Dim bAsc As Byte() = MediaFiles.ANSIScreenToASCIIByteArray()
+        Assert.Equal(New Byte() {220, 32, 219, 219, 13, 10, 32, 32, 219, 219, 13, 10}, bAsc.Take(12).ToArray())
+    End Sub
+End Class

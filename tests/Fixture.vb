@@ -1,0 +1,69 @@
+''' <summary>
+''' Starts the program's main window once, as MainModule does, for every test in the collection.
+''' </summary>
+Public Class MainWindowFixture
+    Public Sub New()
+        If Not DosFnt80x25.FontSet Then
+            For i As Integer = 0 To 15
+                AnsiColorsARGBM.Add(System.Windows.Media.Color.FromArgb(255, AnsiColorsARGB(i).R, AnsiColorsARGB(i).G, AnsiColorsARGB(i).B))
+            Next
+            DosFnt80x25 = New Ansifntdef(8, 16, Color.Black, My.Resources.fnt80x25, My.Resources.dosfontback16c)
+            DosFnt80x50 = New Ansifntdef(8, 8, Color.Black, My.Resources.fnt80x50, My.Resources.dosfontback16c)
+            oMain = New MainForm()
+            oMain.Show()
+            Application.DoEvents()
+        End If
+        oSett.DefaultAskConfirmation = False
+    End Sub
+End Class
+
+<CollectionDefinition("MainWindow")>
+Public Class MainWindowCollection
+    Implements ICollectionFixture(Of MainWindowFixture)
+End Class
+
+''' <summary>
+''' Test data: fonts built cell by cell, and a scratch folder.
+''' </summary>
+Public Module TestData
+    ''' <summary>
+    ''' A font whose "A" is a 2x2 glyph of full blocks (219) in the given colours and whose "!" is
+    ''' one half block (220).
+    ''' </summary>
+    Public Function MakeFont(ByVal sTitle As String, ByVal typ As eFontType, Optional ByVal fore As eColor = eColor.LightRed, Optional ByVal back As eColor = eColor.Blue) As FENVALINFont
+        Dim fnt As New FENVALINFont(sTitle, 1, typ)
+        fnt.Chars(32) = New chardef("A"c, 0, 2, 2)
+        For x As Integer = 1 To 2
+            For y As Integer = 1 To 2
+                fnt.Chars(32).CharData(x, y) = New CharDataChar(219, fore, back)
+            Next
+        Next
+        fnt.Chars(32).ResizeData()
+        fnt.Chars(0) = New chardef("!"c, 20, 1, 1)
+        fnt.Chars(0).CharData(1, 1) = New CharDataChar(220, fore, back)
+        fnt.Chars(0).ResizeData()
+        Return fnt
+    End Function
+
+    Public Function NewFolder() As String
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), "pellavik-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(sDir)
+        Return sDir
+    End Function
+
+    ''' <summary>
+    ''' Writes fonts as a TheDraw fonts file the way the export and the launcher do.
+    ''' </summary>
+    Public Function WriteFenvalin(ByVal sFile As String, ByVal ParamArray fnts() As FENVALINFont) As String
+        Dim bData As Byte() = FENVALINFileHead
+        For Each fnt As FENVALINFont In fnts
+            bData = BinFunctions.MergeByteArrays(bData, FontFile.PrepareFontOutput(fnt))
+        Next
+        File.WriteAllBytes(sFile, bData)
+        Return sFile
+    End Function
+
+    Public Sub ClearFonts()
+        oMain.ClearList()
+    End Sub
+End Module
