@@ -329,10 +329,10 @@ Public Class chardef
                 ReDim XML(0)
                 XML(0) = New ArrayOf(Of CharDataChar)(0)
             Else
-                ReDim XML(UBound(m_CharData, 1) - 1)
-                For x As Integer = 0 To UBound(m_CharData, 1) - 1
-                    Dim XMLY(UBound(m_CharData, 2) - 1) As CharDataChar
-                    For y As Integer = 0 To UBound(m_CharData, 2) - 1
+                ReDim XML(UBound(m_CharData, 1))
+                For x As Integer = 0 To UBound(m_CharData, 1)
+                    Dim XMLY(UBound(m_CharData, 2)) As CharDataChar
+                    For y As Integer = 0 To UBound(m_CharData, 2)
                         XMLY(y) = m_CharData(x, y)
                     Next
                     XML(x) = XMLY
@@ -575,7 +575,7 @@ End Class
 '--- Hack of Arrays for XML Serialization and still TYPED!
 <XmlType(TypeName:="AT")>
 Public Class ArrayOf(Of T)
-    <XmlElement(ElementName:="D")>
+    <XmlElement(ElementName:="D", IsNullable:=True)>
     Public DATA() As T
     Public ReadOnly Property Length As Integer
         Get

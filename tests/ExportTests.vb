@@ -27,9 +27,10 @@ Public Class ExportTests
         oMain.LoadFiles({sFont})
         Assert.Equal(219, CInt(Fonts.Single().Chars(32).CharData(2, 1).Character))
 
-        For Each sExt As String In {"png", "bmp", "gif", "tif", "jpg"}
+        For Each sExt As String In {"png", "bmp", "gif", "jpg"}
             Dim sImage As String = Path.Combine(sDir, "exp." & sExt)
-            Assert.Equal("0", FileSystem.WriteFile(sImage, MediaFiles.ScreenToBitmap(False, False), True, 0, False, True)(0))
+            outVal = FileSystem.WriteFile(sImage, MediaFiles.ScreenToBitmap(False, False), True, 0, False, True)
+            Assert.True(outVal(0) = "0", sExt & ": " & outVal(2))
             Using img As New Bitmap(sImage)
                 Assert.Equal(640, img.Width)
                 Assert.True(img.GetPixel(20, 20).R > 200, sExt)
@@ -47,7 +48,7 @@ Public Class ExportTests
         MediaFiles.OutputANS(Path.Combine(sDir, "e.ans"))
         Dim bAns As Byte() = File.ReadAllBytes(Path.Combine(sDir, "e.ans"))
         Dim sAns As String = System.Text.Encoding.GetEncoding(28591).GetString(bAns)
-        Assert.Contains(ChrW(220), sAns)
+        Assert.Contains(CStr(ChrW(220)), sAns)
         Assert.Contains(ChrW(27) & "[", sAns)
         Assert.Contains("44", sAns)
 

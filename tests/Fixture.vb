@@ -7,8 +7,8 @@ Public Class MainWindowFixture
             For i As Integer = 0 To 15
                 AnsiColorsARGBM.Add(System.Windows.Media.Color.FromArgb(255, AnsiColorsARGB(i).R, AnsiColorsARGB(i).G, AnsiColorsARGB(i).B))
             Next
-            DosFnt80x25 = New Ansifntdef(8, 16, Color.Black, My.Resources.fnt80x25, My.Resources.dosfontback16c)
-            DosFnt80x50 = New Ansifntdef(8, 8, Color.Black, My.Resources.fnt80x50, My.Resources.dosfontback16c)
+            DosFnt80x25 = New Ansifntdef(8, 16, Color.Black, Global.PellaVik.My.Resources.Resources.fnt80x25, Global.PellaVik.My.Resources.Resources.dosfontback16c)
+            DosFnt80x50 = New Ansifntdef(8, 8, Color.Black, Global.PellaVik.My.Resources.Resources.fnt80x50, Global.PellaVik.My.Resources.Resources.dosfontback16c)
             oMain = New MainForm()
             oMain.Show()
             Application.DoEvents()

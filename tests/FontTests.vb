@@ -10,7 +10,9 @@ Public Class PreviewTests
 
     <Fact>
     Public Sub ColorFontIsDrawnInItsColoursWithBlankCellsBlack()
-        MediaFiles.ScreenFromFont(MakeFont("Pre", eFontType.Color))
+        Dim fnt As FENVALINFont = MakeFont("Pre", eFontType.Color)
+        MediaFiles.DetermineImageHeight(fnt, 8, 16, 640)
+        MediaFiles.ScreenFromFont(fnt)
         Dim bmp As Bitmap = MediaFiles.ScreenToBitmap(False)
         Assert.Equal(80 * 8, bmp.Width)
         ' "!" (a lower half block) sits in column 1, then "A" (full blocks) after one cell of spacing.
@@ -30,7 +32,9 @@ Public Class PreviewTests
         oSett.DefaultPreview = "t"
         oSett.DefaultPreviewText = "A A"
         oSett.DefaultForeColor = 14
-        MediaFiles.ScreenFromFont(MakeFont("Blk", eFontType.Block))
+        Dim fnt As FENVALINFont = MakeFont("Blk", eFontType.Block)
+        MediaFiles.DetermineImageHeight(fnt, 8, 8, 640)
+        MediaFiles.ScreenFromFont(fnt)
         Dim bmp As Bitmap = MediaFiles.ScreenToBitmap(True)
         ' 80x50 cells are 8 pixels tall; the second "A" starts after 2 cells of glyph, 1 of
         ' spacing and 4 for the space.
@@ -46,6 +50,7 @@ Public Class PreviewTests
         fnt.Chars(32).CharData(1, 1) = New CharDataChar(&H41)
         fnt.Chars(32).ResizeData()
         oSett.DefaultOutlineStyle = 3
+        MediaFiles.DetermineImageHeight(fnt, 8, 16, 640)
         MediaFiles.ScreenFromFont(fnt)
         Assert.Equal(CByte(&HCD), Screen(1, 1).DosChar)
         Assert.Equal(CByte(32), Screen(2, 1).DosChar)

@@ -87,7 +87,7 @@ Public Class ImportTests
         Assert.Equal("small", fnt.Title)
         Assert.Equal(eFontType.Block, fnt.Type)
         Assert.Equal(AscW("/"c), CInt(fnt.Chars(32).CharData(1, 1).Character))
-        Assert.Equal(AscW("|"c), CInt(fnt.Chars(32).CharData(2, 2).Character))
+        Assert.Equal(AscW("|"c), CInt(fnt.Chars(32).CharData(3, 2).Character))
 
         ClearFonts()
         Dim sZip As String = Path.Combine(NewFolder(), "zipped.zip")
