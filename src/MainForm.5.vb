@@ -269,7 +269,7 @@ Partial Public Class MainForm
         Dim iTarget As Integer = 0
         If grdFonts.Rows.Count > 0 Then
             ' Scanning bottom to top, iSel holds the lowest row of a selected run. The first
-            ' unselected row above it is swapped with it, so the run's selection moves up one row.
+            ' unselected row above it moves below the run, so the run moves up one row.
             ' For example, selected rows 2 to 4 become rows 1 to 3. A run that starts at row 0 has
             ' no unselected row above and does not move.
             For i As Integer = grdFonts.Rows.Count - 1 To 0 Step -1
@@ -283,8 +283,8 @@ Partial Public Class MainForm
                         ' bGridBuild stays True for that span.
                         grdFonts.DataSource = Nothing
                         t2 = Fonts(iTarget)
-                        Fonts(iTarget) = Fonts(iSel)
-                        Fonts(iSel) = t2
+                        Fonts.RemoveAt(iTarget)
+                        Fonts.Insert(iSel, t2)
                         If Not iMultiSel Is Nothing Then
                             iMultiSel(iTarget) = 1
                             iMultiSel(iSel) = 0
@@ -346,8 +346,8 @@ Partial Public Class MainForm
                         Me.bGridBuild = True
                         grdFonts.DataSource = Nothing
                         t2 = Fonts(iTarget)
-                        Fonts(iTarget) = Fonts(iSel)
-                        Fonts(iSel) = t2
+                        Fonts.RemoveAt(iTarget)
+                        Fonts.Insert(iSel, t2)
                         ' Extend multiselect list
                         If Not iMultiSel Is Nothing Then
                             iMultiSel(iTarget) = 1

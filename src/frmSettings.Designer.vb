@@ -2509,7 +2509,7 @@ Partial Class frmSettings
         Me.btnReset.ClickedColorB = System.Drawing.Color.Gray
         Me.btnReset.ClickedForeColor = System.Drawing.Color.Blue
         Me.btnReset.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.btnReset.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnReset.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnReset.DisabledBorderColor = System.Drawing.Color.Black
         Me.btnReset.DisabledColorA = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.btnReset.DisabledColorB = System.Drawing.Color.Gray

@@ -67,3 +67,26 @@ Public Module TestData
         oMain.ClearList()
     End Sub
 End Module
+
+Public Module Dialogs
+    ''' <summary>
+    ''' Closes the next message box with the given caption from inside its modal loop, as a user
+    ''' pressing OK would.
+    ''' </summary>
+    Public Sub AnswerMessageBox(ByVal sCaption As String)
+        Dim oTimer As New Timer With {.Interval = 200}
+        AddHandler oTimer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                        If f.Text = sCaption Then
+                                            oTimer.Stop()
+                                            f.Close()
+                                        End If
+                                    Next
+                                End Sub
+        oTimer.Start()
+    End Sub
+
+    Public Sub Invoke(ByVal oTarget As Object, ByVal sMethod As String, ByVal ParamArray args() As Object)
+        oTarget.GetType().GetMethod(sMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(oTarget, args)
+    End Sub
+End Module

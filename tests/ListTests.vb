@@ -52,4 +52,56 @@ Public Class ListTests
             Assert.Equal(eColor.Blue, Fonts(1).Chars(0).CharData(1, 1).BackColor)
         Next
     End Sub
+
+    <Fact>
+    Public Sub RowsMoveUpDownByDragAndAreDeleted()
+        oSett.DefaultAskConfirmation = False
+        LoadTitles("A1", "B2", "C3", "D4")
+        oMain.SelectGridRow(2)
+        Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
+        oMain.btnUp.PerformClick()
+        Assert.Equal({"A1", "C3", "B2", "D4"}, Titles())
+        oMain.grdFonts.Rows(2).Selected = True
+        Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
+        oMain.btnDown.PerformClick()
+        Assert.Equal({"A1", "D4", "C3", "B2"}, Titles())
+
+        ' A row dragged onto another swaps places with it.
+        oMain.fromIndex = 0
+        Dim rTarget As Rectangle = oMain.grdFonts.GetRowDisplayRectangle(3, False)
+        Dim pDrop As Point = oMain.grdFonts.PointToScreen(New Point(rTarget.X + 20, rTarget.Y + rTarget.Height \ 2))
+        oMain.Me_DragDrop(oMain.grdFonts, New DragEventArgs(New DataObject("x"), 0, pDrop.X, pDrop.Y, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.Equal({"B2", "D4", "C3", "A1"}, Titles())
+
+        oMain.SelectGridRow(1)
+        Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
+        oMain.btnDel.PerformClick()
+        Assert.Equal({"B2", "C3", "A1"}, Titles())
+        oMain.btnClear.PerformClick()
+        Assert.Empty(Fonts)
+    End Sub
+
+    <Fact>
+    Public Sub TypeChangesRecolourOrMapOutlines()
+        oSett.DefaultAskConfirmation = False
+        oSett.DefaultForeColor = 14
+        oSett.DefaultBackColor = 4
+        oSett.DefaultOutlineStyle = 3
+        Dim fOut As New FENVALINFont("Outl", 0, eFontType.Outline)
+        fOut.Chars(32) = New chardef("A"c, 0, 1, 1)
+        fOut.Chars(32).CharData(1, 1) = New CharDataChar(&H41)
+        fOut.Chars(32).ResizeData()
+        oMain.LoadFiles({WriteFenvalin(Path.Combine(NewFolder(), "t.FENVALIN"), MakeFont("Blk", eFontType.Block), fOut)})
+        For Each iRow As Integer In {0, 1}
+            oMain.SelectGridRow(iRow)
+            Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
+            Invoke(oMain, "grdFonts_CellDoubleClick", oMain.grdFonts, New DataGridViewCellEventArgs(3, iRow))
+            oMain.grdFonts.Rows(iRow).Cells(3).Value = eFontType.Color
+            Invoke(oMain, "TypeChange", Nothing, EventArgs.Empty)
+            Assert.Equal(eFontType.Color, Fonts(iRow).Type)
+        Next
+        Assert.Equal(eColor.Yellow, Fonts(0).Chars(32).CharData(1, 1).ForeColor)
+        Assert.Equal(eColor.Red, Fonts(0).Chars(32).CharData(1, 1).BackColor)
+        Assert.Equal(&HCD, CInt(Fonts(1).Chars(32).CharData(1, 1).Character))
+    End Sub
 End Class
