@@ -181,6 +181,9 @@ Partial Class MainForm
         Me.UsedCharsDataGridViewTextBoxColumn.DataPropertyName = "UsedChars"
         Me.UsedCharsDataGridViewTextBoxColumn.HeaderText = "Characters"
         Me.UsedCharsDataGridViewTextBoxColumn.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        For Each oColumn As System.Windows.Forms.DataGridViewColumn In New System.Windows.Forms.DataGridViewColumn() {Me.Num, Me.TitleDataGridViewTextBoxColumn, Me.TabsDataGridViewTextBoxColumn, Me.TypeIcon, Me.UsedCharsDataGridViewTextBoxColumn}
+            oColumn.ReadOnly = True
+        Next
         Me.grdFonts.AutoGenerateColumns = False
         Me.grdFonts.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Num, Me.TitleDataGridViewTextBoxColumn, Me.TabsDataGridViewTextBoxColumn, Me.TypeDataGridViewTextBoxColumn, Me.TypeIcon, Me.UsedCharsDataGridViewTextBoxColumn})
         Me.grdFonts.AllowUserToAddRows = False

@@ -405,7 +405,7 @@ Partial Public Class MainForm
         If oSett.DefaultDisplayMode = 25 Then
             preview.Image = MediaFiles.ScreenToBitmap(False)
         Else
-            preview.Image = MediaFiles.ScreenToBitmap()
+            preview.Image = MediaFiles.ScreenToBitmap(True)
         End If
         bAllocCheckChange = False
         For i = 0 To lstCols.Count - 1

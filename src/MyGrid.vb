@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The fonts list of MainForm (grdFonts): a DataGridView that paints through an off-screen buffer,
-''' so the many refreshes while fonts are loaded, moved and dragged do not flicker.
+''' so the many refreshes while fonts are loaded, moved and dragged do not flicker. Its rows
+''' replace a cell assigned through Cells(i) = cell, as the type edit does.
 ''' </summary>
 Public Class MyGrid
     Inherits DataGridView
@@ -9,5 +10,48 @@ Public Class MyGrid
         MyBase.New()
         ' DoubleBuffered is protected on DataGridView, which is why the grid is its own class.
         Me.DoubleBuffered = True
+        Me.RowTemplate = New MyGridRow
+    End Sub
+
+    ''' <summary>
+    ''' Switching to EditOnEnter opens the current cell's editor at once, as the type edit expects.
+    ''' </summary>
+    Protected Overrides Sub OnEditModeChanged(ByVal e As EventArgs)
+        MyBase.OnEditModeChanged(e)
+        If EditMode = DataGridViewEditMode.EditOnEnter AndAlso CurrentCell IsNot Nothing AndAlso Not IsCurrentCellInEditMode Then
+            BeginEdit(True)
+        End If
+    End Sub
+End Class
+
+Public Class MyGridRow
+    Inherits DataGridViewRow
+
+    Protected Overrides Function CreateCellsInstance() As DataGridViewCellCollection
+        Return New MyGridCellCollection(Me)
+    End Function
+End Class
+
+''' <summary>
+''' Mono's cell collection sets Cells(i) by inserting the new cell before the old one, which leaves
+''' the row one cell longer than the grid has columns; the old cell is removed here.
+''' </summary>
+Public Class MyGridCellCollection
+    Inherits DataGridViewCellCollection
+    Private oRow As DataGridViewRow
+
+    Public Sub New(ByVal row As DataGridViewRow)
+        MyBase.New(row)
+        oRow = row
+    End Sub
+
+    Public Overrides Sub Insert(ByVal index As Integer, ByVal dataGridViewCell As DataGridViewCell)
+        MyBase.Insert(index, dataGridViewCell)
+        If oRow.DataGridView IsNot Nothing AndAlso Count > oRow.DataGridView.Columns.Count Then
+            Dim oOld As DataGridViewCell = Me(index + 1)
+            MyBase.RemoveAt(index + 1)
+            ' The grid keeps the current cell as an object, so it moves to the new cell.
+            If oRow.DataGridView.CurrentCell Is oOld Then oRow.DataGridView.CurrentCell = dataGridViewCell
+        End If
     End Sub
 End Class

@@ -92,7 +92,8 @@ Public Class ImportTests
         ClearFonts()
         Dim sZip As String = Path.Combine(NewFolder(), "zipped.zip")
         System.IO.Compression.ZipFile.CreateFromDirectory(sDir, sZip)
-        oMain.LoadFiles({sZip})
+        ' Dropped on the list, as a file manager would.
+        oMain.Me_DragDrop(oMain.grdFonts, New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {sZip}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
         Assert.Equal("zipped", Fonts.Single().Title)
         Assert.Equal(AscW("\"c), CInt(Fonts(0).Chars(32).CharData(2, 1).Character))
     End Sub

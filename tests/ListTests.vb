@@ -99,6 +99,7 @@ Public Class ListTests
             oMain.grdFonts.Rows(iRow).Cells(3).Value = eFontType.Color
             Invoke(oMain, "TypeChange", Nothing, EventArgs.Empty)
             Assert.Equal(eFontType.Color, Fonts(iRow).Type)
+            Assert.IsType(Of DataGridViewImageCell)(oMain.grdFonts.Rows(iRow).Cells(4))
         Next
         Assert.Equal(eColor.Yellow, Fonts(0).Chars(32).CharData(1, 1).ForeColor)
         Assert.Equal(eColor.Red, Fonts(0).Chars(32).CharData(1, 1).BackColor)
