@@ -104,5 +104,35 @@ Public Class ListTests
         Assert.Equal(eColor.Yellow, Fonts(0).Chars(32).CharData(1, 1).ForeColor)
         Assert.Equal(eColor.Red, Fonts(0).Chars(32).CharData(1, 1).BackColor)
         Assert.Equal(&HCD, CInt(Fonts(1).Chars(32).CharData(1, 1).Character))
+
+        ' A change to Outline is refused and the edit stays open until the type is left as it was.
+        Invoke(oMain, "grdFonts_CellDoubleClick", oMain.grdFonts, New DataGridViewCellEventArgs(3, 0))
+        oMain.grdFonts.Rows(0).Cells(3).Value = eFontType.Outline
+        AnswerMessageBox("Conversion Not Supported")
+        Invoke(oMain, "TypeChange", Nothing, EventArgs.Empty)
+        Assert.Equal(eFontType.Color, Fonts(0).Type)
+        Invoke(oMain, "TypeChange", Nothing, EventArgs.Empty)
+        Assert.Equal(eFontType.Color, oMain.grdFonts.Rows(0).Cells(3).Value)
+    End Sub
+
+    <Fact>
+    Public Sub CellEditorRefusesValuesOutOfBounds()
+        Using f As New frmCellEditor(oMain, 5, 0, "Spacing", 0, 40, "x", 30)
+            f.Show()
+            f.Textbox1.Text = "41"
+            AnswerMessageBox("Invalid Value")
+            f.Button1.PerformClick()
+            Assert.NotEqual(DialogResult.OK, f.DialogResult)
+            f.Textbox1.Text = "40"
+            f.Button1.PerformClick()
+            Assert.Equal(40, f.NewCellValue)
+        End Using
+        Using f As New frmCellEditor(oMain, "Title", 0, "Title", 1, 12, "x", 130)
+            f.Show()
+            f.Textbox1.Text = ""
+            AnswerMessageBox("Invalid Value")
+            f.Button1.PerformClick()
+            Assert.NotEqual(DialogResult.OK, f.DialogResult)
+        End Using
     End Sub
 End Class
