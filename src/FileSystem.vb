@@ -187,6 +187,8 @@ Public Module FileSystem
                                 iformat = Imaging.ImageFormat.Jpeg
                             Case ".tif"
                                 iformat = Imaging.ImageFormat.Tiff
+                                ' libgdiplus (Mono) writes no indexed TIFF, so the image is copied to 32 bits a pixel.
+                                img = New Bitmap(img)
                             Case ".wmf"
                                 iformat = Imaging.ImageFormat.Wmf
                             Case Else

@@ -27,7 +27,7 @@ Public Class ExportTests
         oMain.LoadFiles({sFont})
         Assert.Equal(219, CInt(Fonts.Single().Chars(32).CharData(2, 1).Character))
 
-        For Each sExt As String In {"png", "bmp", "gif", "jpg"}
+        For Each sExt As String In {"png", "bmp", "gif", "jpg", "tif"}
             Dim sImage As String = Path.Combine(sDir, "exp." & sExt)
             outVal = FileSystem.WriteFile(sImage, MediaFiles.ScreenToBitmap(False, False), True, 0, False, True)
             Assert.True(outVal(0) = "0", sExt & ": " & outVal(2))
