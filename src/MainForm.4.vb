@@ -7,7 +7,9 @@ Partial Public Class MainForm
 
 #Region "DragDrop Stuff"
     Private Sub grdFonts_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
-        e.Effect = DragDropEffects.Move
+        ' A row dragged inside the list moves; files dropped from outside are copied, as
+        ' Me_DragEnter answered.
+        e.Effect = If(e.Data.GetDataPresent(DataFormats.FileDrop, True), DragDropEffects.Copy, DragDropEffects.Move)
 
         Dim clientPoint As Drawing.Point = grdFonts.PointToClient(Control.MousePosition)
         Dim hittest As DataGridView.HitTestInfo = grdFonts.HitTest(clientPoint.X, clientPoint.Y)

@@ -103,11 +103,13 @@ Partial Public Class MainForm
                             Monitor.Exit(WaitObject)
                         End If
                     End While
+                    tSaver.Join()
                     aSaving.Stop()
                     pSaving.Visible = False
                     pSaving.SendToBack()
                     Me.Refresh()
                     Application.DoEvents()
+                    If oSaveError IsNot Nothing Then Throw oSaveError
                 Finally
                 End Try
                 tStart.Stop()
@@ -125,7 +127,7 @@ Partial Public Class MainForm
     Private Sub btnQuit_Click(sender As Object, e As EventArgs)
         End
     End Sub
-    Private Sub ShowAbout()
+    Friend Sub ShowAbout()
         Dim sf As New frmVersion(Me)
         sf.ShowDialog()
         ' A form shown with ShowDialog is not disposed when it closes, so it is disposed here.
@@ -277,6 +279,8 @@ Partial Public Class MainForm
 
     Public Sub SortFonts(Optional ByVal asc As Boolean = True)
         grdFonts.SuspendLayout()
+        ' The selected title is read before unbinding, whose selection change clears sSelFont.
+        Dim curSel As String = sSelFont
         ' The grid is unbound first because Fonts is emptied entry by entry below and then
         ' replaced by a new list.
         grdFonts.DataSource = Nothing
@@ -284,7 +288,6 @@ Partial Public Class MainForm
         Dim oArr(Fonts.Count - 1) As String
         Dim [oN] As New List(Of FENVALINFont)
         Dim [iF] As Integer
-        Dim curSel As String = sSelFont
         [iF] = 0
         For i = 0 To Fonts.Count - 1
             oArr(i) = Fonts(i).Title
@@ -295,8 +298,9 @@ Partial Public Class MainForm
         ' from the end, which reverses it once more, so asc=True gives ascending order in oN and
         ' asc=False gives descending.
         For i = Fonts.Count - 1 To 0 Step -1
+            ' The font matched next is added to oN at index oN.Count.
             If oArr(i) = curSel Then
-                [iF] = i
+                [iF] = [oN].Count
             End If
             ' Fonts are matched by Title, and each match is removed from Fonts, so fonts that
             ' share a title are each moved once instead of one font being picked twice.
@@ -734,16 +738,27 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
+    ''' What made the last save fail, or Nothing.
+    ''' </summary>
+    Private oSaveError As Exception = Nothing
+
+    ''' <summary>
     ''' The saver thread's body: writes Fonts to the file the save dialog chose, as a collection
     ''' for .TDFX and as a TheDraw fonts file otherwise. Both count procedCount up to toProcCount.
     ''' </summary>
     Private Sub PackSaver()
         Dim fName As String = SaveFileDialog1.FileName
-        If Path.GetExtension(fName).ToUpper = ".TDFX" Then
-            FileSystem.SaveFontsCollection(Fonts, fName)
-        Else
-            FileSystem.SaveFENVALINFontsCollection(Fonts, fName)
-        End If
+        oSaveError = Nothing
+        Try
+            If Path.GetExtension(fName).ToUpper = ".TDFX" Then
+                FileSystem.SaveFontsCollection(Fonts, fName)
+            Else
+                FileSystem.SaveFENVALINFontsCollection(Fonts, fName)
+            End If
+        Catch ex As Exception
+            ' An exception cannot leave this thread; btnSave_Click rethrows it once the saver ends.
+            oSaveError = ex
+        End Try
     End Sub
 
     ''' <summary>

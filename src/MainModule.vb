@@ -96,6 +96,8 @@ Module MainModule
 
         ' Instantiate mainform
         oMain = New MainForm()
+        ' /? and /h open the about box, as F1 does, once the window is up.
+        If bHelp Then AddHandler oMain.Shown, AddressOf oMain.ShowAbout
 
         ' Set the default export type
         oMain.selExport.Text = oSett.DefaultExport

@@ -14,6 +14,20 @@ Public Class MyGrid
     End Sub
 
     ''' <summary>
+    ''' Mono keeps the binding of a list that is bound again at the position it had, which is past
+    ''' the end once the list got shorter; the binding is refreshed to the list as it is now first.
+    ''' </summary>
+    Public Shadows Property DataSource As Object
+        Get
+            Return MyBase.DataSource
+        End Get
+        Set(ByVal value As Object)
+            If value IsNot Nothing AndAlso BindingContext IsNot Nothing Then CType(BindingContext(value), CurrencyManager).Refresh()
+            MyBase.DataSource = value
+        End Set
+    End Property
+
+    ''' <summary>
     ''' Switching to EditOnEnter opens the current cell's editor at once, as the type edit expects.
     ''' </summary>
     Protected Overrides Sub OnEditModeChanged(ByVal e As EventArgs)

@@ -71,9 +71,9 @@ End Module
 Public Module Dialogs
     ''' <summary>
     ''' Closes the next message box with the given caption from inside its modal loop, as a user
-    ''' pressing OK would.
+    ''' pressing OK would. The timer it returns stops once it has.
     ''' </summary>
-    Public Sub AnswerMessageBox(ByVal sCaption As String)
+    Public Function AnswerMessageBox(ByVal sCaption As String) As Timer
         Dim oTimer As New Timer With {.Interval = 200}
         AddHandler oTimer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
@@ -84,7 +84,33 @@ Public Module Dialogs
                                     Next
                                 End Sub
         oTimer.Start()
+        Return oTimer
+    End Function
+
+    ''' <summary>
+    ''' Presses the button with the given text on the next window whose caption starts as given.
+    ''' </summary>
+    Public Sub PressButton(ByVal sCaption As String, ByVal sButton As String)
+        Dim oTimer As New Timer With {.Interval = 200}
+        AddHandler oTimer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                        If f.Text.StartsWith(sCaption) Then
+                                            oTimer.Stop()
+                                            FindButton(f, sButton).PerformClick()
+                                        End If
+                                    Next
+                                End Sub
+        oTimer.Start()
     End Sub
+
+    Private Function FindButton(ByVal oParent As Control, ByVal sText As String) As Button
+        For Each c As Control In oParent.Controls
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = sText Then Return c
+            Dim b As Button = FindButton(c, sText)
+            If b IsNot Nothing Then Return b
+        Next
+        Return Nothing
+    End Function
 
     Public Sub Invoke(ByVal oTarget As Object, ByVal sMethod As String, ByVal ParamArray args() As Object)
         oTarget.GetType().GetMethod(sMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(oTarget, args)

@@ -92,8 +92,11 @@ Public Class ImportTests
         ClearFonts()
         Dim sZip As String = Path.Combine(NewFolder(), "zipped.zip")
         System.IO.Compression.ZipFile.CreateFromDirectory(sDir, sZip)
-        ' Dropped on the list, as a file manager would.
-        oMain.Me_DragDrop(oMain.grdFonts, New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {sZip}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        ' Dropped on the list, as a file manager would: a copy, which the list accepts.
+        Dim eDrop As New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {sZip}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        Invoke(oMain, "grdFonts_DragOver", oMain.grdFonts, eDrop)
+        Assert.Equal(DragDropEffects.Copy, eDrop.Effect)
+        oMain.Me_DragDrop(oMain.grdFonts, eDrop)
         Assert.Equal("zipped", Fonts.Single().Title)
         Assert.Equal(AscW("\"c), CInt(Fonts(0).Chars(32).CharData(2, 1).Character))
     End Sub

@@ -16,10 +16,16 @@ Public Class ListTests
     <Fact>
     Public Sub SortingIsNaturalBothWays()
         LoadTitles("Font10", "font2", "Abc", "Font1")
+        oMain.SelectGridRow(1)
+        Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
         oMain.SortFonts(True)
         Assert.Equal({"Abc", "Font1", "font2", "Font10"}, Titles())
+        ' The selected font stays selected and previewed.
+        Assert.Equal(2, oMain.grdFonts.SelectedRows(0).Index)
+        Assert.EndsWith("font2", oMain.Text)
         oMain.SortFonts(False)
         Assert.Equal({"Font10", "font2", "Font1", "Abc"}, Titles())
+        Assert.Equal(1, oMain.grdFonts.SelectedRows(0).Index)
     End Sub
 
     <Fact>
@@ -54,6 +60,18 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Public Sub ASaveThatFailsIsReportedAndTheListKept()
+        LoadTitles("One", "Two")
+        oSett.LastSaveFileName = Path.Combine(NewFolder(), "missing", "saved.TDFX")
+        PressButton("Save Current List", "Save")
+        Dim oError As Timer = AnswerMessageBox("Error!")
+        oMain.btnSave.PerformClick()
+        Assert.False(oError.Enabled)
+        Assert.False(oMain.pSaving.Visible)
+        Assert.Equal({"One", "Two"}, Titles())
+    End Sub
+
+    <Fact>
     Public Sub RowsMoveUpDownByDragAndAreDeleted()
         oSett.DefaultAskConfirmation = False
         LoadTitles("A1", "B2", "C3", "D4")
@@ -79,6 +97,22 @@ Public Class ListTests
         Assert.Equal({"B2", "C3", "A1"}, Titles())
         oMain.btnClear.PerformClick()
         Assert.Empty(Fonts)
+    End Sub
+
+    <Fact>
+    Public Sub RemovingTheLastRowOrClearingBeforeAShorterLoadKeepsTheList()
+        oSett.DefaultAskConfirmation = False
+        LoadTitles("A1", "B2", "C3")
+        oMain.SelectGridRow(2)
+        Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
+        oMain.btnDel.PerformClick()
+        Assert.Equal({"A1", "B2"}, Titles())
+        Assert.Equal(1, oMain.grdFonts.SelectedRows(0).Index)
+        Assert.EndsWith("B2", oMain.Text)
+        oMain.btnClear.PerformClick()
+        LoadTitles("D4")
+        Assert.Equal({"D4"}, Titles())
+        Assert.Equal(1, oMain.grdFonts.Rows.Count)
     End Sub
 
     <Fact>
