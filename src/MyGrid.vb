@@ -28,6 +28,23 @@ Public Class MyGrid
     End Property
 
     ''' <summary>
+    ''' Mono begins an edit when the current cell is clicked or typed into, whatever EditMode says.
+    ''' The list is only edited in place through the type combo, so any other edit is cancelled.
+    ''' </summary>
+    Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+        If Not TypeOf CurrentCell Is DataGridViewComboBoxCell Then e.Cancel = True
+        MyBase.OnCellBeginEdit(e)
+    End Sub
+
+    ''' <summary>
+    ''' Mono's combo editor opens on the first item of its DataSource; it is set to the cell's value.
+    ''' </summary>
+    Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
+        MyBase.OnEditingControlShowing(e)
+        If TypeOf e.Control Is ComboBox Then CType(e.Control, ComboBox).SelectedItem = CurrentCell.Value
+    End Sub
+
+    ''' <summary>
     ''' Switching to EditOnEnter opens the current cell's editor at once, as the type edit expects.
     ''' </summary>
     Protected Overrides Sub OnEditModeChanged(ByVal e As EventArgs)

@@ -150,6 +150,22 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Public Sub TheTypeIsEditedOnlyInItsComboThatOpensOnTheFontsType()
+        LoadTitles("One")
+        oMain.SelectGridRow(0)
+        Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
+        ' Mono begins an edit when the current cell is clicked or typed into.
+        oMain.grdFonts.CurrentCell = oMain.grdFonts(3, 0)
+        Assert.False(oMain.grdFonts.BeginEdit(True))
+        Invoke(oMain, "grdFonts_CellDoubleClick", oMain.grdFonts, New DataGridViewCellEventArgs(3, 0))
+        Assert.Equal("Color", oMain.grdFonts.EditingControl.Text)
+        ' Left as it opened, the combo changes nothing.
+        Invoke(oMain, "gridFiles_CellClick", oMain.grdFonts, New DataGridViewCellEventArgs(1, 0))
+        Assert.Equal(eFontType.Color, Fonts(0).Type)
+        Assert.False(oMain.grdFonts.IsCurrentCellInEditMode)
+    End Sub
+
+    <Fact>
     Public Sub CellEditorRefusesValuesOutOfBounds()
         Using f As New frmCellEditor(oMain, 5, 0, "Spacing", 0, 40, "x", 30)
             f.Show()
