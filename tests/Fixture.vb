@@ -74,34 +74,33 @@ Public Module Dialogs
     ''' pressing OK would. The timer it returns stops once it has.
     ''' </summary>
     Public Function AnswerMessageBox(ByVal sCaption As String) As Timer
-        Dim oTimer As New Timer With {.Interval = 200}
-        AddHandler oTimer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                        If f.Text = sCaption Then
-                                            oTimer.Stop()
-                                            f.Close()
-                                        End If
-                                    Next
-                                End Sub
-        oTimer.Start()
-        Return oTimer
+        Return OnNextWindow(Function(f) f.Text = sCaption, Sub(f) f.Close())
     End Function
 
     ''' <summary>
     ''' Presses the button with the given text on the next window whose caption starts as given.
     ''' </summary>
     Public Sub PressButton(ByVal sCaption As String, ByVal sButton As String)
+        OnNextWindow(Function(f) f.Text.StartsWith(sCaption), Sub(f) FindButton(f, sButton).PerformClick())
+    End Sub
+
+    ''' <summary>
+    ''' Runs oAction once on the first open window that bMatch accepts, from inside a modal loop.
+    ''' </summary>
+    Private Function OnNextWindow(ByVal bMatch As Func(Of Form, Boolean), ByVal oAction As Action(Of Form)) As Timer
         Dim oTimer As New Timer With {.Interval = 200}
         AddHandler oTimer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                        If f.Text.StartsWith(sCaption) Then
+                                        If bMatch(f) Then
                                             oTimer.Stop()
-                                            FindButton(f, sButton).PerformClick()
+                                            oAction(f)
+                                            Exit For
                                         End If
                                     Next
                                 End Sub
         oTimer.Start()
-    End Sub
+        Return oTimer
+    End Function
 
     Private Function FindButton(ByVal oParent As Control, ByVal sText As String) As Button
         For Each c As Control In oParent.Controls
