@@ -58,7 +58,7 @@ Partial Public Class MainForm
 
                 ' Ask confirmation for conversation
                 Dim msg As String = "Are you sure that you want to change the Font Type of '" & _
-                                     sSelFont & "'" & _
+                                     grdFonts.Rows(curEdit).Cells(1).Value & "'" & _
                                  vbCrLf & " from '" & Me.oldValue.ToString & "' to '" & iNewValue.ToString & "'? " & vbCrLf
                 If curType = eFontType.Outline Then
                     msg &= vbCrLf & "- Currently Selected Outline Pattern will be used."

@@ -77,11 +77,20 @@ Public Module Dialogs
         Return OnNextWindow(Function(f) f.Text = sCaption, Sub(f) f.Close())
     End Function
 
+    ''' <summary>The text of the last message box that PressButton answered.</summary>
+    Public LastMessage As String
+
     ''' <summary>
     ''' Presses the button with the given text on the next window whose caption starts as given.
+    ''' Mono's message box keeps its text in the field msgbox_text.
     ''' </summary>
     Public Sub PressButton(ByVal sCaption As String, ByVal sButton As String)
-        OnNextWindow(Function(f) f.Text.StartsWith(sCaption), Sub(f) FindButton(f, sButton).PerformClick())
+        OnNextWindow(Function(f) f.Text.StartsWith(sCaption),
+                     Sub(f)
+                         Dim oText = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                         If oText IsNot Nothing Then LastMessage = oText.GetValue(f)
+                         FindButton(f, sButton).PerformClick()
+                     End Sub)
     End Sub
 
     ''' <summary>

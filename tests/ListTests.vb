@@ -147,6 +147,19 @@ Public Class ListTests
         Assert.Equal(eFontType.Color, Fonts(0).Type)
         Invoke(oMain, "TypeChange", Nothing, EventArgs.Empty)
         Assert.Equal(eFontType.Color, oMain.grdFonts.Rows(0).Cells(3).Value)
+
+        ' Under Mono the change is asked about when another row is clicked, which selects that
+        ' row first. The question still names the edited font, and No keeps its type.
+        oSett.DefaultAskConfirmation = True
+        Invoke(oMain, "grdFonts_CellDoubleClick", oMain.grdFonts, New DataGridViewCellEventArgs(3, 1))
+        oMain.grdFonts.Rows(1).Cells(3).Value = eFontType.Block
+        oMain.SelectGridRow(0)
+        Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
+        PressButton("Change Font Type", "No")
+        Invoke(oMain, "gridFiles_CellClick", oMain.grdFonts, New DataGridViewCellEventArgs(1, 0))
+        Assert.StartsWith("Are you sure that you want to change the Font Type of 'Outl'", LastMessage)
+        Assert.Equal(eFontType.Color, Fonts(1).Type)
+        oSett.DefaultAskConfirmation = False
     End Sub
 
     <Fact>
