@@ -2,6 +2,8 @@
 ''' Starts the program's main window once, as MainModule does, for every test in the collection.
 ''' </summary>
 Public Class MainWindowFixture
+    Implements IDisposable
+
     Public Sub New()
         If Not DosFnt80x25.FontSet Then
             For i As Integer = 0 To 15
@@ -14,6 +16,15 @@ Public Class MainWindowFixture
             Application.DoEvents()
         End If
         oSett.DefaultAskConfirmation = False
+    End Sub
+
+    ''' <summary>
+    ''' Mono's registry behind SaveSetting writes each saved value from a 3-second timer. When the
+    ''' run ends sooner, unloading the test domain aborts Mono's timer thread while it sorts those
+    ''' timers, and the runner hangs at exit. So the last settings saved are let flush first.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.Sleep(4000)
     End Sub
 End Class
 
