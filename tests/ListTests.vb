@@ -157,9 +157,10 @@ Public Class ListTests
         Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
         PressButton("Change Font Type", "No")
         Invoke(oMain, "gridFiles_CellClick", oMain.grdFonts, New DataGridViewCellEventArgs(1, 0))
+        ' Turned off before the checks, so a failing check leaves no later test waiting on a question.
+        oSett.DefaultAskConfirmation = False
         Assert.StartsWith("Are you sure that you want to change the Font Type of 'Outl'", LastMessage)
         Assert.Equal(eFontType.Color, Fonts(1).Type)
-        oSett.DefaultAskConfirmation = False
     End Sub
 
     <Fact>
