@@ -8,6 +8,8 @@ Partial Public Class MainForm
         '
         'c93
         '
+        Me.c93.Appearance = System.Windows.Forms.Appearance.Button
+        Me.c93.FlatAppearance.BorderColor = System.Drawing.Color.Gray
         Me.c93.FlatAppearance.CheckedBackColor = System.Drawing.Color.Green
         Me.c93.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.c93.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))

@@ -52,7 +52,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub grdFonts_dragleave(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim clientPoint As Drawing.Point = System.Windows.Forms.Control.MousePosition
+        Dim clientPoint As Drawing.Point = grdFonts.PointToClient(System.Windows.Forms.Control.MousePosition)
         Dim hittest = grdFonts.HitTest(clientPoint.X, clientPoint.Y)
         Dim index = hittest.RowIndex
 
@@ -100,6 +100,8 @@ Partial Public Class MainForm
         ' than shifted: dropping row 5 onto row 2 exchanges those two entries and leaves rows 3
         ' and 4 where they were.
         If e.Data.GetData(DataFormats.FileDrop) Is Nothing Then
+            ' A row dropped on the header or below the last row has no target and stays where it is.
+            If dragIndex = -1 Then dragIndex = fromIndex
             grdFonts.SuspendLayout()
             bGridBuild = True
 

@@ -171,7 +171,7 @@ Partial Public Class MainForm
         ' TypeChange.
         If curEdit <> -1 AndAlso ((e.ColumnIndex <> 3) Or e.RowIndex <> curEdit) Then
             grdFonts.EditMode = DataGridViewEditMode.EditProgrammatically
-            grdFonts.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
+            If e.RowIndex > -1 AndAlso e.ColumnIndex > -1 Then grdFonts.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
             TypeChange(Nothing, System.EventArgs.Empty)
         End If
     End Sub
@@ -553,6 +553,7 @@ Partial Public Class MainForm
                 ' Do Nothing
         End Select
 
+        fSett.Dispose()
         fSett = Nothing
     End Sub
 

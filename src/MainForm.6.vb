@@ -184,7 +184,7 @@ Partial Public Class MainForm
 
     Private Sub gridFiles_MouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If Not DragCursor Is Nothing Then Exit Sub
-        If e.ColumnIndex <> 3 Then Me.Cursor = Cursors.Default
+        If e.ColumnIndex = 3 Then Me.Cursor = Cursors.Default
     End Sub
     Private Sub RowChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If bGridBuild Then Exit Sub
@@ -823,8 +823,7 @@ Partial Public Class MainForm
 
     Private Sub btnSysTools_Click(sender As Object, e As EventArgs) Handles btnSysTools.Click
         Dim sy As New SYSTools
-        If sy.ShowDialog() = DialogResult.OK Then
-            sy.Dispose()
-        End If
+        sy.ShowDialog()
+        sy.Dispose()
     End Sub
 End Class

@@ -127,9 +127,9 @@ Public Class ModalMessage
         ' Reads the field, which the constructor has already set through the property.
         Select Case Me._ButtonPanel
             Case eButtonPanel.Duplicate
-                Me.btnOver.Focus()
+                Me.ActiveControl = Me.btnOver
             Case eButtonPanel.OkOnly
-                Me.btnOkay.Focus()
+                Me.ActiveControl = Me.btnOkay
         End Select
 
     End Sub
@@ -143,11 +143,11 @@ Public Class ModalMessage
 
         MyBase.OnPaint(pe)
 
-        ' The border is drawn only when the whole client area repaints. Partial repaints keep the
-        ' border already on screen.
-        If pe.ClipRectangle.Equals(ClientRectangle) Then
+        ' The border is drawn around the whole client area; a partial repaint redraws the part of it
+        ' that lies in the repainted strip.
+        If pe.ClipRectangle.IntersectsWith(ClientRectangle) Then
 
-            Call ControlPaint.DrawBorder(pe.Graphics, pe.ClipRectangle,
+            Call ControlPaint.DrawBorder(pe.Graphics, ClientRectangle,
                                         Color.FromArgb(&HFF, 25, 25, 25), 2, ButtonBorderStyle.Solid,
                                         Color.FromArgb(&HFF, 20, 20, 20), 2, ButtonBorderStyle.Solid,
                                         Color.FromArgb(&HFF, 10, 10, 10), 2, ButtonBorderStyle.Solid,

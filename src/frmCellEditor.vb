@@ -148,6 +148,7 @@ Public Class frmCellEditor
     ''' Focus goes to the text box so the user can type straight away after the dialog is activated.
     ''' </summary>
     Private Sub meActivate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose()
         Me.BackgroundImage = CreateBGImageForControl(Me, Color.FromArgb(240, 120, 120, 210), Color.FromArgb(240, 40, 40, 80), Drawing2D.LinearGradientMode.Vertical, 0, 1)
         Textbox1.Focus()
     End Sub
@@ -164,15 +165,16 @@ Public Class frmCellEditor
         ' The type of the old value picks the check. Any other type skips validation and returns
         ' OK with NewCellValue unchanged.
         If TypeOf (OldCellValue) Is Int32 Then
-            ' IsNumeric accepts decimals, and CInt then rounds to even: "2.5" becomes 2 before the
-            ' range check.
+            ' IsNumeric accepts decimals, which are rounded to even: "2.5" becomes 2 before the range
+            ' check. The check is made on a Double, so a number beyond the Integer range is refused
+            ' as out of range.
             If Not IsNumeric(Textbox1.Text) Then
                 MsgBox("Please Enter a numeric value", MsgBoxStyle.Exclamation, "Invalid Value")
                 Textbox1.Focus()
                 Exit Sub
             Else
                 ' Both bounds are inclusive. With 0 and 255, the value 255 passes and 256 fails.
-                If Not CInt(Textbox1.Text) >= ValMin Or Not CInt(Textbox1.Text) <= ValMax Then
+                If Not Math.Round(CDbl(Textbox1.Text)) >= ValMin Or Not Math.Round(CDbl(Textbox1.Text)) <= ValMax Then
                     MsgBox("Value must be between " & ValMin & " and " & ValMax, MsgBoxStyle.Exclamation, "Invalid Value")
                     Textbox1.Focus()
                     Exit Sub

@@ -150,7 +150,7 @@ Partial Public Class frmSettings
         'this block of code checks for char(s) outside the range 32-126 and displays an error message if such a char is found.
         Dim lErr As Boolean = False
         For i As Integer = 1 To DirectCast(sender, TextBox).Text.Length
-            Dim lByte As Byte = Asc(Mid(DirectCast(sender, TextBox).Text, i, 1))
+            Dim lByte As Integer = AscW(Mid(DirectCast(sender, TextBox).Text, i, 1))
             ' Only printable ASCII passes: a space (32) and "~" (126) are accepted, a tab (9) is
             ' rejected.
             If lByte < 32 Or lByte > 126 Then

@@ -90,6 +90,10 @@ Public Class ListTests
         Dim pDrop As Point = oMain.grdFonts.PointToScreen(New Point(rTarget.X + 20, rTarget.Y + rTarget.Height \ 2))
         oMain.Me_DragDrop(oMain.grdFonts, New DragEventArgs(New DataObject("x"), 0, pDrop.X, pDrop.Y, DragDropEffects.Move, DragDropEffects.Move))
         Assert.Equal({"B2", "D4", "C3", "A1"}, Titles())
+        ' Dropped on the header, it stays where it is.
+        Dim pHeader As Point = oMain.grdFonts.PointToScreen(New Point(rTarget.X + 20, 5))
+        oMain.Me_DragDrop(oMain.grdFonts, New DragEventArgs(New DataObject("x"), 0, pHeader.X, pHeader.Y, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.Equal({"B2", "D4", "C3", "A1"}, Titles())
 
         oMain.SelectGridRow(1)
         Invoke(oMain, "RowChange", Nothing, EventArgs.Empty)
@@ -161,6 +165,11 @@ Public Class ListTests
         oSett.DefaultAskConfirmation = False
         Assert.StartsWith("Are you sure that you want to change the Font Type of 'Outl'", LastMessage)
         Assert.Equal(eFontType.Color, Fonts(1).Type)
+
+        ' A click on a column header finishes the edit as well.
+        Invoke(oMain, "grdFonts_CellDoubleClick", oMain.grdFonts, New DataGridViewCellEventArgs(3, 1))
+        Invoke(oMain, "gridFiles_CellClick", oMain.grdFonts, New DataGridViewCellEventArgs(1, -1))
+        Assert.IsNotType(Of DataGridViewComboBoxCell)(oMain.grdFonts.Rows(1).Cells(3))
     End Sub
 
     <Fact>

@@ -23,6 +23,9 @@ Public Class ToolTests
             f.txtText.Text = "Caf" & ChrW(233)
             f.btnSave.PerformClick()
             Assert.Equal(DialogResult.None, f.DialogResult)
+            f.txtText.Text = "Caf" & ChrW(&H100)
+            f.btnSave.PerformClick()
+            Assert.Equal(DialogResult.None, f.DialogResult)
             f.txtText.Text = "Cafe"
             AnswerMessageBox("Settings Reset")
             f.btnReset.PerformClick()
