@@ -231,6 +231,8 @@ Partial Public Class MainForm
 
     Private Sub D_Sort(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.ColumnIndex = 1 Then
+            ' Mono raises no CellClick for a header, so an open type edit is finished here first.
+            gridFiles_CellClick(sender, New DataGridViewCellEventArgs(e.ColumnIndex, -1))
             ' The first click (NameSort -1 or 0) sorts ascending, and later clicks alternate.
             If NameSort = -1 Or NameSort = 0 Then
                 NameSort = 1
