@@ -427,7 +427,7 @@ Public Class BinFileReader
     Public Function ReadDWord() As UInt32
         ' VB evaluates operands left to right, so the first byte read is the least significant.
         ' Bytes 01 02 00 00 give 513.
-        Return CUInt(ReadByte() + (ReadByte() * 256) + (ReadByte() * 65536) + (ReadByte() * 16777216))
+        Return CUInt(ReadByte() + (ReadByte() * 256) + (ReadByte() * 65536) + (ReadByte() * 16777216L))
     End Function
     Public Function ReadDWordLE() As UInt32
         Return ReadDWord()
@@ -440,7 +440,7 @@ Public Class BinFileReader
     ''' <remarks></remarks>
     Public Function ReadDWordRev() As UInt32
         ' The first byte read is the most significant. Bytes 00 00 02 01 give 513.
-        Return CUInt((ReadByte() * 16777216) + (ReadByte() * 65536) + (ReadByte() * 256) + ReadByte())
+        Return CUInt((ReadByte() * 16777216L) + (ReadByte() * 65536) + (ReadByte() * 256) + ReadByte())
     End Function
     Public Function ReadDWordBE() As UInt32
         Return ReadDWordRev()
@@ -540,11 +540,11 @@ Public Class BinFileReader
 
     Public Function ReadUInt16() As Int32
         ' Low byte first: bytes 0x34, 0x12 give 0x1234.
-        Dim mReadByte As Int32 = ReadByte()
+        Dim mReadByte As Int32 = If(EOF, -1, ReadByte())
         If mReadByte = -1 Then
             Return -1
         End If
-        Dim mReadHigh As Int32 = ReadByte()
+        Dim mReadHigh As Int32 = If(EOF, -1, ReadByte())
         If mReadHigh = -1 Then
             Return -1 'massive data inconsistency
         End If
@@ -552,15 +552,15 @@ Public Class BinFileReader
     End Function
 
     Public Function ReadUInt24() As Int32
-        Dim mReadByte As Int32 = ReadByte()
+        Dim mReadByte As Int32 = If(EOF, -1, ReadByte())
         If mReadByte = -1 Then
             Return -1
         End If
-        Dim mReadMid As Int32 = ReadByte()
+        Dim mReadMid As Int32 = If(EOF, -1, ReadByte())
         If mReadMid = -1 Then
             Return -1 'massive data inconsistency
         End If
-        Dim mReadLast As Int32 = ReadByte()
+        Dim mReadLast As Int32 = If(EOF, -1, ReadByte())
         If mReadLast = -1 Then
             Return -1 'massive data inconsistency
         End If
@@ -568,23 +568,23 @@ Public Class BinFileReader
     End Function
 
     Public Function ReadUInt32() As Int64
-        Dim mReadFirst As Int32 = ReadByte()
+        Dim mReadFirst As Int32 = If(EOF, -1, ReadByte())
         If mReadFirst = -1 Then
             Return -1
         End If
-        Dim mReadSecond As Int32 = ReadByte()
+        Dim mReadSecond As Int32 = If(EOF, -1, ReadByte())
         If mReadSecond = -1 Then
             Return -1 'massive data inconsistency
         End If
-        Dim mReadThird As Int32 = ReadByte()
+        Dim mReadThird As Int32 = If(EOF, -1, ReadByte())
         If mReadThird = -1 Then
             Return -1 'massive data inconsistency
         End If
-        Dim mReadLast As Int32 = ReadByte()
+        Dim mReadLast As Int32 = If(EOF, -1, ReadByte())
         If mReadLast = -1 Then
             Return -1 'massive data inconsistency
         End If
-        Return mReadFirst + (mReadSecond << 8) + (mReadThird << 16) + (mReadLast << 24)
+        Return mReadFirst + (mReadSecond << 8) + (mReadThird << 16) + (CLng(mReadLast) << 24)
     End Function
 #End Region
 
@@ -650,7 +650,7 @@ Public Class BinFileReader
         End If
 
         ' Start reading the string
-        Do Until stopSearch
+        Do Until stopSearch Or EOF Or ((Not finishedToMarker) And I <= 0)
             ' Read first Char
             nxt = ReadByte()
             sofar += 1
@@ -665,7 +665,7 @@ Public Class BinFileReader
                 sofar += 1
                 ' cur is zero only when both bytes of the pair are zero, which is the two-byte end
                 ' marker.
-                cur += ncr
+                cur = cur Or ncr
                 I = I - 1
 
                 ' The byte order mark decides which of the 2 bytes is the high byte
