@@ -267,10 +267,10 @@ Public Module BinFunctions
         Return FlipHexTemp
     End Function
     Function ByteSwapLong(ByVal x As Integer) As Integer
-        Return ((x And &HFF) << 24) + ((x And &HFF00) << 8) + ((x And &HFF0000) >> 8) + ((x And &HFF000000) >> 24)
+        Return ((x And &HFF) << 24) + ((x And &HFF00) << 8) + ((x And &HFF0000) >> 8) + ((x And &HFF000000L) >> 24)
     End Function
     Function ByteSwapWord(ByVal x As Short) As Short
-        Return ((x And &HFF) << 8) + ((x And &HFF00) >> 8)
+        Return ConvertUnsignedInt16ToShort(((x And &HFF) << 8) + ((x And &HFF00) >> 8))
     End Function
     ''' <summary>
     ''' Keeps the low seven bits of each byte: &amp;H00000201 gives 1 Or &amp;H100 = 257.
@@ -536,7 +536,7 @@ Public Module BinFunctions
         If UBound(bArr1, 1) <> UBound(bArr2, 1) Then
             Error 6
         Else
-            ReDim mArrOut(UBound(bArr1, 1), bArr1.Length + bArr2.Length - 1)
+            ReDim mArrOut(UBound(bArr1, 1), UBound(bArr1, 2) + UBound(bArr2, 2) + 1)
             For c1 As Integer = 0 To UBound(mArrOut, 1)
                 For c2 As Integer = 0 To Larger(UBound(bArr1, 2), UBound(bArr2, 2))
                     If c2 <= UBound(bArr1, 2) Then
@@ -759,7 +759,7 @@ Public Module BinFunctions
 
             Dim byteUncomp() As Byte
             ReDim byteUncomp(lng1 - 1)
-            zipStream.Read(byteUncomp, 0, lng1)
+            BinFileReader.ProperRead(zipStream, byteUncomp, 0, lng1)
             zipStream.Dispose()
             ms.Dispose()
             Return byteUncomp
@@ -786,15 +786,15 @@ Public Module BinFunctions
     End Function
 
     ''' <summary>
-    ''' Each Read asks for 100 bytes at the current offset, so buffer needs that much room beyond
-    ''' what has been read, or Stream.Read throws. Stops when Read returns 0.
+    ''' Each Read asks for up to 100 bytes at the current offset, never more than the room left in
+    ''' buffer. Stops when Read returns 0, at the end of the stream or once buffer is full.
     ''' </summary>
     Public Function ReadAllBytesFromStream(ByVal stream As Stream, ByRef buffer() As Byte) As Integer
         Dim currenItt As Integer = 0
         Dim bytesRead As Integer
         Dim returnedIts As Integer = 0
         Do
-            bytesRead = stream.Read(buffer, currenItt, 100)
+            bytesRead = stream.Read(buffer, currenItt, Math.Min(100, buffer.Length - currenItt))
             If bytesRead = 0 Then Exit Do
             currenItt += bytesRead
             returnedIts += bytesRead
