@@ -16,6 +16,25 @@ Public Class ImportTests
         Assert.Equal(eColor.LightRed, Fonts(0).Chars(32).CharData(2, 2).ForeColor)
         Assert.Equal(eColor.Blue, Fonts(0).Chars(32).CharData(2, 2).BackColor)
         Assert.Equal(2, oMain.grdFonts.Rows.Count)
+
+        ' The reader's and converters' helpers that no import reaches yet.
+        Dim sBin As String = Path.Combine(NewFolder(), "b.bin")
+        File.WriteAllBytes(sBin, {1, 2, 3, &H80, &H80, 3, 2, 1, 0, 1, 0, &HFE, &HFF, &H21, 0, 0, 0, &H41, &H42})
+        Dim oRd As New BinFileReader(sBin)
+        oRd.ReadFile()
+        Assert.Equal(&H80030201UI, oRd.ReadDWord())
+        Assert.Equal(&H80030201UI, oRd.ReadDWordRev())
+        Dim tRead = Threading.Tasks.Task.Run(Function() oRd.ReadString(1) & "|" & oRd.ReadString() & "|" & oRd.ReadString())
+        Assert.True(tRead.Wait(5000))
+        Assert.Equal("|" & ChrW(&HFF21) & "|AB", tRead.Result)
+        oRd.SetPosition(0)
+        Assert.Equal(&H80030201L, oRd.ReadUInt32())
+
+        Assert.Equal(&H1000080, BinFunctions.ByteSwapLong(&H80000001))
+        Assert.Equal(&H8001S, BinFunctions.ByteSwapWord(&H180S))
+        Assert.Equal(4, CType(BinFunctions.StringMerge2DimArrays(New String(2, 1) {}, New String(2, 1) {}), String(,)).GetLength(1))
+        Dim bAll(249) As Byte
+        Assert.Equal(250, BinFunctions.ReadAllBytesFromStream(New MemoryStream(New Byte(249) {}), bAll))
     End Sub
 
     <Fact>
