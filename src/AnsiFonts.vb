@@ -93,7 +93,7 @@ Imports System.IO.Compression
                 msDeComp.Write(DeCompd, 0, DeCompd.Length)
                 msDeComp.Position = 0
 
-                Dim bf3 As New BinaryFormatter
+                Dim bf3 As New BinaryFormatter With {.Binder = New FontsBinder}
                 Dim btd3 As Object = bf3.Deserialize(msDeComp)
 
                 Me.Add(btd3)
@@ -345,7 +345,7 @@ Imports System.IO.Compression
             msDeComp.Write(DeCompd, 0, DeCompd.Length)
             msDeComp.Position = 0
 
-            Dim bf3 As New BinaryFormatter
+            Dim bf3 As New BinaryFormatter With {.Binder = New FontsBinder}
             Dim btd3 As Object = bf3.Deserialize(msDeComp)
 
             Me.Add(btd3)

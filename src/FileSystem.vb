@@ -417,7 +417,7 @@ Public Module FileSystem
 
     Public Function BinaryFontsDeserialize(ByVal strm As IO.Stream) As List(Of FENVALINFont)
         Dim objs As Object
-        Dim s As New BinaryFormatter
+        Dim s As New BinaryFormatter With {.Binder = New FontsBinder}
         Dim rList As New List(Of FENVALINFont)
         objs = s.Deserialize(strm)
         rList.AddRange(objs)

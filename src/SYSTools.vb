@@ -94,7 +94,7 @@ Public Class SYSTools
                 memStream.Position = 0
 
 
-                Dim binaryFormatter As New BinaryFormatter()
+                Dim binaryFormatter As New BinaryFormatter() With {.Binder = New FontsBinder}
                 obj = binaryFormatter.Deserialize(memStream)
                 Dim fenvalin As FENVALINFont = DirectCast(obj, FENVALINFont)
 
