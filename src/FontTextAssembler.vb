@@ -41,7 +41,7 @@ Namespace Biff
                 For Each bPacked As Byte() In vqueue.GetConsumingEnumerable()
                     Try
                         Using ms As New System.IO.MemoryStream(BinFunctions.DecompressByte(bPacked))
-                            Dim oBf As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                            Dim oBf As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New FontsBinder}
                             MainForm.AddFontQueue.Enqueue(CType(oBf.Deserialize(ms), FENVALINFont))
                         End Using
                     Catch ex As Exception
