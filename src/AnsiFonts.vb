@@ -59,9 +59,10 @@ Imports System.IO.Compression
     ''' </summary>
     ''' <param name="sFileName">The FileName to Load</param>
     Public Sub LoadList(ByVal sFileName As String)
+        Dim FS As FileStream = Nothing
         Try
             Dim EOF As Boolean = False
-            Dim FS As New FileStream(sFileName, FileMode.Open, FileAccess.Read)
+            FS = New FileStream(sFileName, FileMode.Open, FileAccess.Read)
             Dim sw As New Stopwatch
             sw.Start()
 
@@ -103,7 +104,8 @@ Imports System.IO.Compression
             FS.Close()
             FS.Dispose()
         Catch ex As Exception
-
+            If FS IsNot Nothing Then FS.Dispose()
+            Throw
         End Try
     End Sub
 
@@ -154,7 +156,7 @@ Imports System.IO.Compression
             Catch ex1 As Exception
 
             End Try
-
+            Throw
         End Try
 
     End Sub
@@ -260,6 +262,7 @@ Imports System.IO.Compression
 
             End Try
             If FS IsNot Nothing Then FS.Dispose()
+            Throw
         End Try
     End Sub
 
@@ -313,10 +316,11 @@ Imports System.IO.Compression
     ''' <param name="sFileName">(String) FileName</param>
     ''' <returns>AnsiFont</returns>
     Public Function LoadSingleItem(ByVal sFileName As String) As AnsiFont
+        Dim FS As FileStream = Nothing
         Try
 
             Dim EOF As Boolean = False
-            Dim FS As New FileStream(sFileName, FileMode.Open, FileAccess.Read)
+            FS = New FileStream(sFileName, FileMode.Open, FileAccess.Read)
             Dim sw As New Stopwatch
             sw.Start()
 
@@ -355,7 +359,8 @@ Imports System.IO.Compression
             Return btd3
 
         Catch ex As Exception
-            Return Nothing
+            If FS IsNot Nothing Then FS.Dispose()
+            Throw
         End Try
     End Function
     ''' <summary>
