@@ -67,110 +67,112 @@ Public Class SYSTools
         Dim fs As New FileStream(txtFileInput.Text, FileMode.Open, FileAccess.Read)
         System.Windows.Forms.Application.UseWaitCursor = True
         btnStart.Text = "Stop"
-        Do
-            'Reads: 
-            '   First Byte: Marks if the entry is valid    (0x00=invalid; 0x01=valid)
-            '   next 3 bytes: length of the file
-            fs.Read(b, 0, 4)
-            lenDec = BinFunctions.ConvertHexToDec(BinFunctions.ConvertByteArrayToHex(b))
+        Try
+            Do
+                'Reads: 
+                '   First Byte: Marks if the entry is valid    (0x00=invalid; 0x01=valid)
+                '   next 3 bytes: length of the file
+                fs.Read(b, 0, 4)
+                lenDec = BinFunctions.ConvertHexToDec(BinFunctions.ConvertByteArrayToHex(b))
 
-            'Reads the File into the Variable
-            Dim valByte(CInt(lenDec - 1)) As Byte
+                'Reads the File into the Variable
+                Dim valByte(CInt(lenDec - 1)) As Byte
 
-            fs.Read(valByte, 0, lenDec)
+                fs.Read(valByte, 0, lenDec)
 
-            Dim unpackByte() As Byte
-            If bUnpack.Checked Then
-                unpackByte = BinFunctions.DecompressByte(valByte)
-            Else
-                unpackByte = valByte
-            End If
-
-            'Deserialized the uncompressed Array and write the FENVALIN-File
-            If unpackByte IsNot Nothing Then
-                Dim memStream As New MemoryStream
-
-                memStream.Write(unpackByte, 0, unpackByte.Length)
-                memStream.Position = 0
-
-
-                Dim binaryFormatter As New BinaryFormatter() With {.Binder = New FontsBinder}
-                obj = binaryFormatter.Deserialize(memStream)
-                Dim fenvalin As FENVALINFont = DirectCast(obj, FENVALINFont)
-
-                'Writes the uncompressed-Array to 
-                Dim save As String
-                Dim title As String
-                Dim counter As Integer = 2
-
-                '***********************************************************************
-                'Writes the normal TDFX File (serialized Araay)
-                title = fenvalin.Title
-                title = FileSystem.FileNameCleaner(title)
-                save = Path.Combine(txtDirectoryOutput.Text, title + ".tdfx.bin")
-
-                While File.Exists(save)
-                    save = Path.Combine(txtDirectoryOutput.Text, title + "_" + counter.ToString + ".tdfx.bin")
-                    counter = counter + 1
-                End While
-
-                File.WriteAllBytes(save, unpackByte)
-
-                If bUnpack.Checked AndAlso bKeepPacked.Checked Then
-                    File.WriteAllBytes(save + ".pak", valByte)
+                Dim unpackByte() As Byte
+                If bUnpack.Checked Then
+                    unpackByte = BinFunctions.DecompressByte(valByte)
+                Else
+                    unpackByte = valByte
                 End If
 
-                If bCreateXML.Checked Then
+                'Deserialized the uncompressed Array and write the FENVALIN-File
+                If unpackByte IsNot Nothing Then
+                    Dim memStream As New MemoryStream
+
+                    memStream.Write(unpackByte, 0, unpackByte.Length)
+                    memStream.Position = 0
+
+
+                    Dim binaryFormatter As New BinaryFormatter() With {.Binder = New FontsBinder}
+                    obj = binaryFormatter.Deserialize(memStream)
+                    Dim fenvalin As FENVALINFont = DirectCast(obj, FENVALINFont)
+
+                    'Writes the uncompressed-Array to 
+                    Dim save As String
+                    Dim title As String
+                    Dim counter As Integer = 2
+
                     '***********************************************************************
-                    'Writes the serialized SOAP-TDFX XML-File
-                    Dim sf As SoapFormatter = New SoapFormatter
-                    Dim ms As MemoryStream = New MemoryStream
-                    sf.Serialize(ms, fenvalin)
-                    ms.Position = 0
+                    'Writes the normal TDFX File (serialized Araay)
+                    title = fenvalin.Title
+                    title = FileSystem.FileNameCleaner(title)
+                    save = Path.Combine(txtDirectoryOutput.Text, title + ".tdfx.bin")
 
-                    unpackByte = ms.ToArray()
-
-                    Dim save_soapXML As String = Replace(save, ".tdfx.bin", ".tdfx.xml", 1, 1, CompareMethod.Text)
-
-                    save = replace(save, ".tdfx.bin", ".tdfx.soap.xml", 1 ,1 , CompareMethod.Text)
+                    While File.Exists(save)
+                        save = Path.Combine(txtDirectoryOutput.Text, title + "_" + counter.ToString + ".tdfx.bin")
+                        counter = counter + 1
+                    End While
 
                     File.WriteAllBytes(save, unpackByte)
 
-                    '***********************************************************************
-                    'Writes a normal serialized TDFX-XML for easy viewing
-                    ' Construct an instance of the XmlSerializer 
-                    Dim Serializer As New XmlSerializer(GetType(FENVALINFont), New Type() {GetType(chardef), GetType(CharDataChar)})
-                    Dim XmlSerialized_stream As New MemoryStream
+                    If bUnpack.Checked AndAlso bKeepPacked.Checked Then
+                        File.WriteAllBytes(save + ".pak", valByte)
+                    End If
 
-                    ' Serialize the object and its contents to a file.
-                    Serializer.Serialize(XmlSerialized_stream, fenvalin)
-                    XmlSerialized_stream.Position = 0
+                    If bCreateXML.Checked Then
+                        '***********************************************************************
+                        'Writes the serialized SOAP-TDFX XML-File
+                        Dim sf As SoapFormatter = New SoapFormatter
+                        Dim ms As MemoryStream = New MemoryStream
+                        sf.Serialize(ms, fenvalin)
+                        ms.Position = 0
 
-                    unpackByte = XmlSerialized_stream.ToArray()
+                        unpackByte = ms.ToArray()
 
-                    File.WriteAllBytes(save_soapXML, unpackByte)
+                        Dim save_soapXML As String = Replace(save, ".tdfx.bin", ".tdfx.xml", 1, 1, CompareMethod.Text)
 
+                        save = replace(save, ".tdfx.bin", ".tdfx.soap.xml", 1 ,1 , CompareMethod.Text)
+
+                        File.WriteAllBytes(save, unpackByte)
+
+                        '***********************************************************************
+                        'Writes a normal serialized TDFX-XML for easy viewing
+                        ' Construct an instance of the XmlSerializer 
+                        Dim Serializer As New XmlSerializer(GetType(FENVALINFont), New Type() {GetType(chardef), GetType(CharDataChar)})
+                        Dim XmlSerialized_stream As New MemoryStream
+
+                        ' Serialize the object and its contents to a file.
+                        Serializer.Serialize(XmlSerialized_stream, fenvalin)
+                        XmlSerialized_stream.Position = 0
+
+                        unpackByte = XmlSerialized_stream.ToArray()
+
+                        File.WriteAllBytes(save_soapXML, unpackByte)
+
+                    End If
+
+                    txtNumProc.Text = CInt(txtNumProc.Text) + 1
+                End If
+                ' end Writing
+
+                If bCancel Then
+                    Exit Do
                 End If
 
-                txtNumProc.Text = CInt(txtNumProc.Text) + 1
-            End If
-            ' end Writing
-
-            If bCancel Then
-                Exit Do
-            End If
-
-            System.Windows.Forms.Application.DoEvents()
-            If fs.Position + 4 > fileLen Then
-                Exit Do
-            End If
-        Loop
-
-        fs.Close()
-        fs.Dispose()
-        System.Windows.Forms.Application.UseWaitCursor = False
-        btnStart.Text = "Start"
-        bRunning = False
+                System.Windows.Forms.Application.DoEvents()
+                If fs.Position + 4 > fileLen Then
+                    Exit Do
+                End If
+            Loop
+        Finally
+            fs.Close()
+            fs.Dispose()
+            System.Windows.Forms.Application.UseWaitCursor = False
+            btnStart.Text = "Start"
+            bRunning = False
+        End Try
 
         If bCancel Then
             MsgBox("Processing Aborted", MsgBoxStyle.OkOnly, "Cancelled!")
