@@ -95,7 +95,7 @@ Public Module FileSystem
                         End If
                     Case Else
                         fName1 = Path.GetFileNameWithoutExtension(OutFileName) & Path.GetExtension(OutFileName)
-                        fDir = Left(OutFileName, Len(OutFileName) - Len(fName1) - 1)
+                        fDir = Path.GetDirectoryName(OutFileName)
 
                         fExt = Path.GetExtension(OutFileName)
                         fName2 = Left(fName1, Len(fName1) - Len(fExt))
@@ -200,9 +200,9 @@ Public Module FileSystem
                     ElseIf TypeOf sStr Is Byte() Then
                         Dim arrLen As Long
                         arrLen = sStr.Length
-                        Dim OutStreamer As New FileStream(OutFileName, FileMode.CreateNew, FileAccess.Write)
-                        OutStreamer.Write(DirectCast(sStr, Byte()), 0, arrLen)
-                        OutStreamer.Close()
+                        Using OutStreamer As New FileStream(OutFileName, FileMode.CreateNew, FileAccess.Write)
+                            OutStreamer.Write(DirectCast(sStr, Byte()), 0, arrLen)
+                        End Using
                     Else
                         Throw New Exception
                     End If
