@@ -220,6 +220,7 @@ Public Module FileSystem
         Try
             If fnts.Count > 0 Then
                 Dim fs As FileStream = Nothing
+                Dim oWriteError As Exception = Nothing
                 Using byteQueue As New System.Collections.Concurrent.BlockingCollection(Of TDFXItem)
                     Using WriterTask = System.Threading.Tasks.Task.Factory.StartNew(
                                  Sub()
@@ -264,6 +265,7 @@ Public Module FileSystem
                                                                 fs.Write(fenvalin_item.compressed, 0, fenvalin_item.compressed.Length)
                                                                 Threading.Interlocked.Increment(oMain.procedCount)
                                                             Catch ex As Exception
+                                                                oWriteError = ex
                                                                 Threading.Interlocked.Increment(oMain.procedCount)
                                                             End Try
                                                         End If
@@ -292,9 +294,10 @@ Public Module FileSystem
                     fs.Close()
                     fs.Dispose()
                 End If
+                If oWriteError IsNot Nothing Then Throw oWriteError
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
