@@ -386,6 +386,7 @@ Public Module FileSystem
                     End If
                     bw = New System.IO.FileStream(sFile, FileMode.Create, FileAccess.Write)
 
+                    Dim oWriteError As Exception = Nothing
                     For Each tFont As Object In a_SortedList.Keys
                         Try
                             Dim fenvalinProcessed2 As TDFXItem = a_SortedList.Item(tFont)
@@ -398,12 +399,14 @@ Public Module FileSystem
                             compressedLen += fenvalinProcessed2.compressed.Length
                             Application.DoEvents()
                         Catch exa As Exception
+                            oWriteError = exa
                             Continue For
                         End Try
                     Next
 
                     bw.Close()
                     bw.Dispose()
+                    If oWriteError IsNot Nothing Then Throw oWriteError
                 End If
             End With
         End If
