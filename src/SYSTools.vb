@@ -166,6 +166,9 @@ Public Class SYSTools
                     Exit Do
                 End If
             Loop
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Error")
+            Exit Sub
         Finally
             fs.Close()
             fs.Dispose()

@@ -52,9 +52,11 @@ Public Class ToolTests
             AnswerMessageBox("Done!")
             f.btnStart.PerformClick()
             Assert.Equal("3", f.txtNumProc.Text)
-            ' Packed entries read as unpacked ones fail to deserialize, and the tool can start again.
+            ' Packed entries read as unpacked ones fail to deserialize: the error is shown and the tool can start again.
             f.bUnpack.Checked = False
-            Assert.ThrowsAny(Of Exception)(Sub() f.btnStart.PerformClick())
+            Dim oError As Timer = AnswerMessageBox("Error")
+            f.btnStart.PerformClick()
+            Assert.False(oError.Enabled)
             Assert.Equal("Start", f.btnStart.Text)
         End Using
         Dim sNames As String() = Directory.GetFiles(sOut).Select(Function(s) Path.GetFileName(s)).OrderBy(Function(s) s).ToArray()
