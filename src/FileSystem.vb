@@ -95,7 +95,7 @@ Public Module FileSystem
                         End If
                     Case Else
                         fName1 = Path.GetFileNameWithoutExtension(OutFileName) & Path.GetExtension(OutFileName)
-                        fDir = Left(OutFileName, Len(OutFileName) - Len(fName1) - 1)
+                        fDir = Path.GetDirectoryName(OutFileName)
 
                         fExt = Path.GetExtension(OutFileName)
                         fName2 = Left(fName1, Len(fName1) - Len(fExt))
@@ -200,9 +200,9 @@ Public Module FileSystem
                     ElseIf TypeOf sStr Is Byte() Then
                         Dim arrLen As Long
                         arrLen = sStr.Length
-                        Dim OutStreamer As New FileStream(OutFileName, FileMode.CreateNew, FileAccess.Write)
-                        OutStreamer.Write(DirectCast(sStr, Byte()), 0, arrLen)
-                        OutStreamer.Close()
+                        Using OutStreamer As New FileStream(OutFileName, FileMode.CreateNew, FileAccess.Write)
+                            OutStreamer.Write(DirectCast(sStr, Byte()), 0, arrLen)
+                        End Using
                     Else
                         Throw New Exception
                     End If
@@ -220,6 +220,7 @@ Public Module FileSystem
         Try
             If fnts.Count > 0 Then
                 Dim fs As FileStream = Nothing
+                Dim oWriteError As Exception = Nothing
                 Using byteQueue As New System.Collections.Concurrent.BlockingCollection(Of TDFXItem)
                     Using WriterTask = System.Threading.Tasks.Task.Factory.StartNew(
                                  Sub()
@@ -264,6 +265,7 @@ Public Module FileSystem
                                                                 fs.Write(fenvalin_item.compressed, 0, fenvalin_item.compressed.Length)
                                                                 Threading.Interlocked.Increment(oMain.procedCount)
                                                             Catch ex As Exception
+                                                                oWriteError = ex
                                                                 Threading.Interlocked.Increment(oMain.procedCount)
                                                             End Try
                                                         End If
@@ -292,9 +294,10 @@ Public Module FileSystem
                     fs.Close()
                     fs.Dispose()
                 End If
+                If oWriteError IsNot Nothing Then Throw oWriteError
             End If
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
@@ -383,6 +386,7 @@ Public Module FileSystem
                     End If
                     bw = New System.IO.FileStream(sFile, FileMode.Create, FileAccess.Write)
 
+                    Dim oWriteError As Exception = Nothing
                     For Each tFont As Object In a_SortedList.Keys
                         Try
                             Dim fenvalinProcessed2 As TDFXItem = a_SortedList.Item(tFont)
@@ -395,12 +399,14 @@ Public Module FileSystem
                             compressedLen += fenvalinProcessed2.compressed.Length
                             Application.DoEvents()
                         Catch exa As Exception
+                            oWriteError = exa
                             Continue For
                         End Try
                     Next
 
                     bw.Close()
                     bw.Dispose()
+                    If oWriteError IsNot Nothing Then Throw oWriteError
                 End If
             End With
         End If
@@ -417,7 +423,7 @@ Public Module FileSystem
 
     Public Function BinaryFontsDeserialize(ByVal strm As IO.Stream) As List(Of FENVALINFont)
         Dim objs As Object
-        Dim s As New BinaryFormatter
+        Dim s As New BinaryFormatter With {.Binder = New FontsBinder}
         Dim rList As New List(Of FENVALINFont)
         objs = s.Deserialize(strm)
         rList.AddRange(objs)
