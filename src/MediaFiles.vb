@@ -665,16 +665,16 @@ Public Module MediaFiles
         Output(LenLast + 2) = CByte(Asc(Hex(BackColor).ToString))
         Output(LenLast + 3) = CByte(Asc(Hex(ForeColor).ToString.ToUpper))
         LenLast += 4
+        LenLastLine = LenLast
 
         For y As Integer = minY To LinesUsed
             For x = minX To Globals.maxX
-                If (Screen(x, y).DosChar <> 32) Then
-                    LenLastLine = LenLast
-                End If
-                ' When the last column is blank, the position rewinds to one past the position
-                ' recorded at the last non-space cell.
+                ' When the last column is blank, the position rewinds to just after the last
+                ' non-space character, dropping the trailing spaces and their colour codes. The
+                ' colour is then unknown, so the next character written sets it again.
                 If (x = Globals.maxX) And (Screen(x, y).DosChar = 32) Then
-                    LenLast = LenLastLine + 1
+                    LenLast = LenLastLine
+                    ForeColor = -1
                     Exit For
                 End If
                 ' Characters 0, 13 and 255 end the row, and nothing after them on that row is
@@ -694,6 +694,9 @@ Public Module MediaFiles
                     End If
                     Output(LenLast) = Screen(x, y).DosChar
                     LenLast += 1
+                    If (Screen(x, y).DosChar <> 32) Then
+                        LenLastLine = LenLast
+                    End If
                 Else
                     Exit For
                 End If
@@ -717,7 +720,8 @@ Public Module MediaFiles
     Public Function OutputAVT(ByVal sOutFile As String) As String()
         Dim Output() As Byte
         Dim x As Integer
-        ReDim Output((LinesUsed * maxX * 3) + (LinesUsed * 2) + 4)
+        ' The worst case per cell is a 3-byte code plus the character.
+        ReDim Output((LinesUsed * maxX * 4) + (LinesUsed * 2) + 4)
         Dim LenLastLine As Long = 0
         Dim LenLast As Long = 0
         Globals.XPos = Globals.minX
@@ -726,11 +730,9 @@ Public Module MediaFiles
         Globals.BackColor = 0
         For y As Integer = minY To LinesUsed
             For x = minX To Globals.maxX
-                If (Screen(x, y).DosChar <> 32) Then
-                    LenLastLine = LenLast
-                End If
                 If (x = Globals.maxX) And (Screen(x, y).DosChar = 32) Then
-                    LenLast = LenLastLine + 1
+                    LenLast = LenLastLine
+                    ForeColor = -1
                     Exit For
                 End If
                 If (Screen(x, y).DosChar <> 0) And (Screen(x, y).DosChar <> 13) And Screen(x, y).DosChar <> 255 Then
@@ -748,6 +750,9 @@ Public Module MediaFiles
                     End If
                     Output(LenLast) = Screen(x, y).DosChar
                     LenLast += 1
+                    If (Screen(x, y).DosChar <> 32) Then
+                        LenLastLine = LenLast
+                    End If
                 Else
                     Exit For
                 End If
@@ -802,11 +807,9 @@ Public Module MediaFiles
         Globals.Bold = 0
         For y As Integer = minY To LinesUsed
             For x = minX To Globals.maxX
-                If (Screen(x, y).DosChar <> 32) Then
-                    LenLastLine = LenLast
-                End If
                 If (x = Globals.maxX) And (Screen(x, y).DosChar = 32) Then
-                    LenLast = LenLastLine + 1
+                    LenLast = LenLastLine
+                    ForeColor = -1
                     Exit For
                 End If
                 If (Screen(x, y).DosChar <> 0) And (Screen(x, y).DosChar <> 13) And Screen(x, y).DosChar <> 255 Then
@@ -831,6 +834,9 @@ Public Module MediaFiles
                     End If
                     Output(LenLast) = Screen(x, y).DosChar
                     LenLast += 1
+                    If (Screen(x, y).DosChar <> 32) Then
+                        LenLastLine = LenLast
+                    End If
                 Else
                     Exit For
                 End If
