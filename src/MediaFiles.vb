@@ -316,8 +316,8 @@ Public Module MediaFiles
     End Function
     ''' <summary>
     ''' Clears Screen to MaxY rows and draws the whole font or the preview text into it. It marks
-    ''' which characters in lstChars were drawn and, for colour fonts, which of the 16 colours are
-    ''' used in lstCols.
+    ''' which characters in lstChars were drawn (in the full preview only) and, for colour fonts,
+    ''' which of the 16 colours are used in lstCols.
     ''' </summary>
     Public Sub ScreenFromFont(ByVal fnt As FENVALINFont)
         ''do some cleanup first -- let's start with a blank screen
@@ -394,10 +394,13 @@ Public Module MediaFiles
 
             If nowrite Then
                 ''Mark the character as used (yellow) without triggering the check handler
-                Globals.bAllocCheckChange = True
-                Globals.oMain.lstChars(Y).Checked = True
-                Globals.oMain.lstChars(Y).ForeColor = Color.FromArgb(255, 255, 0)
-                Globals.bAllocCheckChange = False
+                ' Only the full preview shows the list, and only there is Y a character index.
+                If Globals.oSett.DefaultPreview = "f" Then
+                    Globals.bAllocCheckChange = True
+                    Globals.oMain.lstChars(Y).Checked = True
+                    Globals.oMain.lstChars(Y).ForeColor = Color.FromArgb(255, 255, 0)
+                    Globals.bAllocCheckChange = False
+                End If
 
                 ''now grab the character def
                 If Globals.oSett.DefaultPreview = "f" Then

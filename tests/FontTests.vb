@@ -41,6 +41,10 @@ Public Class PreviewTests
         Assert.Equal(Color.FromArgb(255, 255, 255, 85).ToArgb, bmp.GetPixel(4, 12).ToArgb)
         Assert.Equal(Color.FromArgb(255, 255, 255, 85).ToArgb, bmp.GetPixel(8 * 7 + 4, 4).ToArgb)
         Assert.Equal(Color.Black.ToArgb, bmp.GetPixel(8 * 4 + 4, 4).ToArgb)
+        ' Positions in the text are no characters of the list, and a text longer than it draws.
+        Assert.False(oMain.lstChars(1).Checked)
+        oSett.DefaultPreviewText = New String("A"c, 100)
+        MediaFiles.ScreenFromFont(fnt)
     End Sub
 
     <Fact>
