@@ -261,12 +261,13 @@ Public Class FENVALINFont
                 End If
             Next
         Catch ex As Exception
-
+            ' A glyph that cannot be converted fails the whole font, which the reader then skips.
+            Throw
         End Try
 
-        ' This runs even after a failed import. Slots 64 to 89 ("a" to "z") take the sizes, offset
-        ' and cells of slots 32 to 57 ("A" to "Z"). CharData is an array, so both slots share one
-        ' grid, and an edit to one shows in the other.
+        ' Slots 64 to 89 ("a" to "z") take the sizes, offset and cells of slots 32 to 57 ("A" to
+        ' "Z"). CharData is an array, so both slots share one grid, and an edit to one shows in the
+        ' other.
         If fnt.UpperEQLower And (fnt.AllCase = eLetterCase.UpperCase) Then
             For c As Integer = 64 To 89
                 Me.Chars(c).Character = Chr(c + 33)

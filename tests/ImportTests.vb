@@ -99,6 +99,13 @@ Public Class ImportTests
         oMain.Me_DragDrop(oMain.grdFonts, eDrop)
         Assert.Equal("zipped", Fonts.Single().Title)
         Assert.Equal(AscW("\"c), CInt(Fonts(0).Chars(32).CharData(2, 1).Character))
+
+        ' A glyph with fewer rows than its height fails the conversion rather than giving a part.
+        Dim oBad As New AnsiFont
+        oBad.Characters(32).Defined = True
+        oBad.Characters(32).MaxWidth = 2
+        oBad.Characters(32).MaxHeight = 2
+        Assert.ThrowsAny(Of Exception)(Function() New FENVALINFont(oBad))
     End Sub
 
     <Fact>
