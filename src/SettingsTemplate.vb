@@ -80,11 +80,10 @@ Public Class SettingsTemplate
             ' without error.
             If p.CanRead And p.CanWrite And Not isExcluded(p.Name) Then
                 n = p.Name
-                ' A String property left as Nothing makes o.ToString throw, which ends the save at
-                ' that property.
+                ' A String property left as Nothing is saved as an empty string.
                 o = p.GetValue(Me, Nothing)
                 If p.PropertyType Is GetType(String) Then
-                    SaveVariousSet(n, o.ToString)
+                    SaveVariousSet(n, Convert.ToString(o))
                 ElseIf p.PropertyType Is GetType(Boolean) Then
                     SaveVariousSet(n, BinFunctions.ConvertBooleanToInteger(CBool(o)))
                 ElseIf p.PropertyType Is GetType(Integer) Or
@@ -132,7 +131,7 @@ Public Class SettingsTemplate
                 o = p.GetValue(Me, Nothing)
                 pName = Me.GetType.GetProperty(p.Name)
                 If p.PropertyType Is GetType(String) Then
-                    v = ReadVariousSet(n, o.ToString)
+                    v = ReadVariousSet(n, Convert.ToString(o))
                     pName.SetValue(Me, CStr(v), Nothing)
                 ElseIf p.PropertyType Is GetType(Boolean) Then
                     v = ReadVariousSet(n, BinFunctions.ConvertBooleanToInteger(CBool(o)))

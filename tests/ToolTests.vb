@@ -9,9 +9,12 @@ Public Class ToolTests
         oSett.DefaultForeColor = 12
         oSett.DefaultDisplayMode = 50
         oSett.Save()
-        Dim oStored As New Settings
+        ' A text setting left unset is loaded and saved without stopping at it.
+        Dim oStored As New Settings With {.DefaultExportDirectory = Nothing}
         oStored.Load()
         Assert.Equal(12, oStored.DefaultForeColor)
+        oStored.DefaultExportDirectory = Nothing
+        oStored.Save()
         Using f As New frmSettings
             f.Show()
             Assert.True(f.FC12.Checked)
