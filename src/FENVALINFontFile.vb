@@ -163,6 +163,7 @@ Public Class FENVALINFontFile
                                                  "Font Exists", ModalMessage.eButtonPanel.Duplicate, _
                                                  ModalMessage.eIcon.Info)
                     nModalResult = ynDupe.ShowDialog
+                    ynDupe.Dispose()
 
                     ' Yes overwrites, No skips, Ignore keeps both, Retry renames and Abort stops.
                     ' Any other result leaves "a", which matches no case below, so the font is
@@ -203,7 +204,7 @@ Public Class FENVALINFontFile
                         ' Example: if "Blocky" and "Blocky2" exist, the new font becomes
                         ' "Blocky3".
                         Dim sNewName As String = nFont.Name
-                        If sNewName.Length > 12 Then
+                        If sNewName.Length > 11 Then
                             sNewName = Left(sNewName, 11)
                         End If
                         Dim nCount As Integer = 2

@@ -100,6 +100,7 @@ Public Module FontFile
                 Case "a"
                     Dim ModalMsg As New ModalMessage("A Font with the title '" & newfont.Title & "' already exists in the collection." & vbCrLf & "What would you like to do now?", "Font Exists", ModalMessage.eButtonPanel.Duplicate, ModalMessage.eIcon.Question)
                     MyResponse = ModalMsg.ShowDialog
+                    ModalMsg.Dispose()
                     ' Any other dialog result leaves sAct as "a", which no case below handles, so
                     ' the font is neither stored nor listed.
                     Select Case MyResponse
@@ -135,9 +136,8 @@ Public Module FontFile
                     Case "r"
                         'auto-rename
                         Dim ssname As String = newfont.Title
-                        ' A base longer than 12 is cut to 11, so base plus "2" is 12 characters. A
-                        ' base of exactly 12 is kept as it is.
-                        If ssname.Length > 12 Then
+                        ' A base of 12 or more is cut to 11, so base plus "2" is 12 characters.
+                        If ssname.Length > 11 Then
                             ssname = Left(ssname, 11)
                         End If
                         Dim inbr As Integer = 2
