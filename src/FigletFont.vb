@@ -221,6 +221,8 @@ Public Class FigletFont
 
             End If
         Next
+        ' The folder held only the copied archive and what it unpacked, all read by now.
+        Directory.Delete(sTmpDir, True)
         Return sRetval
     End Function
 
