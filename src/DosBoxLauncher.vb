@@ -56,7 +56,9 @@ Public Class DosBoxLauncher
             Dim swIn As StreamWriter = DOSBOXProcess.StandardInput
             swIn.AutoFlush = True
 
-            Dim srOut As StreamReader = DOSBOXProcess.StandardOutput
+            ' The output is read in the background into sOutput, so the emulator never blocks on a
+            ' full pipe. StandardOutput cannot be read as well once this has started.
+            DOSBOXProcess.BeginOutputReadLine()
 
 
             SetWindowPos(DOSBOXProcess.MainWindowHandle, HWND_BOTTOM, 10, 10, 680, 480, SetWindowPosFlags.SWP_HIDEWINDOW)
@@ -147,10 +149,10 @@ Public Class DosBoxLauncher
        ByVal dwNewLong As Long) As Long
 
 
-    Private ReadOnly HWND_BOTTOM As IntPtr
-    Private ReadOnly HWND_NOTOPMOST As IntPtr
-    Private ReadOnly HWND_TOP As IntPtr
-    Private ReadOnly HWND_TOPMOST As IntPtr
+    Private ReadOnly HWND_BOTTOM As New IntPtr(SpecialWindowHandles.HWND_BOTTOM)
+    Private ReadOnly HWND_NOTOPMOST As New IntPtr(SpecialWindowHandles.HWND_NOTOPMOST)
+    Private ReadOnly HWND_TOP As New IntPtr(SpecialWindowHandles.HWND_TOP)
+    Private ReadOnly HWND_TOPMOST As New IntPtr(SpecialWindowHandles.HWND_TOPMOST)
     Private Const SWP_SHOWWINDOW As Integer = &H40
 
     ' External functions
