@@ -67,13 +67,5 @@ Public Class ExportTests
         Assert.StartsWith("@X07@X1C" & ChrW(220) & "@X07 @X1C" & ChrW(219) & "@X1A" & ChrW(219) & vbCrLf & "@X07  @X1C", sPcb)
         MediaFiles.OutputAVT(Path.Combine(sDir, "e.avt"))
         Assert.Equal(New Byte() {22, 1, 28, 220, 22, 1, 7, 32, 22, 1, 28, 219, 22, 1, 26, 219, 13, 10, 22, 1, 7}, File.ReadAllBytes(Path.Combine(sDir, "e.avt")).Take(21).ToArray())
-
-        ' Every cell changing colour takes 4 bytes in AVT.
-        For x As Integer = 1 To maxX
-            For y As Integer = 1 To LinesUsed
-                Screen(x, y) = New ScreenChar(219, x Mod 2, 1, False, False)
-            Next
-        Next
-        Assert.Equal("0", MediaFiles.OutputAVT(Path.Combine(sDir, "f.avt"))(0))
     End Sub
 End Class

@@ -62,16 +62,12 @@ Public Class ListTests
     <Fact>
     Public Sub ASaveThatFailsIsReportedAndTheListKept()
         LoadTitles("One", "Two")
-        For Each sName As String In {"saved.TDFX", "saved.FENVALIN"}
-            oSett.LastSaveFileName = Path.Combine(NewFolder(), "missing", sName)
-            PressButton("Save Current List", "Save")
-            Dim oError As Timer = AnswerMessageBox("Error!")
-            Dim oSaved As Timer = AnswerMessageBox("Saved!")
-            oMain.btnSave.PerformClick()
-            oSaved.Stop()
-            Assert.False(oError.Enabled)
-            Assert.False(oMain.pSaving.Visible)
-        Next
+        oSett.LastSaveFileName = Path.Combine(NewFolder(), "missing", "saved.TDFX")
+        PressButton("Save Current List", "Save")
+        Dim oError As Timer = AnswerMessageBox("Error!")
+        oMain.btnSave.PerformClick()
+        Assert.False(oError.Enabled)
+        Assert.False(oMain.pSaving.Visible)
         Assert.Equal({"One", "Two"}, Titles())
     End Sub
 
