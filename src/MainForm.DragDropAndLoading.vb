@@ -254,12 +254,12 @@ Partial Public Class MainForm
             grdFonts.DataSource = Fonts
             iNumFonts = grdFonts.Rows.Count
             For i As Int32 = 0 To grdFonts.Rows.Count - 1
-                grdFonts.Rows(i).Cells(1).ToolTipText = grdFonts.Rows(i).Cells(1).Value.ToString & vbNewLine & "Double-Click to Change Title"
-                grdFonts.Rows(i).Cells(2).ToolTipText = "Spacing: " & grdFonts.Rows(i).Cells(2).Value.ToString & vbNewLine & "Double-Click to Change Spacing"
-                grdFonts.Rows(i).Cells(3).ToolTipText = "Type: " & grdFonts.Rows(i).Cells(3).Value.ToString & vbNewLine & "Double-Click to Change Type"
+                grdFonts.Rows(i).Cells(enumFontsGridColumns.Title).ToolTipText = grdFonts.Rows(i).Cells(enumFontsGridColumns.Title).Value.ToString & vbNewLine & "Double-Click to Change Title"
+                grdFonts.Rows(i).Cells(enumFontsGridColumns.Spacing).ToolTipText = "Spacing: " & grdFonts.Rows(i).Cells(enumFontsGridColumns.Spacing).Value.ToString & vbNewLine & "Double-Click to Change Spacing"
+                grdFonts.Rows(i).Cells(enumFontsGridColumns.TypeName).ToolTipText = "Type: " & grdFonts.Rows(i).Cells(enumFontsGridColumns.TypeName).Value.ToString & vbNewLine & "Double-Click to Change Type"
                 ' Clear the sort glyph, because freshly loaded fonts are in load order, not
                 ' sorted.
-                grdFonts.Columns(1).HeaderCell.SortGlyphDirection = SortOrder.None
+                grdFonts.Columns(enumFontsGridColumns.Title).HeaderCell.SortGlyphDirection = SortOrder.None
                 Application.DoEvents()
             Next
             RenumberList()
@@ -483,14 +483,14 @@ Partial Public Class MainForm
 
             Select Case sender.ToString.ToLower
                 Case "Rename Font".ToLower
-                    Dim sOld As String = grdFonts.Item(1, row).Value
-                    Using frmFontTitle As New frmCellEditor(Me, grdFonts.Item(1, row).Value.ToString, row, "Title", 1, 12, CStr(grdFonts.Item(1, row).Value), 130)
+                    Dim sOld As String = grdFonts.Item(enumFontsGridColumns.Title, row).Value
+                    Using frmFontTitle As New frmCellEditor(Me, grdFonts.Item(enumFontsGridColumns.Title, row).Value.ToString, row, "Title", 1, 12, CStr(grdFonts.Item(enumFontsGridColumns.Title, row).Value), 130)
                         If frmFontTitle.ShowDialog() = DialogResult.OK Then
                             Dim sNewTitle As String = Trim(frmFontTitle.NewCellValue.ToString)
                             ' A title that is blank after trimming is ignored and the old title is
                             ' kept.
                             If sNewTitle <> "" Then
-                                grdFonts.Item(1, row).Value = sNewTitle
+                                grdFonts.Item(enumFontsGridColumns.Title, row).Value = sNewTitle
                                 ' Update the font and reload the preview only when the title
                                 ' actually changed.
                                 If sOld <> sNewTitle Then
@@ -501,10 +501,10 @@ Partial Public Class MainForm
                         End If
                     End Using
                 Case "Change Spacing".ToLower
-                    Dim iOld As Integer = grdFonts.Item(2, row).Value
-                    Using frmFontSpacing As New frmCellEditor(Me, CInt(grdFonts.Item(2, row).Value), row, "Spacing", 0, 40, CStr(grdFonts.Item(1, row).Value), 30)
+                    Dim iOld As Integer = grdFonts.Item(enumFontsGridColumns.Spacing, row).Value
+                    Using frmFontSpacing As New frmCellEditor(Me, CInt(grdFonts.Item(enumFontsGridColumns.Spacing, row).Value), row, "Spacing", 0, 40, CStr(grdFonts.Item(enumFontsGridColumns.Title, row).Value), 30)
                         If frmFontSpacing.ShowDialog() = DialogResult.OK Then
-                            grdFonts.Item(2, row).Value = frmFontSpacing.NewCellValue
+                            grdFonts.Item(enumFontsGridColumns.Spacing, row).Value = frmFontSpacing.NewCellValue
                             ' Update the font and reload the preview only when the spacing
                             ' actually changed.
                             If iOld <> frmFontSpacing.NewCellValue Then
@@ -518,12 +518,12 @@ Partial Public Class MainForm
                     ' one is open commits it through TypeChange instead of starting another.
                     If curEdit = -1 Then
                         curEdit = row
-                        oldValue = grdFonts.Rows(row).Cells(3).Value
-                        grdFonts.Rows(row).Cells(3).ReadOnly = False
+                        oldValue = grdFonts.Rows(row).Cells(enumFontsGridColumns.TypeName).Value
+                        grdFonts.Rows(row).Cells(enumFontsGridColumns.TypeName).ReadOnly = False
                         Dim cbo As New DataGridViewComboBoxCell
                         ' Replace the type cell with a combo cell bound to the eFontType values,
                         ' preselected with the current type.
-                        grdFonts.Rows(row).Cells(3) = cbo
+                        grdFonts.Rows(row).Cells(enumFontsGridColumns.TypeName) = cbo
                         cbo.DataSource = System.Enum.GetValues(GetType(eFontType))
                         cbo.Value = oldValue
                         ' Remove the handler before adding it so repeated edits never leave
@@ -539,11 +539,11 @@ Partial Public Class MainForm
                     ' NameSort 1 means ascending order and 0 means descending.
                     NameSort = 1
                     SortFonts(True)
-                    grdFonts.Columns(1).HeaderCell.SortGlyphDirection = SortOrder.Ascending
+                    grdFonts.Columns(enumFontsGridColumns.Title).HeaderCell.SortGlyphDirection = SortOrder.Ascending
                 Case "Sort Descending".ToLower
                     NameSort = 0
                     SortFonts(False)
-                    grdFonts.Columns(1).HeaderCell.SortGlyphDirection = SortOrder.Descending
+                    grdFonts.Columns(enumFontsGridColumns.Title).HeaderCell.SortGlyphDirection = SortOrder.Descending
                 Case "Move Up 1 Position".ToLower
                     btnUp_Click(btnUp, System.EventArgs.Empty)
                 Case "Move Down 1 Position".ToLower

@@ -28,7 +28,7 @@ Partial Public Class MainForm
             Dim cNewCell As New DataGridViewTextBoxCell
 
             ' retrieve the new value from the current selection
-            iNewValue = [Enum].Parse(GetType(eFontType), grdFonts.Rows(curEdit).Cells(3).EditedFormattedValue)
+            iNewValue = [Enum].Parse(GetType(eFontType), grdFonts.Rows(curEdit).Cells(enumFontsGridColumns.TypeName).EditedFormattedValue)
 
             ' Remove the change watching event, otherwise we will get double value changes popups
             RemoveHandler grdFonts.CurrentCellDirtyStateChanged, AddressOf TypeChange
@@ -50,7 +50,7 @@ Partial Public Class MainForm
                     ' The rejected Outline choice is committed first and then overwritten with the
                     ' old value. The handler is re-attached because this path returns while the
                     ' edit is still open.
-                    grdFonts.Rows(curEdit).Cells(3).Value = oldValue
+                    grdFonts.Rows(curEdit).Cells(enumFontsGridColumns.TypeName).Value = oldValue
                     AddHandler grdFonts.CurrentCellDirtyStateChanged, AddressOf TypeChange
                     MsgBox("A conversion to Outline Font Type is not supported!", MsgBoxStyle.OkOnly, "Conversion Not Supported")
                     Exit Sub
@@ -58,7 +58,7 @@ Partial Public Class MainForm
 
                 ' Ask confirmation for conversation
                 Dim msg As String = "Are you sure that you want to change the Font Type of '" & _
-                                     grdFonts.Rows(curEdit).Cells(1).Value & "'" & _
+                                     grdFonts.Rows(curEdit).Cells(enumFontsGridColumns.Title).Value & "'" & _
                                  vbCrLf & " from '" & Me.oldValue.ToString & "' to '" & iNewValue.ToString & "'? " & vbCrLf
                 If curType = eFontType.Outline Then
                     msg &= vbCrLf & "- Currently Selected Outline Pattern will be used."
@@ -129,10 +129,10 @@ Partial Public Class MainForm
                     ' Set new Font Type into DataSource
                     If grdFonts.IsCurrentCellDirty Then grdFonts.CommitEdit(DataGridViewDataErrorContexts.Commit)
                     grdFonts.EditMode = DataGridViewEditMode.EditProgrammatically
-                    grdFonts.Rows(curRow).Cells(3) = New DataGridViewTextBoxCell
-                    grdFonts.Rows(curRow).Cells(3).Value = iNewValue
-                    grdFonts.Rows(curRow).Cells(3).Style.Font = New Font(grdFonts.DefaultCellStyle.Font.FontFamily, grdFonts.DefaultCellStyle.Font.Size, FontStyle.Regular)
-                    grdFonts.Rows(curRow).Cells(3).ReadOnly = True
+                    grdFonts.Rows(curRow).Cells(enumFontsGridColumns.TypeName) = New DataGridViewTextBoxCell
+                    grdFonts.Rows(curRow).Cells(enumFontsGridColumns.TypeName).Value = iNewValue
+                    grdFonts.Rows(curRow).Cells(enumFontsGridColumns.TypeName).Style.Font = New Font(grdFonts.DefaultCellStyle.Font.FontFamily, grdFonts.DefaultCellStyle.Font.Size, FontStyle.Regular)
+                    grdFonts.Rows(curRow).Cells(enumFontsGridColumns.TypeName).ReadOnly = True
 
 
                     ' Now regenerate the Preview
@@ -146,18 +146,18 @@ Partial Public Class MainForm
                     ' the font data is unchanged.
                     If grdFonts.IsCurrentCellDirty Then grdFonts.CommitEdit(DataGridViewDataErrorContexts.Commit)
                     grdFonts.EditMode = DataGridViewEditMode.EditProgrammatically
-                    grdFonts.Rows(curRow).Cells(3) = New DataGridViewTextBoxCell
-                    grdFonts.Rows(curRow).Cells(3).Value = curType
-                    grdFonts.Rows(curRow).Cells(3).Style.Font = New Font(grdFonts.DefaultCellStyle.Font.FontFamily, grdFonts.DefaultCellStyle.Font.Size, FontStyle.Regular)
-                    grdFonts.Rows(curRow).Cells(3).ReadOnly = True
+                    grdFonts.Rows(curRow).Cells(enumFontsGridColumns.TypeName) = New DataGridViewTextBoxCell
+                    grdFonts.Rows(curRow).Cells(enumFontsGridColumns.TypeName).Value = curType
+                    grdFonts.Rows(curRow).Cells(enumFontsGridColumns.TypeName).Style.Font = New Font(grdFonts.DefaultCellStyle.Font.FontFamily, grdFonts.DefaultCellStyle.Font.Size, FontStyle.Regular)
+                    grdFonts.Rows(curRow).Cells(enumFontsGridColumns.TypeName).ReadOnly = True
                     curEdit = -1
                 End If
             Else
                 ' The value did not change, so only the read-only text cell is restored.
-                grdFonts.Rows(curEdit).Cells(3) = New DataGridViewTextBoxCell
-                grdFonts.Rows(curEdit).Cells(3).Style.Font = New Font(grdFonts.DefaultCellStyle.Font.FontFamily, grdFonts.DefaultCellStyle.Font.Size, FontStyle.Regular)
-                grdFonts.Rows(curEdit).Cells(3).Value = oldValue
-                grdFonts.Rows(curEdit).Cells(3).ReadOnly = True
+                grdFonts.Rows(curEdit).Cells(enumFontsGridColumns.TypeName) = New DataGridViewTextBoxCell
+                grdFonts.Rows(curEdit).Cells(enumFontsGridColumns.TypeName).Style.Font = New Font(grdFonts.DefaultCellStyle.Font.FontFamily, grdFonts.DefaultCellStyle.Font.Size, FontStyle.Regular)
+                grdFonts.Rows(curEdit).Cells(enumFontsGridColumns.TypeName).Value = oldValue
+                grdFonts.Rows(curEdit).Cells(enumFontsGridColumns.TypeName).ReadOnly = True
                 curEdit = -1
                 grdFonts.EditMode = DataGridViewEditMode.EditProgrammatically
             End If
@@ -169,7 +169,7 @@ Partial Public Class MainForm
     Private Sub gridFiles_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         ' Clicking any other cell or row while a Type edit is open finalizes that edit through
         ' TypeChange.
-        If curEdit <> -1 AndAlso ((e.ColumnIndex <> 3) Or e.RowIndex <> curEdit) Then
+        If curEdit <> -1 AndAlso ((e.ColumnIndex <> enumFontsGridColumns.TypeName) Or e.RowIndex <> curEdit) Then
             grdFonts.EditMode = DataGridViewEditMode.EditProgrammatically
             If e.RowIndex > -1 AndAlso e.ColumnIndex > -1 Then grdFonts.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly = True
             TypeChange(Nothing, System.EventArgs.Empty)
@@ -180,7 +180,7 @@ Partial Public Class MainForm
     Private Sub grdFonts_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
 
         ' Editing FENVALINFont Type
-        If e.ColumnIndex = 3 Then
+        If e.ColumnIndex = enumFontsGridColumns.TypeName Then
             ' Only one Type edit can be open at a time. A double-click on column 3 during an edit
             ' finalizes the open edit instead of starting another.
             If curEdit = -1 Then                    ' or editing of cell currently
@@ -205,12 +205,12 @@ Partial Public Class MainForm
         End If
 
         ' Editing tabspaces for font
-        If e.ColumnIndex = 2 Then
-            Dim iCurVal As Integer = CType(grdFonts(2, e.RowIndex).Value, Integer)
+        If e.ColumnIndex = enumFontsGridColumns.Spacing Then
+            Dim iCurVal As Integer = CType(grdFonts(enumFontsGridColumns.Spacing, e.RowIndex).Value, Integer)
 
-            Using oEdit As frmCellEditor = New frmCellEditor(Me, CType(grdFonts(2, e.RowIndex).Value, Integer), e.RowIndex, "Spacing", 0, 40, CType(grdFonts(1, e.RowIndex).Value, String), 30)
+            Using oEdit As frmCellEditor = New frmCellEditor(Me, CType(grdFonts(enumFontsGridColumns.Spacing, e.RowIndex).Value, Integer), e.RowIndex, "Spacing", 0, 40, CType(grdFonts(enumFontsGridColumns.Title, e.RowIndex).Value, String), 30)
                 If oEdit.ShowDialog() = DialogResult.OK Then
-                    grdFonts(2, e.RowIndex).Value = oEdit.NewCellValue
+                    grdFonts(enumFontsGridColumns.Spacing, e.RowIndex).Value = oEdit.NewCellValue
                     ' The grid cell is written on OK even when the value is unchanged. The font
                     ' data and preview are updated only on a change.
                     If iCurVal <> oEdit.NewCellValue Then
@@ -223,16 +223,16 @@ Partial Public Class MainForm
         End If
 
         ' Editing FENVALINFont Title
-        If e.ColumnIndex = 1 Then
-            Dim sCurVal As String = CStr(grdFonts(1, e.RowIndex).Value)
+        If e.ColumnIndex = enumFontsGridColumns.Title Then
+            Dim sCurVal As String = CStr(grdFonts(enumFontsGridColumns.Title, e.RowIndex).Value)
 
-            Using oEdit As frmCellEditor = New frmCellEditor(Me, grdFonts(1, e.RowIndex).Value.ToString, e.RowIndex, "Title", 1, 12, CType(grdFonts(1, e.RowIndex).Value, String), 130)
+            Using oEdit As frmCellEditor = New frmCellEditor(Me, grdFonts(enumFontsGridColumns.Title, e.RowIndex).Value.ToString, e.RowIndex, "Title", 1, 12, CType(grdFonts(enumFontsGridColumns.Title, e.RowIndex).Value, String), 130)
                 If oEdit.ShowDialog() = DialogResult.OK Then
                     Dim sVal As String = Trim(oEdit.NewCellValue.ToString)
                     ' A title that is blank after trimming is ignored, and both the grid and the
                     ' font keep the old title.
                     If sVal <> "" Then
-                        grdFonts(1, e.RowIndex).Value = sVal
+                        grdFonts(enumFontsGridColumns.Title, e.RowIndex).Value = sVal
                         If sCurVal <> sVal Then
                             Fonts(e.RowIndex).Title = sVal
                             LoadPreview(iSelFont)

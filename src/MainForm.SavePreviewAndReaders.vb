@@ -177,14 +177,14 @@ Partial Public Class MainForm
 
     Private Sub gridFiles_MouseOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If Not DragCursor Is Nothing Then Exit Sub
-        If e.ColumnIndex = 3 Then
+        If e.ColumnIndex = enumFontsGridColumns.TypeName Then
             Me.Cursor = Cursors.Hand
         End If
     End Sub
 
     Private Sub gridFiles_MouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If Not DragCursor Is Nothing Then Exit Sub
-        If e.ColumnIndex = 3 Then Me.Cursor = Cursors.Default
+        If e.ColumnIndex = enumFontsGridColumns.TypeName Then Me.Cursor = Cursors.Default
     End Sub
     Private Sub RowChange(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If bGridBuild Then Exit Sub
@@ -230,7 +230,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub D_Sort(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        If e.ColumnIndex = 1 Then
+        If e.ColumnIndex = enumFontsGridColumns.Title Then
             ' Mono raises no CellClick for a header, so an open type edit is finished here first.
             gridFiles_CellClick(sender, New DataGridViewCellEventArgs(e.ColumnIndex, -1))
             ' The first click (NameSort -1 or 0) sorts ascending, and later clicks alternate.
@@ -254,7 +254,7 @@ Partial Public Class MainForm
             Cursor.Current = DragCursor
             Exit Sub
         End If
-        If e.ColumnIndex = 1 Then
+        If e.ColumnIndex = enumFontsGridColumns.Title Then
             Me.Cursor = Cursors.Hand
         End If
     End Sub
@@ -265,16 +265,16 @@ Partial Public Class MainForm
         ' example, 120 rows give 001 to 120 in a 38-pixel column.
         Dim oL As Integer = grdFonts.Rows.Count.ToString.Length
         If oL = 3 Then
-            grdFonts.Columns.Item(0).Width = 38
+            grdFonts.Columns.Item(enumFontsGridColumns.Num).Width = 38
         ElseIf oL = 4 Then
-            grdFonts.Columns.Item(0).Width = 50
+            grdFonts.Columns.Item(enumFontsGridColumns.Num).Width = 50
         ElseIf oL = 2 Then
-            grdFonts.Columns.Item(0).Width = 28
+            grdFonts.Columns.Item(enumFontsGridColumns.Num).Width = 28
         Else
-            grdFonts.Columns.Item(0).Width = 20
+            grdFonts.Columns.Item(enumFontsGridColumns.Num).Width = 20
         End If
         For i = 0 To grdFonts.Rows.Count - 1
-            grdFonts.Rows(i).Cells(0).Value = Strings.Right("000000" & (i + 1).ToString, oL)
+            grdFonts.Rows(i).Cells(enumFontsGridColumns.Num).Value = Strings.Right("000000" & (i + 1).ToString, oL)
         Next
 
     End Sub
