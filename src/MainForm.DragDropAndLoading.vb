@@ -315,7 +315,7 @@ Partial Public Class MainForm
         AddHandler Me.KeyDown, AddressOf me_Keydown
 
         AddHandler grdFonts.ColumnHeaderMouseClick, AddressOf D_Sort
-        AddHandler grdFonts.CellMouseMove, AddressOf D_Mouseover
+        AddHandler grdFonts.CellMouseMove, AddressOf grdFonts_CellMouseMove
 
         AddHandler selExport.SelectedIndexChanged, New System.EventHandler(AddressOf selExport_SelectedIndexChanged)
         AddHandler grdFonts.SelectionChanged, New System.EventHandler(AddressOf RowChange)

@@ -248,7 +248,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub D_Mouseover(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub grdFonts_CellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         ' While a drag cursor is set, it overrides the hand cursor shown over column 1.
         If Not DragCursor Is Nothing Then
             Cursor.Current = DragCursor
@@ -335,7 +335,7 @@ Partial Public Class MainForm
             bGridBuild = False
         End If
     End Sub
-    Private Sub checkcheckchange(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CharMapBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
         If bAllocCheckChange = True Then Exit Sub
         ' Setting Checked below raises CheckedChanged again, and this flag makes that nested call
         ' return at once.
@@ -403,10 +403,10 @@ Partial Public Class MainForm
         ' CheckedChanged raised meanwhile is not handled.
         bAllocCheckChange = True
         For i = 0 To lstCols.Count - 1
-            RemoveHandler lstCols(i).CheckedChanged, AddressOf checkcheckchange
+            RemoveHandler lstCols(i).CheckedChanged, AddressOf CharMapBox_CheckedChanged
         Next
         For i = 0 To lstChars.Count - 1
-            RemoveHandler lstChars(i).CheckedChanged, AddressOf checkcheckchange
+            RemoveHandler lstChars(i).CheckedChanged, AddressOf CharMapBox_CheckedChanged
         Next
         If oSett.DefaultDisplayMode = 25 Then
             preview.Image = MediaFiles.ScreenToBitmap(False)
@@ -415,10 +415,10 @@ Partial Public Class MainForm
         End If
         bAllocCheckChange = False
         For i = 0 To lstCols.Count - 1
-            AddHandler lstCols(i).CheckedChanged, AddressOf checkcheckchange
+            AddHandler lstCols(i).CheckedChanged, AddressOf CharMapBox_CheckedChanged
         Next
         For i = 0 To lstChars.Count - 1
-            AddHandler lstChars(i).CheckedChanged, AddressOf checkcheckchange
+            AddHandler lstChars(i).CheckedChanged, AddressOf CharMapBox_CheckedChanged
         Next
 
     End Sub
