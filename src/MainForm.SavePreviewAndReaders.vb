@@ -592,8 +592,6 @@ Partial Public Class MainForm
         Dim bErr As Boolean = True
         bXLoading = True
 
-        icnt = 0
-        icnt2 = 0
         ' Files shorter than 100 bytes skip the assembler entirely.
         If fl < 100 Then
             bErr = False

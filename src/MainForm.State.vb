@@ -57,8 +57,6 @@ Partial Public Class MainForm
 
 #Region "Drag+Drop Updates"
     Dim DragCursor As System.Windows.Forms.Cursor = Nothing
-    Dim icnt As Integer = 0
-    Dim icnt2 As Integer = 0
     ''' <summary>
     ''' The delegate is built once, when the form is constructed, and reused for every RefreshForm
     ''' call made through it.
