@@ -49,7 +49,7 @@ Partial Public Class MainForm
     Public ReadOnly Property Target As System.ComponentModel.ISynchronizeInvoke
 #End Region
 
-#Region "Xplat Stuff"
+#Region "Character Map"
     Friend lstCols As New List(Of CheckBox)
     Friend lstChars As New List(Of CheckBox)
     Dim bXLoading As Boolean = True
