@@ -194,9 +194,9 @@ Partial Public Class MainForm
                 ' With exactly one selected row, the first and last selected rows are the same, so
                 ' the index and the preview agree.
                 iSelFont = grdFonts.SelectedRows(0).Cells(0).RowIndex
-                Dim [oR] As DataGridViewRow = grdFonts.SelectedRows(grdFonts.SelectedRows.Count - 1)
-                If TypeOf [oR].DataBoundItem Is FENVALINFont Then
-                    LoadPreview([oR].DataBoundItem)
+                Dim oRow As DataGridViewRow = grdFonts.SelectedRows(grdFonts.SelectedRows.Count - 1)
+                If TypeOf oRow.DataBoundItem Is FENVALINFont Then
+                    LoadPreview(oRow.DataBoundItem)
                 End If
                 btnAdd.Enabled = True
                 btnExport.Enabled = True
@@ -288,37 +288,37 @@ Partial Public Class MainForm
         grdFonts.DataSource = Nothing
         Dim oSort As New AlphanumComparator.AlphanumComparator()
         Dim oArr(Fonts.Count - 1) As String
-        Dim [oN] As New List(Of FENVALINFont)
-        Dim [iF] As Integer
-        [iF] = 0
+        Dim oSorted As New List(Of FENVALINFont)
+        Dim iNewSel As Integer
+        iNewSel = 0
         For i = 0 To Fonts.Count - 1
             oArr(i) = Fonts(i).Title
         Next
         Array.Sort(oArr, oSort)
         If asc = True Then Array.Reverse(oArr)
         ' Array.Sort leaves oArr ascending, and asc=True reverses it. This loop then reads oArr
-        ' from the end, which reverses it once more, so asc=True gives ascending order in oN and
+        ' from the end, which reverses it once more, so asc=True gives ascending order in oSorted and
         ' asc=False gives descending.
         For i = Fonts.Count - 1 To 0 Step -1
-            ' The font matched next is added to oN at index oN.Count.
+            ' The font matched next is added to oSorted at index oSorted.Count.
             If oArr(i) = curSel Then
-                [iF] = [oN].Count
+                iNewSel = oSorted.Count
             End If
             ' Fonts are matched by Title, and each match is removed from Fonts, so fonts that
             ' share a title are each moved once instead of one font being picked twice.
             For ii = Fonts.Count - 1 To 0 Step -1
                 If oArr(i) = Fonts(ii).Title Then
-                    [oN].Add(Fonts(ii))
+                    oSorted.Add(Fonts(ii))
                     Fonts.RemoveAt(ii)
                     Exit For
                 End If
             Next
         Next
-        Fonts = [oN]
+        Fonts = oSorted
         grdFonts.DataSource = Fonts
         grdFonts.ResumeLayout(True)
         RenumberList()
-        SelectGridRow([iF])
+        SelectGridRow(iNewSel)
         RowChange(Nothing, EventArgs.Empty)
         grdFonts.Refresh()
         CheckSelFont()
