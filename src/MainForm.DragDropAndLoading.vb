@@ -161,7 +161,7 @@ Partial Public Class MainForm
     Public Sub LoadFiles(ByVal aFiles() As String)
         If aFiles.Length > 0 Then
             Dim thr_ReadFile As delReadFile = Nothing
-            Dim bRightThread As Boolean
+            Dim bReading As Boolean
 
             ' pLoading is created only in MainForm_Load. Until then it is Nothing, and the overlay
             ' steps are skipped.
@@ -217,16 +217,16 @@ Partial Public Class MainForm
                 ' already queued are added.
                 If FontFile.bImportAbort Then Exit For
             Next
-            bRightThread = True
+            bReading = True
             ' Keep polling until iItemProc is back to zero. The counter is read before the queue
             ' is drained, so fonts queued before it reached zero are still picked up on the final
             ' pass.
-            While bRightThread
+            While bReading
                 SyncLock NumFilesMutex
                     If iItemProc > 0 Then
-                        bRightThread = True
+                        bReading = True
                     Else
-                        bRightThread = False
+                        bReading = False
                     End If
                 End SyncLock
                 While AddFontQueue.Count > 0
@@ -236,7 +236,7 @@ Partial Public Class MainForm
                         Application.DoEvents()
                     End If
                 End While
-                If bRightThread Then
+                If bReading Then
                     System.Threading.Monitor.Enter(WaitObject)
                     ' Wait releases WaitObject and sleeps up to 100 ms, or less if the object is
                     ' pulsed. The DoEvents that follows keeps the form responsive while readers

@@ -589,15 +589,15 @@ Partial Public Class MainForm
         Dim fp As Long
         fl = (New IO.FileInfo(sFile).Length)
         fp = 0
-        Dim bErr As Boolean = True
+        Dim bAssemble As Boolean = True
         bXLoading = True
 
         ' Files shorter than 100 bytes skip the assembler entirely.
         If fl < 100 Then
-            bErr = False
+            bAssemble = False
         End If
 
-        If bErr = True Then
+        If bAssemble = True Then
             Dim oFta As New FontTextAssembler
             Dim sw As New System.Diagnostics.Stopwatch
             sw.Start()
