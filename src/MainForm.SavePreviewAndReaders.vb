@@ -521,9 +521,8 @@ Partial Public Class MainForm
     Private Sub ReadFigletFile(ByVal sFile As String)
         Try
             Dim oFig As New FigletFont(New FileInfo(sFile))
-            Dim [oN] As FENVALINFont = New FENVALINFont(oFig.AnsiFont)
             ' Parsed fonts are queued on AddFontQueue rather than added to the grid here.
-            AddFontQueue.Enqueue([oN])
+            AddFontQueue.Enqueue(New FENVALINFont(oFig.AnsiFont))
             FontFile.bLoadFinished = True
         Catch ex As Exception
 
@@ -545,10 +544,9 @@ Partial Public Class MainForm
 
     Public Sub ReadATEFFile(ByVal sFile As String)
         Try
-            Dim oFig As New ATEFont
-            oFig.ReadFontFile(sFile)
-            Dim [oN] As FENVALINFont = oFig
-            AddFontQueue.Enqueue([oN])
+            Dim oAte As New ATEFont
+            oAte.ReadFontFile(sFile)
+            AddFontQueue.Enqueue(oAte)
         Catch ex As Exception
 
         Finally
