@@ -237,8 +237,7 @@ Public Module Globals
     ''' Appends the exception details to ErrorLog.txt beside the running assembly.
     ''' </summary>
     Sub HandleException(ByVal strModule As String, ByVal e As Exception, Optional ByVal sExtra As String = "")
-        ' Despite its name, this holds the log file path.
-        Dim strMsg As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(executing_assembly.Location), "ErrorLog.txt")
+        Dim strLogFile As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(executing_assembly.Location), "ErrorLog.txt")
 
         ' With no Catch, any exception thrown while building the text or writing the file still
         ' reaches the caller.
@@ -251,7 +250,7 @@ Public Module Globals
             With System.Reflection.Assembly.GetExecutingAssembly().GetName().Version
                 strError = "Unexpected Exception! Version: " & .Major & "." & .Minor & "." & .Revision
             End With
-            WriteFile(strMsg, strError & vbCrLf & strErrMsg, True, 0, True, False, False, 0, 100, 1, 1)
+            WriteFile(strLogFile, strError & vbCrLf & strErrMsg, True, 0, True, False, False, 0, 100, 1, 1)
         Finally
         End Try
 
