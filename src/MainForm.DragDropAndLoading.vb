@@ -345,7 +345,7 @@ Partial Public Class MainForm
             .Font = New Font(.Font.FontFamily, .Font.Size, .Font.Style Or FontStyle.Bold, GraphicsUnit.Point)
         End With
 
-        Me.Text = My.Application.Info.Title.ToString & " " & My.Application.Info.Version.ToString
+        Me.Text = My.Application.Info.Title & " " & My.Application.Info.Version.ToString
         ' The SelectedIndexChanged handler is already attached at this point, so setting the index
         ' here also runs selExport_SelectedIndexChanged once.
         selExport.SelectedIndex = 0
@@ -559,7 +559,7 @@ Partial Public Class MainForm
                 Case Else
                     ' Image and text export items fall through to here. Their label is mapped to
                     ' an export type key, and an empty key means no export runs.
-                    Dim Filetype As String = oExportFileTypes.GetKeyFromLabel(CStr(sender.ToString))
+                    Dim Filetype As String = oExportFileTypes.GetKeyFromLabel(sender.ToString)
                     If Filetype <> "" Then
                         selExport.Text = Filetype
                         btnExport_Click(btnExport, System.EventArgs.Empty)

@@ -74,7 +74,7 @@ Partial Public Class MainForm
                 If answer = MsgBoxResult.Yes Then
                     Dim iRed As Byte
                     ' iRed is utilized as a temporary variable
-                    iRed = CType("&H" & Hex(Globals.oSett.DefaultBackColor).ToString & Hex(Globals.oSett.DefaultForeColor).ToString, Integer)
+                    iRed = CType("&H" & Hex(Globals.oSett.DefaultBackColor) & Hex(Globals.oSett.DefaultForeColor), Integer)
 
                     ' Only the Type changes. The colors stored in the cells are left untouched.
                     If (oldValue = eFontType.Color And iNewValue = eFontType.Block) Then                          ' Change from Color to Block
@@ -473,7 +473,7 @@ Partial Public Class MainForm
             iNumFonts = 0
             iSelFont = -1
             sSelFont = ""
-            Me.Text = My.Application.Info.Title.ToString & " " & My.Application.Info.Version.ToString
+            Me.Text = My.Application.Info.Title & " " & My.Application.Info.Version.ToString
             lblCnt.Text = "00/00"
             ' A 1x1 bitmap blanks the preview.
             preview.Image = New Bitmap(1, 1)

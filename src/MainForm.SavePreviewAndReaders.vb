@@ -214,7 +214,7 @@ Partial Public Class MainForm
             bMultiSelected = False
             sSelFont = ""
             iSelFont = -1
-            Me.Text = My.Application.Info.Title.ToString & " " & My.Application.Info.Version.ToString
+            Me.Text = My.Application.Info.Title & " " & My.Application.Info.Version.ToString
         End If
         CheckSelFont()
     End Sub
@@ -385,7 +385,7 @@ Partial Public Class MainForm
             FontPreview(ft)
             pPreview.AutoScrollPosition = New Point(0, 0)
             sSelFont = ft.Title
-            Me.Text = My.Application.Info.Title.ToString & " " & My.Application.Info.Version.ToString & " - " & sSelFont
+            Me.Text = My.Application.Info.Title & " " & My.Application.Info.Version.ToString & " - " & sSelFont
         End If
 
     End Sub
