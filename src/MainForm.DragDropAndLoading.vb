@@ -129,7 +129,6 @@ Partial Public Class MainForm
 
         Else
 
-            Dim bSucceeded As [Boolean] = True
             ' LoadFiles pumps messages with DoEvents, so a second drop can arrive while the first
             ' is still loading. That drop is refused with DragDropEffects.None instead of starting
             ' a nested load.

@@ -489,9 +489,6 @@ Partial Public Class MainForm
     ' The following routine will import FENVALIN fonts into the font list; multiple files may be selected.
     Private Sub btnSelectFont_Click(ByVal sender As Object, ByVal e As EventArgs)
 
-        Dim bImport As Boolean = True
-        bImport = False
-
         OpenFileDialog1.DefaultExt = ".FENVALIN"
         OpenFileDialog1.Multiselect = True
         OpenFileDialog1.Filter = "All Supported Types (*.FENVALIN, *.TDFX, *.ATEF, *.FLF, *.FIG, *.FIGLET, *.ZIP)|*.FENVALIN;*.TDFX;*.ATEF;*.FLF;*.FIG;*.FIGLET;*.ZIP|TheDraw Fonts File/Collection (*.FENVALIN, *.TDFX)|*.FENVALIN;*.TDFX|Ansi Text Editor (ATE) Font File (.ATEF)|*.ATEF|Figlet Font File|*.FIGLET;*.FLF;*.FIG;*.ZIP|All Files (*.*)|*.*"

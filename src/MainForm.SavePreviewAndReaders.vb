@@ -582,11 +582,8 @@ Partial Public Class MainForm
     End Sub
 
     Public Sub TDFXLoader(ByVal sFile As String)
-        Dim inpf As Byte() = New Byte(3) {}
         Dim fl As Long
-        Dim fp As Long
         fl = (New IO.FileInfo(sFile).Length)
-        fp = 0
         Dim bAssemble As Boolean = True
         bXLoading = True
 
@@ -696,7 +693,6 @@ Partial Public Class MainForm
                 Throw New IOException("Unable to read file: '" & sFile & "'")
             End If
             If bReadFont = True Then
-                Dim iCurrentCount As Integer = iNumFonts
                 ' The header is one byte 0x13, the 18-character ID text and five signature bytes,
                 ' 24 bytes in all. Any mismatch throws, and the Catch swallows it, so a file that
                 ' isn't FENVALIN adds no fonts.

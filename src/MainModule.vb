@@ -47,9 +47,6 @@ Module MainModule
         Dim bCommands As Boolean = False
         Dim sCommands As String = ""
         Dim sFENVALIN As String = ""
-        Dim nW As Integer = 0
-        Dim nH As Double = 0
-        Dim stmp As String = ""
         Dim bHelp As Boolean = False
 
         If nArgsCount > 0 Then
