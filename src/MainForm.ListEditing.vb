@@ -264,7 +264,7 @@ Partial Public Class MainForm
         End If
 
         grdFonts.SuspendLayout()
-        Dim t2 As FENVALINFont
+        Dim oMovedFont As FENVALINFont
         Dim iSel As Integer = -1
         Dim iTarget As Integer = 0
         If grdFonts.Rows.Count > 0 Then
@@ -282,9 +282,9 @@ Partial Public Class MainForm
                         ' The grid is unbound while Fonts is swapped and rebound afterwards.
                         ' bGridBuild stays True for that span.
                         grdFonts.DataSource = Nothing
-                        t2 = Fonts(iTarget)
+                        oMovedFont = Fonts(iTarget)
                         Fonts.RemoveAt(iTarget)
-                        Fonts.Insert(iSel, t2)
+                        Fonts.Insert(iSel, oMovedFont)
                         If Not iMultiSel Is Nothing Then
                             iMultiSel(iTarget) = 1
                             iMultiSel(iSel) = 0
@@ -331,7 +331,7 @@ Partial Public Class MainForm
         End If
 
         grdFonts.SuspendLayout()
-        Dim t2 As FENVALINFont
+        Dim oMovedFont As FENVALINFont
         Dim iSel As Integer = -1
         Dim iTarget As Integer = 0
         If grdFonts.Rows.Count > 0 Then
@@ -345,9 +345,9 @@ Partial Public Class MainForm
                         iTarget = i
                         Me.bGridBuild = True
                         grdFonts.DataSource = Nothing
-                        t2 = Fonts(iTarget)
+                        oMovedFont = Fonts(iTarget)
                         Fonts.RemoveAt(iTarget)
-                        Fonts.Insert(iSel, t2)
+                        Fonts.Insert(iSel, oMovedFont)
                         ' Extend multiselect list
                         If Not iMultiSel Is Nothing Then
                             iMultiSel(iTarget) = 1
