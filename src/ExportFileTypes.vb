@@ -34,7 +34,7 @@ Public Class ExportFileTypes
         Dim sTmp As String = MyBase.Item(key)
         If sTmp IsNot Nothing And sTmp <> String.Empty Then
             If InStr(1, sTmp, "|") > 0 Then
-                sTmp = Split(sTmp, "|")(0).ToString()
+                sTmp = Split(sTmp, "|")(0)
             End If
         Else
             sTmp = ""
@@ -49,7 +49,7 @@ Public Class ExportFileTypes
         Dim sTmp As String = MyBase.Item(key)
         If sTmp IsNot Nothing And sTmp <> String.Empty Then
             If InStr(1, sTmp, "|") > 0 Then
-                sTmp = Split(sTmp, "|")(1).ToString()
+                sTmp = Split(sTmp, "|")(1)
             End If
         Else
             sTmp = ""
@@ -65,13 +65,13 @@ Public Class ExportFileTypes
         For Each key As String In Keys
             Dim sTmp As String = Item(key).ToString()
             If InStr(1, sTmp, "|") > 0 Then
-                If Split(sTmp, "|")(1).ToString().Equals(LongName) Then
-                    sOut = key.ToString()
+                If Split(sTmp, "|")(1).Equals(LongName) Then
+                    sOut = key
                     Exit For
                 End If
             Else
                 If sTmp.Equals(LongName) Then
-                    sOut = key.ToString()
+                    sOut = key
                     Exit For
                 End If
             End If
@@ -85,13 +85,13 @@ Public Class ExportFileTypes
         For Each key As String In Keys
             Dim sTmp As String = Item(key).ToString()
             If InStr(1, sTmp, "|") > 0 Then
-                If Split(sTmp, "|")(0).ToString().Equals(ShortName) Then
-                    sOut = key.ToString()
+                If Split(sTmp, "|")(0).Equals(ShortName) Then
+                    sOut = key
                     Exit For
                 End If
             Else
                 If sTmp.Equals(ShortName) Then
-                    sOut = key.ToString()
+                    sOut = key
                     Exit For
                 End If
             End If
@@ -107,8 +107,8 @@ Public Class ExportFileTypes
         Dim sOut As String = ""
         For Each tval As String In Values
             If InStr(1, tval, "|") > 0 Then
-                If Split(tval, "|")(0).ToString().Equals(ShortName) Then
-                    sOut = Split(tval, "|")(1).ToString()
+                If Split(tval, "|")(0).Equals(ShortName) Then
+                    sOut = Split(tval, "|")(1)
                     Exit For
                 End If
             End If
@@ -121,8 +121,8 @@ Public Class ExportFileTypes
         Dim sOut As String = ""
         For Each tval As String In Values
             If InStr(1, tval, "|") > 0 Then
-                If Split(tval, "|")(1).ToString().Equals(LongName) Then
-                    sOut = Split(tval, "|")(0).ToString()
+                If Split(tval, "|")(1).Equals(LongName) Then
+                    sOut = Split(tval, "|")(0)
                     Exit For
                 End If
             End If
