@@ -665,8 +665,8 @@ Public Module MediaFiles
         Output(LenLast + 1) = &H58
         ' Each colour must be 0-15 to fit in one hex digit. BackColor 1 with ForeColor 14 gives
         ' the digits 1 and E.
-        Output(LenLast + 2) = CByte(Asc(Hex(BackColor).ToString))
-        Output(LenLast + 3) = CByte(Asc(Hex(ForeColor).ToString.ToUpper))
+        Output(LenLast + 2) = CByte(Asc(Hex(BackColor)))
+        Output(LenLast + 3) = CByte(Asc(Hex(ForeColor).ToUpper))
         LenLast += 4
         LenLastLine = LenLast
 
@@ -691,8 +691,8 @@ Public Module MediaFiles
                         BackColor = Screen(x, y).BackColor
                         Output(LenLast) = &H40
                         Output(LenLast + 1) = &H58
-                        Output(LenLast + 2) = CByte(Asc(Hex(BackColor).ToString))
-                        Output(LenLast + 3) = CByte(Asc(Hex(ForeColor).ToString.ToUpper))
+                        Output(LenLast + 2) = CByte(Asc(Hex(BackColor)))
+                        Output(LenLast + 3) = CByte(Asc(Hex(ForeColor).ToUpper))
                         LenLast += 4
                     End If
                     Output(LenLast) = Screen(x, y).DosChar
@@ -1071,7 +1071,7 @@ Public Module MediaFiles
                     ''do a save cursor position if so
                     Output(cnt) = &H1B
                     cnt += 1
-                    Output(cnt) = CByte(&H5B)
+                    Output(cnt) = &H5B
                     cnt += 1
                     Output(cnt) = &H73
                     cnt += 1
@@ -1090,9 +1090,9 @@ Public Module MediaFiles
             If atEOL Then
                 Output(cnt) = &H1B
                 cnt += 1
-                Output(cnt) = CByte(&H5B)
+                Output(cnt) = &H5B
                 cnt += 1
-                Output(cnt) = CByte(&H75)
+                Output(cnt) = &H75
                 cnt += 1
             End If
             If cnt > (UBound(Output, 1) - 20) Then
