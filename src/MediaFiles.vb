@@ -16,9 +16,7 @@ Public Module MediaFiles
         Dim DetHeight As Integer = 0
         Dim X As Integer
         Dim prevh As Integer = 0
-        Dim curheight As Integer = 0
         Dim LineHeight As Integer = 0
-        Dim lStartsAt As Integer = 0
         Dim lEndsAt As Integer = 0
         Dim bIsOK As Boolean
         Dim objChar As chardef
@@ -155,21 +153,16 @@ Public Module MediaFiles
         ''which is much faster than locking the bitmap in memory and writing
         ''pixels one at a time.
 
-        Dim colCount As Integer = 7         ''PaletteColor - we need to decompose the color 
         Dim bTemp As Byte                   ''Temporary value byte
-        Dim udt As Integer                  ''TextUnit - measurement units for fonts
         Dim iCharHeight As Integer          ''How tall each character is
         Dim iChar As Byte                   ''Character from the DOS font - its codepoint
         Dim bCharLine As Byte               ''Byte that contains individual bits for the line of a character
-        Dim cColor As Byte                  ''Color Value
         Dim actFnt As Ansifntdef            ''The Ansi font we are going to use to draw the text
         Dim bBackColor As Integer           ''Temp storage for the background color
 
         Dim x As Integer                    ''Bitmap char Width
-        Dim y As Integer                    ''Bitmap char Height
         Dim cX As Integer                   ''For() For X coordinate within font; ScreenChar X coordinate
         Dim cY As Integer                   ''For() loop through bits in Y Coordinate; ScreenChar Y coordinate
-        Dim cSX As Integer                  ''For() loop Screen Character X coordinate within bitmap X
         Dim cBitY As Integer                ''For() loop for bits in Character within Y 
         Dim cBitX As Integer                ''For() loop for bit X coordinate
 
@@ -179,23 +172,18 @@ Public Module MediaFiles
         Dim PxBuff() As Byte
         Dim oPal As System.Windows.Media.Imaging.BitmapPalette
         Dim cnt As Integer
-        Dim TempColor As Integer
 
         ''set defaults
         bTemp = 0
         x = 0
-        y = 0
         cY = 0
         cX = 0
         iChar = 0
         bCharLine = 0
-        udt = 0
         iCharHeight = 0
         bBackColor = 0
-        colCount = 7
         Dim ml As Integer = 0
         cnt = 0
-        TempColor = 0
 
         If bSmallFnt Then
             x = 8
@@ -780,7 +768,6 @@ Public Module MediaFiles
         Dim x As Integer
         Dim LenLastLine As Long = 0
         Dim LenLast As Long = 0
-        Dim UsesOwner As String = ""
         ' fgnormal and bgnormal hold one two-byte code per colour 0-7, so ForeColor without Bold
         ' and BackColor must both be 0-7 here.
         Dim fgnormal As Object() = New Object(7) {New Byte(1) {51, 48}, _
@@ -871,10 +858,7 @@ Public Module MediaFiles
         Dim Output() As Byte
         Dim x, y As Integer
         Dim cnt As Integer = 0
-        Dim CharData As Integer = 0
         Dim PointData As Integer = 0
-        Dim ClrValueA As Integer = 0
-        Dim ClrValueB As Integer = 0
         Dim atEOL As Boolean = False
 
         Globals.XPos = Globals.minX
@@ -927,13 +911,8 @@ Public Module MediaFiles
         Dim Output(1000) As Byte
         Dim x, y As Integer
         Dim cnt As Integer = 0
-        Dim CharData As Integer = 0
-        Dim PointData As Integer = 0
-        Dim ClrValueA As Integer = 0
-        Dim ClrValueB As Integer = 0
         Dim AttrByte As Integer = 0
         Dim atEOL As Boolean = False
-        Dim AnyAttr As Boolean = False
 
         Globals.XPos = Globals.minX
         Globals.YPos = Globals.minY
@@ -1035,7 +1014,6 @@ Public Module MediaFiles
                 If Screen(x, y).DosChar <> 0 Then
 
                     If Screen(x, y).DosChar = 32 Then
-                        AnyAttr = True
                         Dim spaces As Integer = NumSpaces(x, y)
                         If spaces > Globals.maxX Then
                             ''write an ANSI code for moving forward that
@@ -1057,13 +1035,11 @@ Public Module MediaFiles
                             cnt += 1
                         End If
                     Else
-                        AnyAttr = True
                         Output(cnt) = Screen(x, y).DosChar
                         cnt += 1
                     End If
                 Else
                     ' 0 cells are written as spaces so later cells keep their column.
-                    AnyAttr = True
                     Output(cnt) = &H20
                     cnt += 1
                 End If
