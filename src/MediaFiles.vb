@@ -339,7 +339,7 @@ Public Module MediaFiles
         Dim CharDef As chardef = Nothing
         Dim i As Integer = 0
         Dim TheEnd As Integer = 0
-        Dim nowrite As Boolean = True
+        Dim bDraw As Boolean = True
         Dim CharNum As Byte = 0
 
         Globals.XPos = Globals.minX
@@ -372,15 +372,15 @@ Public Module MediaFiles
             ''First make sure it's ok to grab the character def from the font
             If Globals.oSett.DefaultPreview = "f" Then
                 If fnt.Chars(Y).Offset <> 65535 Then
-                    nowrite = True
+                    bDraw = True
                 Else
-                    nowrite = False
+                    bDraw = False
                 End If
             Else
-                nowrite = True
+                bDraw = True
             End If
 
-            If nowrite Then
+            If bDraw Then
                 ''Mark the character as used (yellow) without triggering the check handler
                 ' Only the full preview shows the list, and only there is Y a character index.
                 If Globals.oSett.DefaultPreview = "f" Then
@@ -422,7 +422,7 @@ Public Module MediaFiles
                         End If
                         ' A space advances Tabs + 3 cells and writes nothing.
                         nextc += fnt.Tabs + 3
-                        nowrite = False
+                        bDraw = False
                     Else
                         ''convert the ASC of the preview values to index of the 
                         ''character definitions
@@ -443,7 +443,7 @@ Public Module MediaFiles
                 End If
 
                 ''Finally, draw the character
-                If nowrite Then
+                If bDraw Then
                     ' Uses the same right-margin rule as DetermineImageHeight, measured in cells
                     ' instead of pixels.
                     If nextc + fnt.Tabs + CharDef.MaxWidth > (Globals.maxX - 1) Then
