@@ -182,7 +182,7 @@ Public Module MediaFiles
         bCharLine = 0
         iCharHeight = 0
         bBackColor = 0
-        Dim ml As Integer = 0
+        Dim iForeColor As Integer = 0
         cnt = 0
 
         If bSmallFnt Then
@@ -220,7 +220,7 @@ Public Module MediaFiles
         ' --    write the foreground color index for each set bit and the
         ' --    background color index for each bit that is not set.
 
-        ml = 7
+        iForeColor = 7
         For cY = Globals.minY To Globals.LinesUsed
             For cBitY = 0 To iCharHeight - 1   ''loop through the appropriate # of bits per char (8 for 8x8, etc)
 
@@ -232,7 +232,7 @@ Public Module MediaFiles
 
                     ' Bold is 0 or 8, so the sum is a palette index from 0 to 15. ForeColor 4 with
                     ' Bold 8 gives 12.
-                    ml = Globals.Screen(cX, cY).ForeColor + Globals.Screen(cX, cY).Bold
+                    iForeColor = Globals.Screen(cX, cY).ForeColor + Globals.Screen(cX, cY).Bold
                     bBackColor = Globals.Screen(cX, cY).BackColor
 
                     For cBitX = 0 To x - 1   ''loop through each bit in the 8 byte font definition where 1 = FG and 0 = BG
@@ -241,7 +241,7 @@ Public Module MediaFiles
                             If nocolors Then
                                 bTemp = 7
                             Else
-                                bTemp = ml
+                                bTemp = iForeColor
                             End If
                         Else    ''BG
                             If nocolors Then
