@@ -14,7 +14,7 @@ Public Module MediaFiles
     Public Function DetermineImageHeight(ByVal Fnt As FENVALINFont, ByVal cw As Integer, _
                                          ByVal ch As Integer, ByVal iw As Integer) As Integer
         Dim DetHeight As Integer = 0
-        Dim X As Integer
+        Dim xc As Integer
         Dim prevh As Integer = 0
         Dim LineHeight As Integer = 0
         Dim lEndsAt As Integer = 0
@@ -61,10 +61,10 @@ Public Module MediaFiles
                 If Globals.oSett.DefaultPreview = "f" Then
                     objChar = Fnt.Chars(Y)
                 Else
-                    X = Asc(Mid(Globals.oSett.DefaultPreviewText, Y, 1))
+                    xc = Asc(Mid(Globals.oSett.DefaultPreviewText, Y, 1))
                     ' A space draws nothing but advances Tabs plus 3 cells. With Tabs 1 and cw 8
                     ' that is 32 pixels.
-                    If X = 32 Then
+                    If xc = 32 Then
                         ''space char
                         If (prevh + (Fnt.Tabs * cw) + (3 * cw)) > (iw - cw) Then
                             ''if the next char and this plus the tab width is less than
@@ -84,18 +84,18 @@ Public Module MediaFiles
                     Else
                         ''convert the ASC of the preview values to index of the 
                         ''character definitions
-                        objChar = Fnt.Chars(X - 33)
+                        objChar = Fnt.Chars(xc - 33)
                         If objChar Is Nothing Then
-                            If (X >= 97 And X <= 122) Then
+                            If (xc >= 97 And xc <= 122) Then
                                 ''try the uppercase value of this character
-                                If Not Fnt.Chars(X - 65) Is Nothing Then
-                                    objChar = Fnt.Chars(X - 65)
+                                If Not Fnt.Chars(xc - 65) Is Nothing Then
+                                    objChar = Fnt.Chars(xc - 65)
                                 End If
-                            ElseIf (X >= 65 And X <= 90) Then
+                            ElseIf (xc >= 65 And xc <= 90) Then
                                 ' Uppercase falls back to the lowercase glyph. 'A' (65) minus 1 is
                                 ' 64, the index 'a' (97) gets from 97 minus 33.
-                                If Not Fnt.Chars(X - 1) Is Nothing Then
-                                    objChar = Fnt.Chars(X - 1)
+                                If Not Fnt.Chars(xc - 1) Is Nothing Then
+                                    objChar = Fnt.Chars(xc - 1)
                                 End If
                             End If
                         End If
