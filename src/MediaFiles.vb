@@ -622,7 +622,6 @@ Public Module MediaFiles
             Screen(XPos, YPos).BackColor = BackColor
             Screen(XPos, YPos).Bold = Bold
             Screen(XPos, YPos).Blink = Blink
-            Screen(XPos, YPos).Bold = Bold
             Screen(XPos, YPos).Reversed = Reversed
         Else
             Exit Sub
