@@ -785,10 +785,10 @@ Public Module MediaFiles
                                                 New Byte(1) {52, 53}, _
                                                 New Byte(1) {52, 51}, _
                                                 New Byte(1) {52, 55}}
-        ' attrcolors is written whole when the colour is 7 on 0. fgbright is a template with the
+        ' attrcolors is written whole when the colour is 7 on 0. attrtemplate is a template with the
         ' bold flag at index 2, the foreground at 4-5 and the background at 7-8.
         Dim attrcolors As Byte() = New Byte(8) {27, 91, 48, 59, 48, 59, 52, 48, 109}
-        Dim fgbright As Byte() = New Byte(9) {27, 91, 0, 59, 0, 0, 59, 0, 0, 109}
+        Dim attrtemplate As Byte() = New Byte(9) {27, 91, 0, 59, 0, 0, 59, 0, 0, 109}
         Globals.XPos = Globals.minX
         Globals.YPos = Globals.minY
         Globals.ForeColor = 7
@@ -813,12 +813,12 @@ Public Module MediaFiles
                             LenLast += (attrcolors.Length)
                         Else
                             ' The template is cloned so it stays unchanged for later cells.
-                            Dim newColors As Byte() = CType(fgbright.Clone(), Byte())
+                            Dim newColors As Byte() = CType(attrtemplate.Clone(), Byte())
                             newColors(2) = CType(IIf(Bold = 8, 49, 48), Byte)
                             BinFunctions.WriteBytesToByteArray(newColors, CType(fgnormal(ForeColor), Byte()), 4)
                             BinFunctions.WriteBytesToByteArray(newColors, CType(bgnormal(BackColor), Byte()), 7)
                             BinFunctions.WriteBytesToByteArray(Output, newColors, LenLast)
-                            LenLast += (fgbright.Length)
+                            LenLast += (attrtemplate.Length)
                         End If
                     End If
                     Output(LenLast) = Screen(x, y).DosChar
