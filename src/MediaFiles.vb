@@ -14,11 +14,9 @@ Public Module MediaFiles
     Public Function DetermineImageHeight(ByVal Fnt As FENVALINFont, ByVal cw As Integer, _
                                          ByVal ch As Integer, ByVal iw As Integer) As Integer
         Dim DetHeight As Integer = 0
-        Dim X As Integer
+        Dim xc As Integer
         Dim prevh As Integer = 0
-        Dim curheight As Integer = 0
         Dim LineHeight As Integer = 0
-        Dim lStartsAt As Integer = 0
         Dim lEndsAt As Integer = 0
         Dim bIsOK As Boolean
         Dim objChar As chardef
@@ -63,10 +61,10 @@ Public Module MediaFiles
                 If Globals.oSett.DefaultPreview = "f" Then
                     objChar = Fnt.Chars(Y)
                 Else
-                    X = Asc(Mid(Globals.oSett.DefaultPreviewText, Y, 1))
+                    xc = Asc(Mid(Globals.oSett.DefaultPreviewText, Y, 1))
                     ' A space draws nothing but advances Tabs plus 3 cells. With Tabs 1 and cw 8
                     ' that is 32 pixels.
-                    If X = 32 Then
+                    If xc = 32 Then
                         ''space char
                         If (prevh + (Fnt.Tabs * cw) + (3 * cw)) > (iw - cw) Then
                             ''if the next char and this plus the tab width is less than
@@ -86,18 +84,18 @@ Public Module MediaFiles
                     Else
                         ''convert the ASC of the preview values to index of the 
                         ''character definitions
-                        objChar = Fnt.Chars(X - 33)
+                        objChar = Fnt.Chars(xc - 33)
                         If objChar Is Nothing Then
-                            If (X >= 97 And X <= 122) Then
+                            If (xc >= 97 And xc <= 122) Then
                                 ''try the uppercase value of this character
-                                If Not Fnt.Chars(X - 65) Is Nothing Then
-                                    objChar = Fnt.Chars(X - 65)
+                                If Not Fnt.Chars(xc - 65) Is Nothing Then
+                                    objChar = Fnt.Chars(xc - 65)
                                 End If
-                            ElseIf (X >= 65 And X <= 90) Then
+                            ElseIf (xc >= 65 And xc <= 90) Then
                                 ' Uppercase falls back to the lowercase glyph. 'A' (65) minus 1 is
                                 ' 64, the index 'a' (97) gets from 97 minus 33.
-                                If Not Fnt.Chars(X - 1) Is Nothing Then
-                                    objChar = Fnt.Chars(X - 1)
+                                If Not Fnt.Chars(xc - 1) Is Nothing Then
+                                    objChar = Fnt.Chars(xc - 1)
                                 End If
                             End If
                         End If
@@ -155,21 +153,16 @@ Public Module MediaFiles
         ''which is much faster than locking the bitmap in memory and writing
         ''pixels one at a time.
 
-        Dim colCount As Integer = 7         ''PaletteColor - we need to decompose the color 
         Dim bTemp As Byte                   ''Temporary value byte
-        Dim udt As Integer                  ''TextUnit - measurement units for fonts
         Dim iCharHeight As Integer          ''How tall each character is
         Dim iChar As Byte                   ''Character from the DOS font - its codepoint
         Dim bCharLine As Byte               ''Byte that contains individual bits for the line of a character
-        Dim cColor As Byte                  ''Color Value
         Dim actFnt As Ansifntdef            ''The Ansi font we are going to use to draw the text
         Dim bBackColor As Integer           ''Temp storage for the background color
 
         Dim x As Integer                    ''Bitmap char Width
-        Dim y As Integer                    ''Bitmap char Height
         Dim cX As Integer                   ''For() For X coordinate within font; ScreenChar X coordinate
         Dim cY As Integer                   ''For() loop through bits in Y Coordinate; ScreenChar Y coordinate
-        Dim cSX As Integer                  ''For() loop Screen Character X coordinate within bitmap X
         Dim cBitY As Integer                ''For() loop for bits in Character within Y 
         Dim cBitX As Integer                ''For() loop for bit X coordinate
 
@@ -179,23 +172,18 @@ Public Module MediaFiles
         Dim PxBuff() As Byte
         Dim oPal As System.Windows.Media.Imaging.BitmapPalette
         Dim cnt As Integer
-        Dim TempColor As Integer
 
         ''set defaults
         bTemp = 0
         x = 0
-        y = 0
         cY = 0
         cX = 0
         iChar = 0
         bCharLine = 0
-        udt = 0
         iCharHeight = 0
         bBackColor = 0
-        colCount = 7
-        Dim ml As Integer = 0
+        Dim iForeColor As Integer = 0
         cnt = 0
-        TempColor = 0
 
         If bSmallFnt Then
             x = 8
@@ -232,7 +220,7 @@ Public Module MediaFiles
         ' --    write the foreground color index for each set bit and the
         ' --    background color index for each bit that is not set.
 
-        ml = 7
+        iForeColor = 7
         For cY = Globals.minY To Globals.LinesUsed
             For cBitY = 0 To iCharHeight - 1   ''loop through the appropriate # of bits per char (8 for 8x8, etc)
 
@@ -244,7 +232,7 @@ Public Module MediaFiles
 
                     ' Bold is 0 or 8, so the sum is a palette index from 0 to 15. ForeColor 4 with
                     ' Bold 8 gives 12.
-                    ml = Globals.Screen(cX, cY).ForeColor + Globals.Screen(cX, cY).Bold
+                    iForeColor = Globals.Screen(cX, cY).ForeColor + Globals.Screen(cX, cY).Bold
                     bBackColor = Globals.Screen(cX, cY).BackColor
 
                     For cBitX = 0 To x - 1   ''loop through each bit in the 8 byte font definition where 1 = FG and 0 = BG
@@ -253,7 +241,7 @@ Public Module MediaFiles
                             If nocolors Then
                                 bTemp = 7
                             Else
-                                bTemp = ml
+                                bTemp = iForeColor
                             End If
                         Else    ''BG
                             If nocolors Then
@@ -351,7 +339,7 @@ Public Module MediaFiles
         Dim CharDef As chardef = Nothing
         Dim i As Integer = 0
         Dim TheEnd As Integer = 0
-        Dim nowrite As Boolean = True
+        Dim bDraw As Boolean = True
         Dim CharNum As Byte = 0
 
         Globals.XPos = Globals.minX
@@ -384,15 +372,15 @@ Public Module MediaFiles
             ''First make sure it's ok to grab the character def from the font
             If Globals.oSett.DefaultPreview = "f" Then
                 If fnt.Chars(Y).Offset <> 65535 Then
-                    nowrite = True
+                    bDraw = True
                 Else
-                    nowrite = False
+                    bDraw = False
                 End If
             Else
-                nowrite = True
+                bDraw = True
             End If
 
-            If nowrite Then
+            If bDraw Then
                 ''Mark the character as used (yellow) without triggering the check handler
                 ' Only the full preview shows the list, and only there is Y a character index.
                 If Globals.oSett.DefaultPreview = "f" Then
@@ -434,7 +422,7 @@ Public Module MediaFiles
                         End If
                         ' A space advances Tabs + 3 cells and writes nothing.
                         nextc += fnt.Tabs + 3
-                        nowrite = False
+                        bDraw = False
                     Else
                         ''convert the ASC of the preview values to index of the 
                         ''character definitions
@@ -455,7 +443,7 @@ Public Module MediaFiles
                 End If
 
                 ''Finally, draw the character
-                If nowrite Then
+                If bDraw Then
                     ' Uses the same right-margin rule as DetermineImageHeight, measured in cells
                     ' instead of pixels.
                     If nextc + fnt.Tabs + CharDef.MaxWidth > (Globals.maxX - 1) Then
@@ -634,7 +622,6 @@ Public Module MediaFiles
             Screen(XPos, YPos).BackColor = BackColor
             Screen(XPos, YPos).Bold = Bold
             Screen(XPos, YPos).Blink = Blink
-            Screen(XPos, YPos).Bold = Bold
             Screen(XPos, YPos).Reversed = Reversed
         Else
             Exit Sub
@@ -665,8 +652,8 @@ Public Module MediaFiles
         Output(LenLast + 1) = &H58
         ' Each colour must be 0-15 to fit in one hex digit. BackColor 1 with ForeColor 14 gives
         ' the digits 1 and E.
-        Output(LenLast + 2) = CByte(Asc(Hex(BackColor).ToString))
-        Output(LenLast + 3) = CByte(Asc(Hex(ForeColor).ToString.ToUpper))
+        Output(LenLast + 2) = CByte(Asc(Hex(BackColor)))
+        Output(LenLast + 3) = CByte(Asc(Hex(ForeColor).ToUpper))
         LenLast += 4
         LenLastLine = LenLast
 
@@ -691,8 +678,8 @@ Public Module MediaFiles
                         BackColor = Screen(x, y).BackColor
                         Output(LenLast) = &H40
                         Output(LenLast + 1) = &H58
-                        Output(LenLast + 2) = CByte(Asc(Hex(BackColor).ToString))
-                        Output(LenLast + 3) = CByte(Asc(Hex(ForeColor).ToString.ToUpper))
+                        Output(LenLast + 2) = CByte(Asc(Hex(BackColor)))
+                        Output(LenLast + 3) = CByte(Asc(Hex(ForeColor).ToUpper))
                         LenLast += 4
                     End If
                     Output(LenLast) = Screen(x, y).DosChar
@@ -780,7 +767,6 @@ Public Module MediaFiles
         Dim x As Integer
         Dim LenLastLine As Long = 0
         Dim LenLast As Long = 0
-        Dim UsesOwner As String = ""
         ' fgnormal and bgnormal hold one two-byte code per colour 0-7, so ForeColor without Bold
         ' and BackColor must both be 0-7 here.
         Dim fgnormal As Object() = New Object(7) {New Byte(1) {51, 48}, _
@@ -799,10 +785,10 @@ Public Module MediaFiles
                                                 New Byte(1) {52, 53}, _
                                                 New Byte(1) {52, 51}, _
                                                 New Byte(1) {52, 55}}
-        ' attrcolors is written whole when the colour is 7 on 0. fgbright is a template with the
+        ' attrcolors is written whole when the colour is 7 on 0. attrtemplate is a template with the
         ' bold flag at index 2, the foreground at 4-5 and the background at 7-8.
         Dim attrcolors As Byte() = New Byte(8) {27, 91, 48, 59, 48, 59, 52, 48, 109}
-        Dim fgbright As Byte() = New Byte(9) {27, 91, 0, 59, 0, 0, 59, 0, 0, 109}
+        Dim attrtemplate As Byte() = New Byte(9) {27, 91, 0, 59, 0, 0, 59, 0, 0, 109}
         Globals.XPos = Globals.minX
         Globals.YPos = Globals.minY
         Globals.ForeColor = 7
@@ -827,12 +813,12 @@ Public Module MediaFiles
                             LenLast += (attrcolors.Length)
                         Else
                             ' The template is cloned so it stays unchanged for later cells.
-                            Dim newColors As Byte() = CType(fgbright.Clone(), Byte())
+                            Dim newColors As Byte() = CType(attrtemplate.Clone(), Byte())
                             newColors(2) = CType(IIf(Bold = 8, 49, 48), Byte)
                             BinFunctions.WriteBytesToByteArray(newColors, CType(fgnormal(ForeColor), Byte()), 4)
                             BinFunctions.WriteBytesToByteArray(newColors, CType(bgnormal(BackColor), Byte()), 7)
                             BinFunctions.WriteBytesToByteArray(Output, newColors, LenLast)
-                            LenLast += (fgbright.Length)
+                            LenLast += (attrtemplate.Length)
                         End If
                     End If
                     Output(LenLast) = Screen(x, y).DosChar
@@ -871,10 +857,7 @@ Public Module MediaFiles
         Dim Output() As Byte
         Dim x, y As Integer
         Dim cnt As Integer = 0
-        Dim CharData As Integer = 0
         Dim PointData As Integer = 0
-        Dim ClrValueA As Integer = 0
-        Dim ClrValueB As Integer = 0
         Dim atEOL As Boolean = False
 
         Globals.XPos = Globals.minX
@@ -927,13 +910,8 @@ Public Module MediaFiles
         Dim Output(1000) As Byte
         Dim x, y As Integer
         Dim cnt As Integer = 0
-        Dim CharData As Integer = 0
-        Dim PointData As Integer = 0
-        Dim ClrValueA As Integer = 0
-        Dim ClrValueB As Integer = 0
         Dim AttrByte As Integer = 0
         Dim atEOL As Boolean = False
-        Dim AnyAttr As Boolean = False
 
         Globals.XPos = Globals.minX
         Globals.YPos = Globals.minY
@@ -1035,7 +1013,6 @@ Public Module MediaFiles
                 If Screen(x, y).DosChar <> 0 Then
 
                     If Screen(x, y).DosChar = 32 Then
-                        AnyAttr = True
                         Dim spaces As Integer = NumSpaces(x, y)
                         If spaces > Globals.maxX Then
                             ''write an ANSI code for moving forward that
@@ -1057,13 +1034,11 @@ Public Module MediaFiles
                             cnt += 1
                         End If
                     Else
-                        AnyAttr = True
                         Output(cnt) = Screen(x, y).DosChar
                         cnt += 1
                     End If
                 Else
                     ' 0 cells are written as spaces so later cells keep their column.
-                    AnyAttr = True
                     Output(cnt) = &H20
                     cnt += 1
                 End If
@@ -1071,7 +1046,7 @@ Public Module MediaFiles
                     ''do a save cursor position if so
                     Output(cnt) = &H1B
                     cnt += 1
-                    Output(cnt) = CByte(&H5B)
+                    Output(cnt) = &H5B
                     cnt += 1
                     Output(cnt) = &H73
                     cnt += 1
@@ -1090,9 +1065,9 @@ Public Module MediaFiles
             If atEOL Then
                 Output(cnt) = &H1B
                 cnt += 1
-                Output(cnt) = CByte(&H5B)
+                Output(cnt) = &H5B
                 cnt += 1
-                Output(cnt) = CByte(&H75)
+                Output(cnt) = &H75
                 cnt += 1
             End If
             If cnt > (UBound(Output, 1) - 20) Then
