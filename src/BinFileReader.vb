@@ -348,7 +348,7 @@ Public Class BinFileReader
 
     Public Function ReadFloat64Rev() As Double
         Dim b64bytes() As Byte = ReadBytes(8)
-        Return CDbl(BitConverter.ToDouble(BinFunctions.ConvertHexToByteArray(BinFunctions.FlipHex(BinFunctions.ConvertByteArrayToHex(b64bytes))), 0))
+        Return BitConverter.ToDouble(BinFunctions.ConvertHexToByteArray(BinFunctions.FlipHex(BinFunctions.ConvertByteArrayToHex(b64bytes))), 0)
 
     End Function
 
@@ -380,7 +380,7 @@ Public Class BinFileReader
     ''' <remarks></remarks>
     Public Function ReadFloat64() As Double
         Dim b64bytes() As Byte = ReadBytes(8)
-        Return CDbl(BitConverter.ToDouble(b64bytes, 0))
+        Return BitConverter.ToDouble(b64bytes, 0)
     End Function
 
 #End Region
@@ -670,7 +670,7 @@ Public Class BinFileReader
 
                 ' The byte order mark decides which of the 2 bytes is the high byte
                 If (Not finishedToMarker) Or (finishedToMarker And (Not cur = 0)) Then
-                    s += CObj(IIf(chr1 <> 0, ChrW(CInt(nxt * 256 + ncr)), ChrW(CInt(nxt + (ncr * 256)))))
+                    s += IIf(chr1 <> 0, ChrW(nxt * 256 + ncr), ChrW(nxt + (ncr * 256)))
                 End If
             Else
                 ' Ascii character reading the string without knowing the 

@@ -6,7 +6,7 @@ Public Module BinFunctions
     'Returns Integer from Binary Number
     Public Function ConvertBinary2Integer(ByVal BinaryNumber As String) As Integer
         Dim lenBin As Integer : Dim intOutput As Integer : Dim Temp As Integer
-        lenBin = BinaryNumber.ToString.Length
+        lenBin = BinaryNumber.Length
         intOutput = 0
         For Temp = 1 To lenBin
             intOutput = intOutput + CInt(Mid(BinaryNumber, lenBin - Temp + 1, 1)) * 2 ^ (Temp - 1)
@@ -516,7 +516,7 @@ Public Module BinFunctions
             ' The separator goes only between pairs: "AB" with " " gives "41 42".
             If i < sStr.Length Then sHex &= sep
         Next
-        Return sHex.ToString
+        Return sHex
     End Function
 
 

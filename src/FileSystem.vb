@@ -390,7 +390,7 @@ Public Module FileSystem
                     For Each tFont As Object In a_SortedList.Keys
                         Try
                             Dim fenvalinProcessed2 As TDFXItem = a_SortedList.Item(tFont)
-                            Dim stlen As String = Right(("00000000" & Hex(fenvalinProcessed2.compressed.Length).ToString), 8)
+                            Dim stlen As String = Right(("00000000" & Hex(fenvalinProcessed2.compressed.Length)), 8)
                             Dim [cbyte]() As Byte = BinFunctions.ConvertHexToByteArray(stlen)
                             bw.Write([cbyte], 0, 4)
                             compressedLen += 4
