@@ -239,8 +239,7 @@ Public Class BinFileReader
     Public Function ReadByte() As Byte
         ' Moves forward first, then indexes the byte just passed. At the end the position cannot
         ' move, so the index is the last byte again.
-        Dim pos As Int64 = Seek() - 1
-        Return m_Data(CInt(pos))
+        Return m_Data(CInt(Seek() - 1))
     End Function
 
     ''' <summary>
@@ -278,14 +277,12 @@ Public Class BinFileReader
         Dim cnt As Integer = 0
         Dim b() As Byte = Nothing
         ReDim b(numbytes - 1)
-        Dim byt As Byte = 0
 
         ' Stops at the end of data and trims the array to what was read. With 2 bytes left,
         ' ReadBytes(4) returns 2 bytes, and callers that convert a fixed width with BitConverter
         ' then get an ArgumentException.
         Do While m_CurrentPosition < m_EOF And cnt < numbytes
-            byt = ReadByte()
-            b(cnt) = byt
+            b(cnt) = ReadByte()
             cnt += 1
         Loop
         If cnt < numbytes Then ReDim Preserve b(cnt - 1)

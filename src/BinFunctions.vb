@@ -210,7 +210,7 @@ Public Module BinFunctions
     ''' Counter = 0 ends the loop, so any invalid input returns 0. "1F" gives 31.
     ''' </summary>
     Function ConvertHexToDec(ByVal strHex As String) As Long
-        Dim Result As Long : Dim Lenght As Long
+        Dim Result As Long
         Dim Value As Long
         Result = 0 : Value = 0
         For Counter As Integer = strHex.Length To 1 Step -1
@@ -323,9 +323,8 @@ Public Module BinFunctions
         Return IIf(tmpVal, FlipHex(Right("00000000" & Hex(intSize), 8)), "00000000")
     End Function
     Function ConvertInteger2Binary(ByVal IntNum As Integer) As String
-        Dim Temp As Integer
         Dim RetVal As String
-        RetVal = "" : Temp = 0
+        RetVal = ""
         ' This first digit is taken outside the loop so that 0 returns "0" rather than "".
         RetVal = CStr(IntNum Mod 2) & RetVal
         IntNum = IntNum \ 2
@@ -414,9 +413,7 @@ Public Module BinFunctions
         Return ConvertSingleToByteArrayLE(SngValue)
     End Function
     Function ConvertSingleToByteArrayBE(ByVal SngValue As Single) As Byte()
-        Dim temp As String
-        temp = ConvertSingleToHex(SngValue)
-        Return ConvertHexToByteArray(FlipHex(temp))
+        Return ConvertHexToByteArray(FlipHex(ConvertSingleToHex(SngValue)))
     End Function
     Function ConvertSingleToByteArrayRev(ByVal SngValue As Single) As Byte()
         Return ConvertSingleToByteArrayBE(SngValue)

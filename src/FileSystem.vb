@@ -27,11 +27,9 @@ Public Module FileSystem
         Dim dirPath As String = ""
         Dim bSkip As Boolean = True
         Dim rVal(2) As String
-        Dim rNr As Integer
         Dim fName1, fName2, fExt, newFname As String
         Dim fCounter As Integer = 1
         Dim fDir As String = ""
-        Dim m_newOutputFileName As String = ""
 
         fName1 = ""
         fName2 = ""
@@ -133,7 +131,6 @@ Public Module FileSystem
 
         If bSkip = True Then
             Try
-                Dim b As Bitmap
                 Dim iformat As Imaging.ImageFormat
                 Dim img As Image
                 Dim resamp1 As Double
