@@ -356,7 +356,7 @@ Public Module BinFunctions
     ''' <summary>
     ''' Same wrap as ConvertUnsignedInt16ToShort but with no range check: 65535 gives -1.
     ''' </summary>
-    Function shiftb(ByVal Value As Double) As Double
+    Function ConvertUnsignedInt16ToSigned(ByVal Value As Double) As Double
         Dim MaxUInt16 As Integer
         Dim MaxInt16 As Integer
         MaxUInt16 = &H10000
@@ -749,14 +749,14 @@ Public Module BinFunctions
             ' are the gzip trailer's uncompressed size, lowest byte first.
             ms.Position = ms.Length - 5
             ms.Read(buffer, 0, 4)
-            Dim lng1 As Integer = BitConverter.ToInt32(buffer, 0)
+            Dim iUncompLen As Integer = BitConverter.ToInt32(buffer, 0)
             ' The GZipStream reads from the MemoryStream's current position, so the position has
             ' to go back to the start after reading the size. Any error returns Nothing.
             ms.Position = 0
 
             Dim byteUncomp() As Byte
-            ReDim byteUncomp(lng1 - 1)
-            BinFileReader.ProperRead(zipStream, byteUncomp, 0, lng1)
+            ReDim byteUncomp(iUncompLen - 1)
+            BinFileReader.ProperRead(zipStream, byteUncomp, 0, iUncompLen)
             zipStream.Dispose()
             ms.Dispose()
             Return byteUncomp
@@ -787,16 +787,16 @@ Public Module BinFunctions
     ''' buffer. Stops when Read returns 0, at the end of the stream or once buffer is full.
     ''' </summary>
     Public Function ReadAllBytesFromStream(ByVal stream As Stream, ByRef buffer() As Byte) As Integer
-        Dim currenItt As Integer = 0
+        Dim iOffset As Integer = 0
         Dim bytesRead As Integer
-        Dim returnedIts As Integer = 0
+        Dim iTotalRead As Integer = 0
         Do
-            bytesRead = stream.Read(buffer, currenItt, Math.Min(100, buffer.Length - currenItt))
+            bytesRead = stream.Read(buffer, iOffset, Math.Min(100, buffer.Length - iOffset))
             If bytesRead = 0 Then Exit Do
-            currenItt += bytesRead
-            returnedIts += bytesRead
+            iOffset += bytesRead
+            iTotalRead += bytesRead
         Loop
-        ReadAllBytesFromStream = returnedIts
+        ReadAllBytesFromStream = iTotalRead
     End Function
     Public Sub WriteBytesToByteArray(ByRef bte() As Byte, ByVal wbte() As Byte, ByVal pos As Long)
         For i As Long = 0 To wbte.Length - 1
