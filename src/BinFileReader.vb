@@ -605,15 +605,15 @@ Public Class BinFileReader
 
         Dim s As String = ""
         Dim sofar As Integer = 0
-        Dim cur, nxt, chr1, ncr As Byte
-        chr1 = 0
+        Dim cur, nxt, highByteFirst, ncr As Byte
+        highByteFirst = 0
         cur = 0
         ' The first byte picks the encoding: zero means single-byte characters, and nonzero means
         ' two more header bytes followed by byte pairs. In single-byte mode the leading zero is
         ' consumed and not returned.
         nxt = ReadByte()
         sofar += 1
-        Dim oncr As Boolean = False
+        Dim twoByteChars As Boolean = False
         stopSearch = False
         finishedToMarker = False
         ' Determine if string should be recognized with a marker or with the length of the string (default)
@@ -628,7 +628,7 @@ Public Class BinFileReader
         ' Check if first character in the string is a NULL char
         If nxt = 0 Then
             ' NULL char first: read the string as single byte chars
-            oncr = False
+            twoByteChars = False
         Else
             ' Read the byte order mark before going on
             nxt = ReadByte()
@@ -637,13 +637,13 @@ Public Class BinFileReader
             sofar += 1
 
             ' Read the string as two byte chars
-            oncr = True
+            twoByteChars = True
             ' Together with the first byte, the three header bytes count against I. With I = 7,
             ' three header bytes and two pairs are read, giving two characters.
             I = I - 2
-            ' chr1 is nonzero when the third header byte is 254, and that makes the first byte of
+            ' highByteFirst is nonzero when the third header byte is 254, and that makes the first byte of
             ' each pair the high byte.
-            chr1 = CByte(IIf(nxt = 254, True, False))
+            highByteFirst = CByte(IIf(nxt = 254, True, False))
         End If
 
         ' Start reading the string
@@ -657,7 +657,7 @@ Public Class BinFileReader
             I = I - 1
 
             ' If Unicode encoding is used read Second Char
-            If oncr Then
+            If twoByteChars Then
                 ncr = ReadByte()
                 sofar += 1
                 ' cur is zero only when both bytes of the pair are zero, which is the two-byte end
@@ -667,7 +667,7 @@ Public Class BinFileReader
 
                 ' The byte order mark decides which of the 2 bytes is the high byte
                 If (Not finishedToMarker) Or (finishedToMarker And (Not cur = 0)) Then
-                    s += IIf(chr1 <> 0, ChrW(nxt * 256 + ncr), ChrW(nxt + (ncr * 256)))
+                    s += IIf(highByteFirst <> 0, ChrW(nxt * 256 + ncr), ChrW(nxt + (ncr * 256)))
                 End If
             Else
                 ' Ascii character reading the string without knowing the 
