@@ -307,7 +307,7 @@ Public Module FileSystem
             Dim srlFont As System.IO.MemoryStream
             Dim b As System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
 
-            Using byteQueue2 As New System.Collections.Concurrent.BlockingCollection(Of TDFXItem)
+            Using byteQueue As New System.Collections.Concurrent.BlockingCollection(Of TDFXItem)
                 Using WriterTask = System.Threading.Tasks.Task.Factory.StartNew(
                                     Sub()
                                         Dim i As Integer
@@ -316,12 +316,12 @@ Public Module FileSystem
                                                 Dim xBi As New TDFXItem
                                                 xBi.Index = i
                                                 xBi.Item = fnts(i)
-                                                byteQueue2.Add(xBi)
+                                                byteQueue.Add(xBi)
                                             Catch ex As Exception
                                                 Console.WriteLine("Error Add to BlockingCollection:" & ex.Message() & vbNewLine & ex.StackTrace)
                                             End Try
                                         Next
-                                        byteQueue2.CompleteAdding()
+                                        byteQueue.CompleteAdding()
                                     End Sub)
 
                     Using CompressorTask = System.Threading.Tasks.Task.Factory.StartNew(
@@ -330,8 +330,8 @@ Public Module FileSystem
                                                     Dim bDoLoop As Boolean = True
                                                     While bDoLoop
                                                         Dim xBi As New TDFXItem
-                                                        If byteQueue2.Count > 0 Then
-                                                            xBi = byteQueue2.Take()
+                                                        If byteQueue.Count > 0 Then
+                                                            xBi = byteQueue.Take()
                                                             bDoLoop = True
                                                         Else
                                                             bDoLoop = False
@@ -386,14 +386,14 @@ Public Module FileSystem
                     Dim oWriteError As Exception = Nothing
                     For Each tFont As Object In a_SortedList.Keys
                         Try
-                            Dim fenvalinProcessed2 As TDFXItem = a_SortedList.Item(tFont)
-                            Dim stlen As String = Right(("00000000" & Hex(fenvalinProcessed2.compressed.Length)), 8)
-                            Dim [cbyte]() As Byte = BinFunctions.ConvertHexToByteArray(stlen)
-                            bw.Write([cbyte], 0, 4)
+                            Dim fenvalinProcessed As TDFXItem = a_SortedList.Item(tFont)
+                            Dim stlen As String = Right("00000000" & Hex(fenvalinProcessed.compressed.Length), 8)
+                            Dim bLen() As Byte = BinFunctions.ConvertHexToByteArray(stlen)
+                            bw.Write(bLen, 0, 4)
                             compressedLen += 4
 
-                            bw.Write(fenvalinProcessed2.compressed, 0, (fenvalinProcessed2.compressed.Length))
-                            compressedLen += fenvalinProcessed2.compressed.Length
+                            bw.Write(fenvalinProcessed.compressed, 0, fenvalinProcessed.compressed.Length)
+                            compressedLen += fenvalinProcessed.compressed.Length
                             Application.DoEvents()
                         Catch exa As Exception
                             oWriteError = exa
