@@ -20,7 +20,7 @@ Public Module FileSystem
     ''' <param name="sStr">String to write to file. Length = (Len(sStr) - 1)</param>
     ''' <param name="bForceOverwrite">Force overwrite if file exists.</param>
     Public Function WriteFile(ByVal OutFileName As String, ByVal sStr As Object, Optional ByVal bForceOverwrite As Boolean = False, Optional ByVal iOutExists As Integer = 0,
-                              Optional ByVal m_NoMsg As Boolean = False, Optional ByVal isBinary As Boolean = False, Optional ByVal bCreateThumbs As Boolean = False,
+                              Optional ByVal bNoMsg As Boolean = False, Optional ByVal isBinary As Boolean = False, Optional ByVal bCreateThumbs As Boolean = False,
                               Optional ByVal iThumbsResOpt As Integer = 0, Optional ByVal iThumbsScale As Integer = 100, Optional ByVal iThumbsWidth As Integer = 1,
                               Optional ByVal iThumbsHeight As Integer = 1) As String()
 
@@ -384,9 +384,9 @@ Public Module FileSystem
                     bw = New System.IO.FileStream(sFile, FileMode.Create, FileAccess.Write)
 
                     Dim oWriteError As Exception = Nothing
-                    For Each tFont As Object In a_SortedList.Keys
+                    For Each oKey As Object In a_SortedList.Keys
                         Try
-                            Dim fenvalinProcessed As TDFXItem = a_SortedList.Item(tFont)
+                            Dim fenvalinProcessed As TDFXItem = a_SortedList.Item(oKey)
                             Dim stlen As String = Right("00000000" & Hex(fenvalinProcessed.compressed.Length), 8)
                             Dim bLen() As Byte = BinFunctions.ConvertHexToByteArray(stlen)
                             bw.Write(bLen, 0, 4)
