@@ -239,8 +239,7 @@ Public Class BinFileReader
     Public Function ReadByte() As Byte
         ' Moves forward first, then indexes the byte just passed. At the end the position cannot
         ' move, so the index is the last byte again.
-        Dim pos As Int64 = Seek() - 1
-        Return m_Data(CInt(pos))
+        Return m_Data(CInt(Seek() - 1))
     End Function
 
     ''' <summary>
@@ -278,14 +277,12 @@ Public Class BinFileReader
         Dim cnt As Integer = 0
         Dim b() As Byte = Nothing
         ReDim b(numbytes - 1)
-        Dim byt As Byte = 0
 
         ' Stops at the end of data and trims the array to what was read. With 2 bytes left,
         ' ReadBytes(4) returns 2 bytes, and callers that convert a fixed width with BitConverter
         ' then get an ArgumentException.
         Do While m_CurrentPosition < m_EOF And cnt < numbytes
-            byt = ReadByte()
-            b(cnt) = byt
+            b(cnt) = ReadByte()
             cnt += 1
         Loop
         If cnt < numbytes Then ReDim Preserve b(cnt - 1)
@@ -348,7 +345,7 @@ Public Class BinFileReader
 
     Public Function ReadFloat64Rev() As Double
         Dim b64bytes() As Byte = ReadBytes(8)
-        Return CDbl(BitConverter.ToDouble(BinFunctions.ConvertHexToByteArray(BinFunctions.FlipHex(BinFunctions.ConvertByteArrayToHex(b64bytes))), 0))
+        Return BitConverter.ToDouble(BinFunctions.ConvertHexToByteArray(BinFunctions.FlipHex(BinFunctions.ConvertByteArrayToHex(b64bytes))), 0)
 
     End Function
 
@@ -380,7 +377,7 @@ Public Class BinFileReader
     ''' <remarks></remarks>
     Public Function ReadFloat64() As Double
         Dim b64bytes() As Byte = ReadBytes(8)
-        Return CDbl(BitConverter.ToDouble(b64bytes, 0))
+        Return BitConverter.ToDouble(b64bytes, 0)
     End Function
 
 #End Region
@@ -608,15 +605,15 @@ Public Class BinFileReader
 
         Dim s As String = ""
         Dim sofar As Integer = 0
-        Dim cur, nxt, chr1, ncr As Byte
-        chr1 = 0
+        Dim cur, nxt, highByteFirst, ncr As Byte
+        highByteFirst = 0
         cur = 0
         ' The first byte picks the encoding: zero means single-byte characters, and nonzero means
         ' two more header bytes followed by byte pairs. In single-byte mode the leading zero is
         ' consumed and not returned.
         nxt = ReadByte()
         sofar += 1
-        Dim oncr As Boolean = False
+        Dim twoByteChars As Boolean = False
         stopSearch = False
         finishedToMarker = False
         ' Determine if string should be recognized with a marker or with the length of the string (default)
@@ -631,7 +628,7 @@ Public Class BinFileReader
         ' Check if first character in the string is a NULL char
         If nxt = 0 Then
             ' NULL char first: read the string as single byte chars
-            oncr = False
+            twoByteChars = False
         Else
             ' Read the byte order mark before going on
             nxt = ReadByte()
@@ -640,13 +637,13 @@ Public Class BinFileReader
             sofar += 1
 
             ' Read the string as two byte chars
-            oncr = True
+            twoByteChars = True
             ' Together with the first byte, the three header bytes count against I. With I = 7,
             ' three header bytes and two pairs are read, giving two characters.
             I = I - 2
-            ' chr1 is nonzero when the third header byte is 254, and that makes the first byte of
+            ' highByteFirst is nonzero when the third header byte is 254, and that makes the first byte of
             ' each pair the high byte.
-            chr1 = CByte(IIf(nxt = 254, True, False))
+            highByteFirst = CByte(IIf(nxt = 254, True, False))
         End If
 
         ' Start reading the string
@@ -660,7 +657,7 @@ Public Class BinFileReader
             I = I - 1
 
             ' If Unicode encoding is used read Second Char
-            If oncr Then
+            If twoByteChars Then
                 ncr = ReadByte()
                 sofar += 1
                 ' cur is zero only when both bytes of the pair are zero, which is the two-byte end
@@ -670,7 +667,7 @@ Public Class BinFileReader
 
                 ' The byte order mark decides which of the 2 bytes is the high byte
                 If (Not finishedToMarker) Or (finishedToMarker And (Not cur = 0)) Then
-                    s += CObj(IIf(chr1 <> 0, ChrW(CInt(nxt * 256 + ncr)), ChrW(CInt(nxt + (ncr * 256)))))
+                    s += IIf(highByteFirst <> 0, ChrW(nxt * 256 + ncr), ChrW(nxt + (ncr * 256)))
                 End If
             Else
                 ' Ascii character reading the string without knowing the 

@@ -6,7 +6,7 @@ Public Module BinFunctions
     'Returns Integer from Binary Number
     Public Function ConvertBinary2Integer(ByVal BinaryNumber As String) As Integer
         Dim lenBin As Integer : Dim intOutput As Integer : Dim Temp As Integer
-        lenBin = BinaryNumber.ToString.Length
+        lenBin = BinaryNumber.Length
         intOutput = 0
         For Temp = 1 To lenBin
             intOutput = intOutput + CInt(Mid(BinaryNumber, lenBin - Temp + 1, 1)) * 2 ^ (Temp - 1)
@@ -210,7 +210,7 @@ Public Module BinFunctions
     ''' Counter = 0 ends the loop, so any invalid input returns 0. "1F" gives 31.
     ''' </summary>
     Function ConvertHexToDec(ByVal strHex As String) As Long
-        Dim Result As Long : Dim Lenght As Long
+        Dim Result As Long
         Dim Value As Long
         Result = 0 : Value = 0
         For Counter As Integer = strHex.Length To 1 Step -1
@@ -323,9 +323,8 @@ Public Module BinFunctions
         Return IIf(tmpVal, FlipHex(Right("00000000" & Hex(intSize), 8)), "00000000")
     End Function
     Function ConvertInteger2Binary(ByVal IntNum As Integer) As String
-        Dim Temp As Integer
         Dim RetVal As String
-        RetVal = "" : Temp = 0
+        RetVal = ""
         ' This first digit is taken outside the loop so that 0 returns "0" rather than "".
         RetVal = CStr(IntNum Mod 2) & RetVal
         IntNum = IntNum \ 2
@@ -357,7 +356,7 @@ Public Module BinFunctions
     ''' <summary>
     ''' Same wrap as ConvertUnsignedInt16ToShort but with no range check: 65535 gives -1.
     ''' </summary>
-    Function shiftb(ByVal Value As Double) As Double
+    Function ConvertUnsignedInt16ToSigned(ByVal Value As Double) As Double
         Dim MaxUInt16 As Integer
         Dim MaxInt16 As Integer
         MaxUInt16 = &H10000
@@ -414,9 +413,7 @@ Public Module BinFunctions
         Return ConvertSingleToByteArrayLE(SngValue)
     End Function
     Function ConvertSingleToByteArrayBE(ByVal SngValue As Single) As Byte()
-        Dim temp As String
-        temp = ConvertSingleToHex(SngValue)
-        Return ConvertHexToByteArray(FlipHex(temp))
+        Return ConvertHexToByteArray(FlipHex(ConvertSingleToHex(SngValue)))
     End Function
     Function ConvertSingleToByteArrayRev(ByVal SngValue As Single) As Byte()
         Return ConvertSingleToByteArrayBE(SngValue)
@@ -516,7 +513,7 @@ Public Module BinFunctions
             ' The separator goes only between pairs: "AB" with " " gives "41 42".
             If i < sStr.Length Then sHex &= sep
         Next
-        Return sHex.ToString
+        Return sHex
     End Function
 
 
@@ -752,14 +749,14 @@ Public Module BinFunctions
             ' are the gzip trailer's uncompressed size, lowest byte first.
             ms.Position = ms.Length - 5
             ms.Read(buffer, 0, 4)
-            Dim lng1 As Integer = BitConverter.ToInt32(buffer, 0)
+            Dim iUncompLen As Integer = BitConverter.ToInt32(buffer, 0)
             ' The GZipStream reads from the MemoryStream's current position, so the position has
             ' to go back to the start after reading the size. Any error returns Nothing.
             ms.Position = 0
 
             Dim byteUncomp() As Byte
-            ReDim byteUncomp(lng1 - 1)
-            BinFileReader.ProperRead(zipStream, byteUncomp, 0, lng1)
+            ReDim byteUncomp(iUncompLen - 1)
+            BinFileReader.ProperRead(zipStream, byteUncomp, 0, iUncompLen)
             zipStream.Dispose()
             ms.Dispose()
             Return byteUncomp
@@ -790,16 +787,16 @@ Public Module BinFunctions
     ''' buffer. Stops when Read returns 0, at the end of the stream or once buffer is full.
     ''' </summary>
     Public Function ReadAllBytesFromStream(ByVal stream As Stream, ByRef buffer() As Byte) As Integer
-        Dim currenItt As Integer = 0
+        Dim iOffset As Integer = 0
         Dim bytesRead As Integer
-        Dim returnedIts As Integer = 0
+        Dim iTotalRead As Integer = 0
         Do
-            bytesRead = stream.Read(buffer, currenItt, Math.Min(100, buffer.Length - currenItt))
+            bytesRead = stream.Read(buffer, iOffset, Math.Min(100, buffer.Length - iOffset))
             If bytesRead = 0 Then Exit Do
-            currenItt += bytesRead
-            returnedIts += bytesRead
+            iOffset += bytesRead
+            iTotalRead += bytesRead
         Loop
-        ReadAllBytesFromStream = returnedIts
+        ReadAllBytesFromStream = iTotalRead
     End Function
     Public Sub WriteBytesToByteArray(ByRef bte() As Byte, ByVal wbte() As Byte, ByVal pos As Long)
         For i As Long = 0 To wbte.Length - 1

@@ -20,18 +20,16 @@ Public Module FileSystem
     ''' <param name="sStr">String to write to file. Length = (Len(sStr) - 1)</param>
     ''' <param name="bForceOverwrite">Force overwrite if file exists.</param>
     Public Function WriteFile(ByVal OutFileName As String, ByVal sStr As Object, Optional ByVal bForceOverwrite As Boolean = False, Optional ByVal iOutExists As Integer = 0,
-                              Optional ByVal m_NoMsg As Boolean = False, Optional ByVal isBinary As Boolean = False, Optional ByVal bCreateThumbs As Boolean = False,
+                              Optional ByVal bNoMsg As Boolean = False, Optional ByVal isBinary As Boolean = False, Optional ByVal bCreateThumbs As Boolean = False,
                               Optional ByVal iThumbsResOpt As Integer = 0, Optional ByVal iThumbsScale As Integer = 100, Optional ByVal iThumbsWidth As Integer = 1,
                               Optional ByVal iThumbsHeight As Integer = 1) As String()
 
         Dim dirPath As String = ""
         Dim bSkip As Boolean = True
         Dim rVal(2) As String
-        Dim rNr As Integer
         Dim fName1, fName2, fExt, newFname As String
         Dim fCounter As Integer = 1
         Dim fDir As String = ""
-        Dim m_newOutputFileName As String = ""
 
         fName1 = ""
         fName2 = ""
@@ -133,7 +131,6 @@ Public Module FileSystem
 
         If bSkip = True Then
             Try
-                Dim b As Bitmap
                 Dim iformat As Imaging.ImageFormat
                 Dim img As Image
                 Dim resamp1 As Double
@@ -310,7 +307,7 @@ Public Module FileSystem
             Dim srlFont As System.IO.MemoryStream
             Dim b As System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
 
-            Using byteQueue2 As New System.Collections.Concurrent.BlockingCollection(Of TDFXItem)
+            Using byteQueue As New System.Collections.Concurrent.BlockingCollection(Of TDFXItem)
                 Using WriterTask = System.Threading.Tasks.Task.Factory.StartNew(
                                     Sub()
                                         Dim i As Integer
@@ -319,12 +316,12 @@ Public Module FileSystem
                                                 Dim xBi As New TDFXItem
                                                 xBi.Index = i
                                                 xBi.Item = fnts(i)
-                                                byteQueue2.Add(xBi)
+                                                byteQueue.Add(xBi)
                                             Catch ex As Exception
                                                 Console.WriteLine("Error Add to BlockingCollection:" & ex.Message() & vbNewLine & ex.StackTrace)
                                             End Try
                                         Next
-                                        byteQueue2.CompleteAdding()
+                                        byteQueue.CompleteAdding()
                                     End Sub)
 
                     Using CompressorTask = System.Threading.Tasks.Task.Factory.StartNew(
@@ -333,8 +330,8 @@ Public Module FileSystem
                                                     Dim bDoLoop As Boolean = True
                                                     While bDoLoop
                                                         Dim xBi As New TDFXItem
-                                                        If byteQueue2.Count > 0 Then
-                                                            xBi = byteQueue2.Take()
+                                                        If byteQueue.Count > 0 Then
+                                                            xBi = byteQueue.Take()
                                                             bDoLoop = True
                                                         Else
                                                             bDoLoop = False
@@ -387,16 +384,16 @@ Public Module FileSystem
                     bw = New System.IO.FileStream(sFile, FileMode.Create, FileAccess.Write)
 
                     Dim oWriteError As Exception = Nothing
-                    For Each tFont As Object In a_SortedList.Keys
+                    For Each oKey As Object In a_SortedList.Keys
                         Try
-                            Dim fenvalinProcessed2 As TDFXItem = a_SortedList.Item(tFont)
-                            Dim stlen As String = Right(("00000000" & Hex(fenvalinProcessed2.compressed.Length).ToString), 8)
-                            Dim [cbyte]() As Byte = BinFunctions.ConvertHexToByteArray(stlen)
-                            bw.Write([cbyte], 0, 4)
+                            Dim fenvalinProcessed As TDFXItem = a_SortedList.Item(oKey)
+                            Dim stlen As String = Right("00000000" & Hex(fenvalinProcessed.compressed.Length), 8)
+                            Dim bLen() As Byte = BinFunctions.ConvertHexToByteArray(stlen)
+                            bw.Write(bLen, 0, 4)
                             compressedLen += 4
 
-                            bw.Write(fenvalinProcessed2.compressed, 0, (fenvalinProcessed2.compressed.Length))
-                            compressedLen += fenvalinProcessed2.compressed.Length
+                            bw.Write(fenvalinProcessed.compressed, 0, fenvalinProcessed.compressed.Length)
+                            compressedLen += fenvalinProcessed.compressed.Length
                             Application.DoEvents()
                         Catch exa As Exception
                             oWriteError = exa
