@@ -135,7 +135,7 @@ Imports System.IO.Compression
 
                 ms.Position = 0
                 Dim Cmp() As Byte = CompressByte(ms.ToArray)
-                Dim sHex As String = Right("00000000" & (Hex(Cmp.Length).ToString), 8)
+                Dim sHex As String = Right("00000000" & Hex(Cmp.Length), 8)
                 Dim BA2() As Byte = ConvertHexToByteArray(sHex)
                 FS.Write(BA2, 0, 4)
                 cnt += 4
@@ -247,7 +247,7 @@ Imports System.IO.Compression
 
             ms.Position = 0
             Dim Cmp() As Byte = CompressByte(ms.ToArray)
-            Dim sHex As String = Right("00000000" & (Hex(Cmp.Length).ToString), 8)
+            Dim sHex As String = Right("00000000" & Hex(Cmp.Length), 8)
             Dim BA2() As Byte = ConvertHexToByteArray(sHex)
             FS.Write(BA2, 0, 4)
             cnt += 4

@@ -195,7 +195,7 @@ Public Module FontFile
     ''' compare equal in FontExists.
     ''' </summary>
     Public Function Cleantitle(ByVal sString As String) As String
-        Dim stemp As String = sString.ToString
+        Dim stemp As String = sString
         For loopc As Integer = 0 To 31
             stemp = stemp.Replace(Chr(loopc), "")
         Next
@@ -434,8 +434,8 @@ Public Module FontFile
             If fnt.Chars(lChar).Offset <> &HFFFF And iCharMap(lChar) = &HFFFF Then
                 iCharMap(lChar) = lPos
                 'char data def - w/h
-                sCharData &= Right("0" & Hex(fnt.Chars(lChar).MaxWidth).ToString.ToUpper, 2)
-                sCharData &= Right("0" & Hex(fnt.Chars(lChar).MaxHeight).ToString.ToUpper, 2)
+                sCharData &= Right("0" & Hex(fnt.Chars(lChar).MaxWidth).ToUpper, 2)
+                sCharData &= Right("0" & Hex(fnt.Chars(lChar).MaxHeight).ToUpper, 2)
                 lPos += 2
                 For lrow = 1 To fnt.Chars(lChar).ActualHeight
                     For lseg = 1 To fnt.Chars(lChar).MaxWidth
@@ -447,13 +447,13 @@ Public Module FontFile
                             If fnt.Chars(lChar).CharData(lseg, lrow).Character = 0 Then
                                 lseg = fnt.Chars(lChar).MaxWidth + 1
                             Else
-                                sCharData &= Right("00" & Hex(fnt.Chars(lChar).CharData(lseg, lrow).Character).ToString.ToUpper, 2)
+                                sCharData &= Right("00" & Hex(fnt.Chars(lChar).CharData(lseg, lrow).Character).ToUpper, 2)
                                 lPos += 1
                                 If fnt.Type = PellaVik.eFontType.Color Then
                                     ' Background then foreground digit form one attribute byte,
                                     ' the reverse of ReadFont's split.
-                                    sCharData &= Hex(CInt(fnt.Chars(lChar).CharData(lseg, lrow).BackColor)).ToString.ToUpper
-                                    sCharData &= Hex(CInt(fnt.Chars(lChar).CharData(lseg, lrow).ForeColor)).ToString.ToUpper
+                                    sCharData &= Hex(CInt(fnt.Chars(lChar).CharData(lseg, lrow).BackColor)).ToUpper
+                                    sCharData &= Hex(CInt(fnt.Chars(lChar).CharData(lseg, lrow).ForeColor)).ToUpper
                                     lPos += 1
                                 End If
                             End If
