@@ -258,9 +258,7 @@ Public Module FontFile
             MainForm.AddFontQueue.Enqueue(newfont)
             If bImportAbort = False Then
                 If oBin.EOF = False Then
-                    Dim bTest As Byte() = oBin.ReadBytes(4)
-                    Dim bNext As String = BinFunctions.ConvertByteArrayToHex(bTest)
-                    If bNext = "55AA00FF" Then
+                    If BinFunctions.ConvertByteArrayToHex(oBin.ReadBytes(4)) = "55AA00FF" Then
                         ' Moves lFontOff, the base for character offsets, past this data block and
                         ' the next font's 213-byte header (bytes 0-212) to that font's data.
                         lFontOff = lFontOff + (iBlockSize + 212 + 1)
@@ -290,7 +288,6 @@ Public Module FontFile
         Dim lTemp As Long
 
         Dim lChar As Integer
-        Dim sNewToffset As Long = 0
         Dim inext As Integer
         ' Header start, counting the marker just read.
         Dim lastword As Long = oBin.CurrentPosition - 4
@@ -327,16 +324,14 @@ Public Module FontFile
         ' 94 offset words, one per character from "!" (33) to "~" (126), relative to lFontOff.
         ' &HFFFF marks an undefined character.
         For lChar = 0 To 93
-            Dim ltoff As Long = oBin.ReadWord
-            newfont.Chars(lChar).Offset = CInt(ltoff)
+            newfont.Chars(lChar).Offset = oBin.ReadWord
         Next
 
         lTemp = oBin.CurrentPosition
 
         For lChar = 0 To 93
             If newfont.Chars(lChar).Offset <> &HFFFF Then
-                sNewToffset = lFontOff + newfont.Chars(lChar).Offset
-                oBin.SetPosition(sNewToffset)
+                oBin.SetPosition(lFontOff + newfont.Chars(lChar).Offset)
                 Dim bW As Byte = oBin.ReadByte
                 ' Capped to the 30 x 12 grid of CharData.
                 If bW > 30 Then
@@ -346,8 +341,7 @@ Public Module FontFile
                 If bH > 12 Then
                     bH = 12
                 End If
-                Dim ltof As Long = newfont.Chars(lChar).Offset
-                newfont.Chars(lChar) = New chardef(Chr(lChar + 33), CInt(ltof), bW, bH)
+                newfont.Chars(lChar) = New chardef(Chr(lChar + 33), newfont.Chars(lChar).Offset, bW, bH)
 
                 Dim bChar As Byte = 0
                 Dim bHex As Byte = 0
@@ -382,8 +376,7 @@ Public Module FontFile
                         ' Cells outside 30 x 12 are still read, so the stream stays aligned, but
                         ' they are not stored.
                         If bSeg <= 30 And bPosY <= 12 Then
-                            Dim cTemp As New CharDataChar(bHex, CType(bColor, eColor), CType(bBack, eColor))
-                            newfont.Chars(lChar).CharData(bSeg, bPosY) = cTemp
+                            newfont.Chars(lChar).CharData(bSeg, bPosY) = New CharDataChar(bHex, CType(bColor, eColor), CType(bBack, eColor))
                         End If
                         bSeg += CByte(1)
                     End If
