@@ -344,13 +344,13 @@ Public Class FENVALINFontFile
         bSpacing = BinFunctions.Larger(oBin.ReadByte() - 1, 0)
         tFontType = eAnsiFontTypes.AnsiFont
         ' Only type 2 carries a colour byte per cell. Every other type is treated as text-only.
-        If bFontType <> 2 Then
+        If bFontType <> eFontType.Color Then
             tFontType = eAnsiFontTypes.AsciiFont
         End If
 
         Dim nAFont As New AnsiFont(sFontName, "", tFontType)
 
-        If bFontType = 0 Then
+        If bFontType = eFontType.Outline Then
             ' This writes into the shared map for the default outline style, so code 79 maps to a
             ' space for everything that uses that style afterwards.
             Globals.oOutMaps(Globals.oSett.DefaultOutlineStyle)(15) = 32
@@ -464,7 +464,7 @@ Public Class FENVALINFontFile
                     If nStopReading = False Then
                         ReadY = bChar
                         ' if fonttype is at default a-font
-                        If bFontType = 2 Then
+                        If bFontType = eFontType.Color Then
                             breadz = oBin.ReadByte
                             ' High nibble is the background and low nibble the foreground.
                             ' Example: 0x1E gives background 1 and foreground 14. Other font types
@@ -474,7 +474,7 @@ Public Class FENVALINFontFile
                         End If
 
                         ' Codes 64 to 79 index the 16 entries of the selected outline map.
-                        If bFontType = 0 AndAlso (ReadY >= 64 And ReadY <= 79) Then
+                        If bFontType = eFontType.Outline AndAlso (ReadY >= 64 And ReadY <= 79) Then
                             ReadY = Globals.oOutMaps(Globals.oSett.DefaultOutlineStyle)(ReadY - 64)
                         End If
 
