@@ -135,7 +135,6 @@ Public Class FENVALINFont
         Catch ex As Exception
 
         End Try
-        Dim acnt As Long = 0
         Dim cnt As Integer = 0
         Dim coff As Long = 0
         Dim coff2 As Long = 0

@@ -318,7 +318,6 @@ Public Class FENVALINFontFile
         Dim bSpacing As Byte
         Dim bLen As Byte
         Dim bFontType As Byte
-        Dim bTest As Byte
         Dim lStart As Long
         Dim lOff(0 To 93) As Long
         Dim lHeadEnd As Long
@@ -389,7 +388,6 @@ Public Class FENVALINFontFile
                 Dim ReadY, ReadA As Byte
                 Dim bChar As Byte
                 Dim iBlock() As ScreenChar
-                Dim tPos As Long
                 Dim sMaxWidth, sMaxHeight As Byte
 
                 ' seek start of character data
@@ -406,7 +404,6 @@ Public Class FENVALINFontFile
                 ' place to go.
                 If sMaxHeight = 0 Then sMaxHeight = 1
 
-                tPos = lOff(iChar)
                 nAFont.Characters(iChar).MaxWidth = sMaxWidth
                 nAFont.Characters(iChar).MaxHeight = sMaxHeight
                 nAFont.Characters(iChar).CharData = New ArrayList(sMaxHeight)

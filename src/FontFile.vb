@@ -411,7 +411,6 @@ Public Module FontFile
         Dim lChar As Integer
         Dim sCharData As String
         Dim lPos As Integer
-        Dim finished As Boolean
         Dim lseg As Integer
         Dim lrow As Integer
 
@@ -419,7 +418,6 @@ Public Module FontFile
             iCharMap(lChar) = &HFFFF
         Next
         lPos = 0
-        finished = True
         sCharData = ""
 
         For lChar = 0 To 93
