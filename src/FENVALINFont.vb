@@ -490,10 +490,6 @@ Public Class chardef
         m_MaxWidth = 0
         m_MaxHeight = 0
         m_ActualHeight = 0
-        m_Character = ""
-        m_MaxWidth = 0
-        m_MaxHeight = 0
-        m_ActualHeight = 0
         m_Offset = 65535
         ReDim m_CharData(30, 12)
     End Sub
