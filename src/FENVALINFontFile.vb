@@ -384,7 +384,7 @@ Public Class FENVALINFontFile
         Do
             If nAFont.Characters(iChar).Defined = True Then
                 Dim nStopReading As Boolean
-                Dim bReads, breadz As Byte
+                Dim bFore, bAttr As Byte
                 Dim ReadY, ReadA As Byte
                 Dim bChar As Byte
                 Dim iBlock() As ScreenChar
@@ -424,8 +424,8 @@ Public Class FENVALINFontFile
                 ReadA = 0   ' read A
                 Dim bRowIndex As Byte = 1 ' progression of rows
                 nStopReading = False    ' if true exit reading of character
-                bReads = 7
-                breadz = 0 ' initialize read y,a
+                bFore = 7
+                bAttr = 0 ' initialize read y,a
                 Dim bColIndex As Byte = 1
 
                 ' Data grammar: byte 13 starts a new row, byte 0 ends the character, and any other
@@ -462,12 +462,12 @@ Public Class FENVALINFontFile
                         ReadY = bChar
                         ' if fonttype is at default a-font
                         If bFontType = eFontType.Color Then
-                            breadz = oBin.ReadByte
+                            bAttr = oBin.ReadByte
                             ' High nibble is the background and low nibble the foreground.
                             ' Example: 0x1E gives background 1 and foreground 14. Other font types
                             ' keep foreground 7 and background 0.
-                            ReadA = CByte(Math.Floor(breadz / 16)) 'Background 
-                            bReads = breadz Mod 16 ' Foreground
+                            ReadA = CByte(Math.Floor(bAttr / 16)) 'Background 
+                            bFore = bAttr Mod 16 ' Foreground
                         End If
 
                         ' Codes 64 to 79 index the 16 entries of the selected outline map.
@@ -485,7 +485,7 @@ Public Class FENVALINFontFile
                         If bColIndex <= 30 And bRowIndex <= 12 Then
                             If bRowIndex <= sMaxHeight Then
                                 If bColIndex <= sMaxWidth Then
-                                    nAFont.Characters(iChar).CharData(bRowIndex - 1)(bColIndex - 1) = New ScreenChar(ReadY, bReads, ReadA, False, False)
+                                    nAFont.Characters(iChar).CharData(bRowIndex - 1)(bColIndex - 1) = New ScreenChar(ReadY, bFore, ReadA, False, False)
                                 End If
                             End If
                         End If
