@@ -135,39 +135,39 @@ Public Module FontFile
                         Threading.Interlocked.Increment(numskipped)
                     Case "r"
                         'auto-rename
-                        Dim ssname As String = newfont.Title
+                        Dim sBaseName As String = newfont.Title
                         ' A base of 12 or more is cut to 11, so base plus "2" is 12 characters.
-                        If ssname.Length > 11 Then
-                            ssname = Left(ssname, 11)
+                        If sBaseName.Length > 11 Then
+                            sBaseName = Left(sBaseName, 11)
                         End If
-                        Dim inbr As Integer = 2
-                        Dim sname As String = ssname & inbr.ToString
+                        Dim iSuffix As Integer = 2
+                        Dim sname As String = sBaseName & iSuffix.ToString
                         Dim finished As Boolean = False
                         Dim skip As Boolean = False
                         While finished = False
-                            Dim inw As Integer = FontExists(sname)
-                            If inw = -1 Then
+                            Dim iFound As Integer = FontExists(sname)
+                            If iFound = -1 Then
                                 finished = True
                             Else
-                                Threading.Interlocked.Increment(inbr)
+                                Threading.Interlocked.Increment(iSuffix)
                                 ' This check runs whenever the number starts with 1 and ends with
                                 ' 0 (10, 100, 110...), which covers each point where the suffix
                                 ' gains a digit. If base plus suffix then exceeds 12, one letter
                                 ' is dropped, e.g. an 11-letter base with 10 shrinks to 10
                                 ' letters.
-                                If Left(inbr.ToString, 1) = "1" And Right(inbr.ToString, 1) = "0" Then
-                                    If ssname.Length + inbr.ToString.Length > 12 Then
+                                If Left(iSuffix.ToString, 1) = "1" And Right(iSuffix.ToString, 1) = "0" Then
+                                    If sBaseName.Length + iSuffix.ToString.Length > 12 Then
                                         'too long, need to chop off another letter and try again.
-                                        ssname = Left(ssname, ssname.Length - 1)
+                                        sBaseName = Left(sBaseName, sBaseName.Length - 1)
                                         ' Once every letter is cut away no name is possible, so
                                         ' the font counts as skipped.
-                                        If ssname.Length = 0 Then
+                                        If sBaseName.Length = 0 Then
                                             finished = True
                                             skip = True
                                         End If
                                     End If
                                 End If
-                                sname = ssname & inbr.ToString
+                                sname = sBaseName & iSuffix.ToString
                             End If
                         End While
                         If skip = False Then
