@@ -290,7 +290,7 @@ Public Module FontFile
         Dim lChar As Integer
         Dim inext As Integer
         ' Header start, counting the marker just read.
-        Dim lastword As Long = oBin.CurrentPosition - 4
+        Dim lHdrStart As Long = oBin.CurrentPosition - 4
 
         'read header
         bSize = oBin.ReadByte()
@@ -311,8 +311,8 @@ Public Module FontFile
 
 
         Dim newfont As New FENVALINFont(sName, CInt(bTabs), CType(bFontType, eFontType))
-        newfont.HdrStart = lastword
-        newfont.HdrEnd = lastword + 212
+        newfont.HdrStart = lHdrStart
+        newfont.HdrEnd = lHdrStart + 212
         newfont.DataStart = newfont.HdrEnd + 1
         lChar = 0
         lTemp = 0
