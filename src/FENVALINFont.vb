@@ -152,10 +152,10 @@ Public Class FENVALINFont
                         Dim cwidth As Byte = 0
                         Dim oloop As Byte = 0
                         Dim iloop As Byte = 0
-                        Dim stright As Boolean = False
+                        Dim bDone As Boolean = False
                         Dim ix As Integer = 0
                         Dim iy As Integer = 0
-                        Dim gr As Boolean = True
+                        Dim bAllInit As Boolean = True
                         cheight = fnt.Characters(bcnt).MaxHeight
                         cwidth = fnt.Characters(bcnt).MaxWidth
 
@@ -165,49 +165,49 @@ Public Class FENVALINFont
                         ' columns 0 and 1 fully initialised and column 2 not, iloop is 2 and
                         ' columns 2 to 31 are kept.
                         If cwidth > 30 Then
-                            stright = False
-                            ' The body runs exactly once, because stright is set before the Until
+                            bDone = False
+                            ' The body runs exactly once, because bDone is set before the Until
                             ' test. Exit For stops the count at the first column that has an
                             ' uninitialised cell.
                             Do
                                 For ix = 0 To cwidth - 30 - 1
-                                    gr = True
+                                    bAllInit = True
                                     For iy = 0 To cheight - 1
                                         If fnt.Characters(bcnt).CharData(iy)(ix).isInit = False Then
-                                            gr = False
+                                            bAllInit = False
                                         End If
                                     Next
-                                    If gr = False Then
+                                    If bAllInit = False Then
                                         Exit For
                                     Else
                                         iloop += 1
                                     End If
 
                                 Next
-                                stright = True
-                            Loop Until stright
+                                bDone = True
+                            Loop Until bDone
                             cwidth = 30
                         End If
                         ' Same crop for height: fully initialised top rows, up to cheight - 12,
                         ' are counted into oloop, and the glyph is cut to 12 rows.
                         If cheight > 12 Then
-                            stright = False
+                            bDone = False
                             Do
                                 For iy = 0 To cheight - 12 - 1
-                                    gr = True
+                                    bAllInit = True
                                     For ix = 0 To cwidth - 1
                                         If fnt.Characters(bcnt).CharData(iy)(ix).isInit = False Then
-                                            gr = False
+                                            bAllInit = False
                                         End If
                                     Next
-                                    If gr = False Then
+                                    If bAllInit = False Then
                                         Exit For
                                     Else
                                         oloop += 1
                                     End If
                                 Next
-                                stright = True
-                            Loop Until stright
+                                bDone = True
+                            Loop Until bDone
                             cheight = 12
                         End If
 
@@ -500,14 +500,14 @@ Public Class chardef
     ''' </summary>
     Public Sub ResizeData()
         If m_MaxWidth < 30 Then
-            Dim N2(m_MaxWidth, m_ActualHeight) As CharDataChar
+            Dim aNewData(m_MaxWidth, m_ActualHeight) As CharDataChar
             For iy As Integer = 0 To m_ActualHeight
                 For ix As Integer = 0 To m_MaxWidth
-                    N2(ix, iy) = m_CharData(ix, iy)
+                    aNewData(ix, iy) = m_CharData(ix, iy)
                 Next
             Next
-            m_CharData = N2.Clone
-            N2 = Nothing
+            m_CharData = aNewData.Clone
+            aNewData = Nothing
         ElseIf m_ActualHeight < 12 Then
             ReDim Preserve m_CharData(30, m_ActualHeight)
         End If
