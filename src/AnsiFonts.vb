@@ -94,10 +94,10 @@ Imports System.IO.Compression
                 msDeComp.Write(DeCompd, 0, DeCompd.Length)
                 msDeComp.Position = 0
 
-                Dim bf3 As New BinaryFormatter With {.Binder = New FontsBinder}
-                Dim btd3 As Object = bf3.Deserialize(msDeComp)
+                Dim bf As New BinaryFormatter With {.Binder = New FontsBinder}
+                Dim oFont As Object = bf.Deserialize(msDeComp)
 
-                Me.Add(btd3)
+                Me.Add(oFont)
 
                 If FS.Position + 4 > New FileInfo(sFileName).Length Then EOF = True
             Loop
@@ -128,10 +128,10 @@ Imports System.IO.Compression
             FS.Write(BA, 0, 4)
             cnt += 4
 
-            For Each btd As AnsiFont In Me
+            For Each oFont As AnsiFont In Me
                 Dim ms As New MemoryStream
                 Dim bf As New BinaryFormatter
-                bf.Serialize(ms, btd)
+                bf.Serialize(ms, oFont)
 
                 ms.Position = 0
                 Dim Cmp() As Byte = CompressByte(ms.ToArray)
@@ -349,14 +349,14 @@ Imports System.IO.Compression
             msDeComp.Write(DeCompd, 0, DeCompd.Length)
             msDeComp.Position = 0
 
-            Dim bf3 As New BinaryFormatter With {.Binder = New FontsBinder}
-            Dim btd3 As Object = bf3.Deserialize(msDeComp)
+            Dim bf As New BinaryFormatter With {.Binder = New FontsBinder}
+            Dim oFont As Object = bf.Deserialize(msDeComp)
 
-            Me.Add(btd3)
+            Me.Add(oFont)
 
             FS.Close()
             FS.Dispose()
-            Return btd3
+            Return oFont
 
         Catch ex As Exception
             If FS IsNot Nothing Then FS.Dispose()
