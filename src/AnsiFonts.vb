@@ -82,11 +82,11 @@ Imports System.IO.Compression
                 Dim DecompLenBytes() As Byte
                 DecompLenBytes = New Byte(3) {}
                 FS.Read(DecompLenBytes, 0, 4)
-                Dim dblDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
+                Dim iDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
 
                 Dim data() As Byte
-                data = New Byte(dblDecompLen - 1) {}
-                FS.Read(data, 0, dblDecompLen)
+                data = New Byte(iDecompLen - 1) {}
+                FS.Read(data, 0, iDecompLen)
 
                 Dim DeCompd As Byte() = DecompressByte(data)
 
@@ -337,11 +337,11 @@ Imports System.IO.Compression
             Dim DecompLenBytes() As Byte
             DecompLenBytes = New Byte(3) {}
             FS.Read(DecompLenBytes, 0, 4)
-            Dim dblDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
+            Dim iDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
 
             Dim data() As Byte
-            data = New Byte(dblDecompLen - 1) {}
-            FS.Read(data, 0, dblDecompLen)
+            data = New Byte(iDecompLen - 1) {}
+            FS.Read(data, 0, iDecompLen)
 
             Dim DeCompd As Byte() = DecompressByte(data)
 
