@@ -82,11 +82,11 @@ Imports System.IO.Compression
                 Dim DecompLenBytes() As Byte
                 DecompLenBytes = New Byte(3) {}
                 FS.Read(DecompLenBytes, 0, 4)
-                Dim dblDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
+                Dim iDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
 
                 Dim data() As Byte
-                data = New Byte(dblDecompLen - 1) {}
-                FS.Read(data, 0, dblDecompLen)
+                data = New Byte(iDecompLen - 1) {}
+                FS.Read(data, 0, iDecompLen)
 
                 Dim DeCompd As Byte() = DecompressByte(data)
 
@@ -94,10 +94,10 @@ Imports System.IO.Compression
                 msDeComp.Write(DeCompd, 0, DeCompd.Length)
                 msDeComp.Position = 0
 
-                Dim bf3 As New BinaryFormatter With {.Binder = New FontsBinder}
-                Dim btd3 As Object = bf3.Deserialize(msDeComp)
+                Dim bf As New BinaryFormatter With {.Binder = New FontsBinder}
+                Dim oFont As Object = bf.Deserialize(msDeComp)
 
-                Me.Add(btd3)
+                Me.Add(oFont)
 
                 If FS.Position + 4 > New FileInfo(sFileName).Length Then EOF = True
             Loop
@@ -128,14 +128,14 @@ Imports System.IO.Compression
             FS.Write(BA, 0, 4)
             cnt += 4
 
-            For Each btd As AnsiFont In Me
+            For Each oFont As AnsiFont In Me
                 Dim ms As New MemoryStream
                 Dim bf As New BinaryFormatter
-                bf.Serialize(ms, btd)
+                bf.Serialize(ms, oFont)
 
                 ms.Position = 0
                 Dim Cmp() As Byte = CompressByte(ms.ToArray)
-                Dim sHex As String = Right("00000000" & (Hex(Cmp.Length).ToString), 8)
+                Dim sHex As String = Right("00000000" & Hex(Cmp.Length), 8)
                 Dim BA2() As Byte = ConvertHexToByteArray(sHex)
                 FS.Write(BA2, 0, 4)
                 cnt += 4
@@ -247,7 +247,7 @@ Imports System.IO.Compression
 
             ms.Position = 0
             Dim Cmp() As Byte = CompressByte(ms.ToArray)
-            Dim sHex As String = Right("00000000" & (Hex(Cmp.Length).ToString), 8)
+            Dim sHex As String = Right("00000000" & Hex(Cmp.Length), 8)
             Dim BA2() As Byte = ConvertHexToByteArray(sHex)
             FS.Write(BA2, 0, 4)
             cnt += 4
@@ -337,11 +337,11 @@ Imports System.IO.Compression
             Dim DecompLenBytes() As Byte
             DecompLenBytes = New Byte(3) {}
             FS.Read(DecompLenBytes, 0, 4)
-            Dim dblDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
+            Dim iDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
 
             Dim data() As Byte
-            data = New Byte(dblDecompLen - 1) {}
-            FS.Read(data, 0, dblDecompLen)
+            data = New Byte(iDecompLen - 1) {}
+            FS.Read(data, 0, iDecompLen)
 
             Dim DeCompd As Byte() = DecompressByte(data)
 
@@ -349,14 +349,14 @@ Imports System.IO.Compression
             msDeComp.Write(DeCompd, 0, DeCompd.Length)
             msDeComp.Position = 0
 
-            Dim bf3 As New BinaryFormatter With {.Binder = New FontsBinder}
-            Dim btd3 As Object = bf3.Deserialize(msDeComp)
+            Dim bf As New BinaryFormatter With {.Binder = New FontsBinder}
+            Dim oFont As Object = bf.Deserialize(msDeComp)
 
-            Me.Add(btd3)
+            Me.Add(oFont)
 
             FS.Close()
             FS.Dispose()
-            Return btd3
+            Return oFont
 
         Catch ex As Exception
             If FS IsNot Nothing Then FS.Dispose()

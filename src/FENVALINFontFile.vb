@@ -318,7 +318,6 @@ Public Class FENVALINFontFile
         Dim bSpacing As Byte
         Dim bLen As Byte
         Dim bFontType As Byte
-        Dim bTest As Byte
         Dim lStart As Long
         Dim lOff(0 To 93) As Long
         Dim lHeadEnd As Long
@@ -344,13 +343,13 @@ Public Class FENVALINFontFile
         bSpacing = BinFunctions.Larger(oBin.ReadByte() - 1, 0)
         tFontType = eAnsiFontTypes.AnsiFont
         ' Only type 2 carries a colour byte per cell. Every other type is treated as text-only.
-        If bFontType <> 2 Then
+        If bFontType <> eFontType.Color Then
             tFontType = eAnsiFontTypes.AsciiFont
         End If
 
         Dim nAFont As New AnsiFont(sFontName, "", tFontType)
 
-        If bFontType = 0 Then
+        If bFontType = eFontType.Outline Then
             ' This writes into the shared map for the default outline style, so code 79 maps to a
             ' space for everything that uses that style afterwards.
             Globals.oOutMaps(Globals.oSett.DefaultOutlineStyle)(15) = 32
@@ -385,11 +384,10 @@ Public Class FENVALINFontFile
         Do
             If nAFont.Characters(iChar).Defined = True Then
                 Dim nStopReading As Boolean
-                Dim bReads, breadz As Byte
+                Dim bFore, bAttr As Byte
                 Dim ReadY, ReadA As Byte
                 Dim bChar As Byte
                 Dim iBlock() As ScreenChar
-                Dim tPos As Long
                 Dim sMaxWidth, sMaxHeight As Byte
 
                 ' seek start of character data
@@ -406,7 +404,6 @@ Public Class FENVALINFontFile
                 ' place to go.
                 If sMaxHeight = 0 Then sMaxHeight = 1
 
-                tPos = lOff(iChar)
                 nAFont.Characters(iChar).MaxWidth = sMaxWidth
                 nAFont.Characters(iChar).MaxHeight = sMaxHeight
                 nAFont.Characters(iChar).CharData = New ArrayList(sMaxHeight)
@@ -427,8 +424,8 @@ Public Class FENVALINFontFile
                 ReadA = 0   ' read A
                 Dim bRowIndex As Byte = 1 ' progression of rows
                 nStopReading = False    ' if true exit reading of character
-                bReads = 7
-                breadz = 0 ' initialize read y,a
+                bFore = 7
+                bAttr = 0 ' initialize read y,a
                 Dim bColIndex As Byte = 1
 
                 ' Data grammar: byte 13 starts a new row, byte 0 ends the character, and any other
@@ -464,17 +461,17 @@ Public Class FENVALINFontFile
                     If nStopReading = False Then
                         ReadY = bChar
                         ' if fonttype is at default a-font
-                        If bFontType = 2 Then
-                            breadz = oBin.ReadByte
+                        If bFontType = eFontType.Color Then
+                            bAttr = oBin.ReadByte
                             ' High nibble is the background and low nibble the foreground.
                             ' Example: 0x1E gives background 1 and foreground 14. Other font types
                             ' keep foreground 7 and background 0.
-                            ReadA = CByte(Math.Floor(breadz / 16)) 'Background 
-                            bReads = breadz Mod 16 ' Foreground
+                            ReadA = CByte(Math.Floor(bAttr / 16)) 'Background 
+                            bFore = bAttr Mod 16 ' Foreground
                         End If
 
                         ' Codes 64 to 79 index the 16 entries of the selected outline map.
-                        If bFontType = 0 AndAlso (ReadY >= 64 And ReadY <= 79) Then
+                        If bFontType = eFontType.Outline AndAlso (ReadY >= 64 And ReadY <= 79) Then
                             ReadY = Globals.oOutMaps(Globals.oSett.DefaultOutlineStyle)(ReadY - 64)
                         End If
 
@@ -488,7 +485,7 @@ Public Class FENVALINFontFile
                         If bColIndex <= 30 And bRowIndex <= 12 Then
                             If bRowIndex <= sMaxHeight Then
                                 If bColIndex <= sMaxWidth Then
-                                    nAFont.Characters(iChar).CharData(bRowIndex - 1)(bColIndex - 1) = New ScreenChar(ReadY, bReads, ReadA, False, False)
+                                    nAFont.Characters(iChar).CharData(bRowIndex - 1)(bColIndex - 1) = New ScreenChar(ReadY, bFore, ReadA, False, False)
                                 End If
                             End If
                         End If

@@ -135,39 +135,39 @@ Public Module FontFile
                         Threading.Interlocked.Increment(numskipped)
                     Case "r"
                         'auto-rename
-                        Dim ssname As String = newfont.Title
+                        Dim sBaseName As String = newfont.Title
                         ' A base of 12 or more is cut to 11, so base plus "2" is 12 characters.
-                        If ssname.Length > 11 Then
-                            ssname = Left(ssname, 11)
+                        If sBaseName.Length > 11 Then
+                            sBaseName = Left(sBaseName, 11)
                         End If
-                        Dim inbr As Integer = 2
-                        Dim sname As String = ssname & inbr.ToString
+                        Dim iSuffix As Integer = 2
+                        Dim sname As String = sBaseName & iSuffix.ToString
                         Dim finished As Boolean = False
                         Dim skip As Boolean = False
                         While finished = False
-                            Dim inw As Integer = FontExists(sname)
-                            If inw = -1 Then
+                            Dim iFound As Integer = FontExists(sname)
+                            If iFound = -1 Then
                                 finished = True
                             Else
-                                Threading.Interlocked.Increment(inbr)
+                                Threading.Interlocked.Increment(iSuffix)
                                 ' This check runs whenever the number starts with 1 and ends with
                                 ' 0 (10, 100, 110...), which covers each point where the suffix
                                 ' gains a digit. If base plus suffix then exceeds 12, one letter
                                 ' is dropped, e.g. an 11-letter base with 10 shrinks to 10
                                 ' letters.
-                                If Left(inbr.ToString, 1) = "1" And Right(inbr.ToString, 1) = "0" Then
-                                    If ssname.Length + inbr.ToString.Length > 12 Then
+                                If Left(iSuffix.ToString, 1) = "1" And Right(iSuffix.ToString, 1) = "0" Then
+                                    If sBaseName.Length + iSuffix.ToString.Length > 12 Then
                                         'too long, need to chop off another letter and try again.
-                                        ssname = Left(ssname, ssname.Length - 1)
+                                        sBaseName = Left(sBaseName, sBaseName.Length - 1)
                                         ' Once every letter is cut away no name is possible, so
                                         ' the font counts as skipped.
-                                        If ssname.Length = 0 Then
+                                        If sBaseName.Length = 0 Then
                                             finished = True
                                             skip = True
                                         End If
                                     End If
                                 End If
-                                sname = ssname & inbr.ToString
+                                sname = sBaseName & iSuffix.ToString
                             End If
                         End While
                         If skip = False Then
@@ -195,7 +195,7 @@ Public Module FontFile
     ''' compare equal in FontExists.
     ''' </summary>
     Public Function Cleantitle(ByVal sString As String) As String
-        Dim stemp As String = sString.ToString
+        Dim stemp As String = sString
         For loopc As Integer = 0 To 31
             stemp = stemp.Replace(Chr(loopc), "")
         Next
@@ -258,9 +258,7 @@ Public Module FontFile
             MainForm.AddFontQueue.Enqueue(newfont)
             If bImportAbort = False Then
                 If oBin.EOF = False Then
-                    Dim bTest As Byte() = oBin.ReadBytes(4)
-                    Dim bNext As String = BinFunctions.ConvertByteArrayToHex(bTest)
-                    If bNext = "55AA00FF" Then
+                    If BinFunctions.ConvertByteArrayToHex(oBin.ReadBytes(4)) = "55AA00FF" Then
                         ' Moves lFontOff, the base for character offsets, past this data block and
                         ' the next font's 213-byte header (bytes 0-212) to that font's data.
                         lFontOff = lFontOff + (iBlockSize + 212 + 1)
@@ -290,10 +288,9 @@ Public Module FontFile
         Dim lTemp As Long
 
         Dim lChar As Integer
-        Dim sNewToffset As Long = 0
         Dim inext As Integer
         ' Header start, counting the marker just read.
-        Dim lastword As Long = oBin.CurrentPosition - 4
+        Dim lHdrStart As Long = oBin.CurrentPosition - 4
 
         'read header
         bSize = oBin.ReadByte()
@@ -314,8 +311,8 @@ Public Module FontFile
 
 
         Dim newfont As New FENVALINFont(sName, CInt(bTabs), CType(bFontType, eFontType))
-        newfont.HdrStart = lastword
-        newfont.HdrEnd = lastword + 212
+        newfont.HdrStart = lHdrStart
+        newfont.HdrEnd = lHdrStart + 212
         newfont.DataStart = newfont.HdrEnd + 1
         lChar = 0
         lTemp = 0
@@ -327,16 +324,14 @@ Public Module FontFile
         ' 94 offset words, one per character from "!" (33) to "~" (126), relative to lFontOff.
         ' &HFFFF marks an undefined character.
         For lChar = 0 To 93
-            Dim ltoff As Long = oBin.ReadWord
-            newfont.Chars(lChar).Offset = CInt(ltoff)
+            newfont.Chars(lChar).Offset = oBin.ReadWord
         Next
 
         lTemp = oBin.CurrentPosition
 
         For lChar = 0 To 93
             If newfont.Chars(lChar).Offset <> &HFFFF Then
-                sNewToffset = lFontOff + newfont.Chars(lChar).Offset
-                oBin.SetPosition(sNewToffset)
+                oBin.SetPosition(lFontOff + newfont.Chars(lChar).Offset)
                 Dim bW As Byte = oBin.ReadByte
                 ' Capped to the 30 x 12 grid of CharData.
                 If bW > 30 Then
@@ -346,8 +341,7 @@ Public Module FontFile
                 If bH > 12 Then
                     bH = 12
                 End If
-                Dim ltof As Long = newfont.Chars(lChar).Offset
-                newfont.Chars(lChar) = New chardef(Chr(lChar + 33), CInt(ltof), bW, bH)
+                newfont.Chars(lChar) = New chardef(Chr(lChar + 33), newfont.Chars(lChar).Offset, bW, bH)
 
                 Dim bChar As Byte = 0
                 Dim bHex As Byte = 0
@@ -382,8 +376,7 @@ Public Module FontFile
                         ' Cells outside 30 x 12 are still read, so the stream stays aligned, but
                         ' they are not stored.
                         If bSeg <= 30 And bPosY <= 12 Then
-                            Dim cTemp As New CharDataChar(bHex, CType(bColor, eColor), CType(bBack, eColor))
-                            newfont.Chars(lChar).CharData(bSeg, bPosY) = cTemp
+                            newfont.Chars(lChar).CharData(bSeg, bPosY) = New CharDataChar(bHex, CType(bColor, eColor), CType(bBack, eColor))
                         End If
                         bSeg += CByte(1)
                     End If
@@ -418,7 +411,6 @@ Public Module FontFile
         Dim lChar As Integer
         Dim sCharData As String
         Dim lPos As Integer
-        Dim finished As Boolean
         Dim lseg As Integer
         Dim lrow As Integer
 
@@ -426,7 +418,6 @@ Public Module FontFile
             iCharMap(lChar) = &HFFFF
         Next
         lPos = 0
-        finished = True
         sCharData = ""
 
         For lChar = 0 To 93
@@ -434,8 +425,8 @@ Public Module FontFile
             If fnt.Chars(lChar).Offset <> &HFFFF And iCharMap(lChar) = &HFFFF Then
                 iCharMap(lChar) = lPos
                 'char data def - w/h
-                sCharData &= Right("0" & Hex(fnt.Chars(lChar).MaxWidth).ToString.ToUpper, 2)
-                sCharData &= Right("0" & Hex(fnt.Chars(lChar).MaxHeight).ToString.ToUpper, 2)
+                sCharData &= Right("0" & Hex(fnt.Chars(lChar).MaxWidth).ToUpper, 2)
+                sCharData &= Right("0" & Hex(fnt.Chars(lChar).MaxHeight).ToUpper, 2)
                 lPos += 2
                 For lrow = 1 To fnt.Chars(lChar).ActualHeight
                     For lseg = 1 To fnt.Chars(lChar).MaxWidth
@@ -447,13 +438,13 @@ Public Module FontFile
                             If fnt.Chars(lChar).CharData(lseg, lrow).Character = 0 Then
                                 lseg = fnt.Chars(lChar).MaxWidth + 1
                             Else
-                                sCharData &= Right("00" & Hex(fnt.Chars(lChar).CharData(lseg, lrow).Character).ToString.ToUpper, 2)
+                                sCharData &= Right("00" & Hex(fnt.Chars(lChar).CharData(lseg, lrow).Character).ToUpper, 2)
                                 lPos += 1
                                 If fnt.Type = PellaVik.eFontType.Color Then
                                     ' Background then foreground digit form one attribute byte,
                                     ' the reverse of ReadFont's split.
-                                    sCharData &= Hex(CInt(fnt.Chars(lChar).CharData(lseg, lrow).BackColor)).ToString.ToUpper
-                                    sCharData &= Hex(CInt(fnt.Chars(lChar).CharData(lseg, lrow).ForeColor)).ToString.ToUpper
+                                    sCharData &= Hex(CInt(fnt.Chars(lChar).CharData(lseg, lrow).BackColor)).ToUpper
+                                    sCharData &= Hex(CInt(fnt.Chars(lChar).CharData(lseg, lrow).ForeColor)).ToUpper
                                     lPos += 1
                                 End If
                             End If
