@@ -66,13 +66,8 @@ Public Class SettingsTemplate
     Public Sub Save()
         Dim bProcessed As Boolean
         Dim o As System.Object = Nothing
-        Dim sMahNamespace As String
-        Dim t As System.Type
         Dim p As Reflection.PropertyInfo = Nothing
         Dim n As String
-        Dim v As Object
-        sMahNamespace = Me.GetType.FullName
-        t = Type.GetType(sMahNamespace)
         bProcessed = False
         For Each p In Me.GetType().GetProperties()
             bProcessed = True
@@ -117,10 +112,6 @@ Public Class SettingsTemplate
         Dim n As String
         Dim pName As Reflection.PropertyInfo
         Dim v As Object = Nothing
-        Dim sMahNamespace As String
-        Dim t As System.Type
-        sMahNamespace = Me.GetType.FullName
-        t = Type.GetType(sMahNamespace)
         bProcessed = False
         For Each p In Me.GetType().GetProperties()
             bProcessed = True
