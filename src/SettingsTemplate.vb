@@ -31,7 +31,7 @@ Public Class SettingsTemplate
             DirectCast(ass.GetCustomAttributes(GetType( _
                 Reflection.AssemblyTitleAttribute), False)(0),  _
                 Reflection.AssemblyTitleAttribute)
-        _Title = _at.Title.ToString
+        _Title = _at.Title
         ' Title and SubTitle form the storage path, so they must never be saved as settings
         ' themselves.
         m_Ignore.Add("SubTitle")

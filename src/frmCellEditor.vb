@@ -183,12 +183,12 @@ Public Class frmCellEditor
             NewCellValue = CInt(Textbox1.Text)
         ElseIf TypeOf (OldCellValue) Is String Then
             ' With min 1 and max 8, "" and "ABCDEFGHI" are rejected.
-            If Textbox1.Text.ToString.Length < ValMin Or Textbox1.Text.ToString.Length > ValMax Then
+            If Textbox1.Text.Length < ValMin Or Textbox1.Text.Length > ValMax Then
                 MsgBox("Value must be between " & ValMin & " and " & ValMax & " characters long", MsgBoxStyle.Exclamation, "Invalid Value")
                 Textbox1.Focus()
                 Exit Sub
             End If
-            NewCellValue = Textbox1.Text.ToString
+            NewCellValue = Textbox1.Text
         End If
         ' Setting DialogResult on a modal form closes it and makes ShowDialog return OK.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK

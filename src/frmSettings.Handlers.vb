@@ -48,7 +48,7 @@ Partial Public Class frmSettings
         Next
 
         For Each c As Control In pText.Controls
-            If TypeOf c Is RadioButton AndAlso c.Tag.ToString = locPreview.ToString Then
+            If TypeOf c Is RadioButton AndAlso c.Tag.ToString = locPreview Then
                 CType(c, RadioButton).Checked = True
                 Exit For
             End If
@@ -60,7 +60,7 @@ Partial Public Class frmSettings
         For Each c As Control In pExists.Controls
             If TypeOf c Is RadioButton Then
                 With CType(c, RadioButton)
-                    If c.Tag.ToString = locExists.ToString Then
+                    If c.Tag.ToString = locExists Then
                         .Checked = True
                         .ForeColor = Color.White
                     Else
