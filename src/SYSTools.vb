@@ -131,7 +131,7 @@ Public Class SYSTools
 
                         unpackByte = ms.ToArray()
 
-                        Dim save_soapXML As String = Replace(save, ".tdfx.bin", ".tdfx.xml", 1, 1, CompareMethod.Text)
+                        Dim saveXml As String = Replace(save, ".tdfx.bin", ".tdfx.xml", 1, 1, CompareMethod.Text)
 
                         save = replace(save, ".tdfx.bin", ".tdfx.soap.xml", 1 ,1 , CompareMethod.Text)
 
@@ -149,7 +149,7 @@ Public Class SYSTools
 
                         unpackByte = XmlSerialized_stream.ToArray()
 
-                        File.WriteAllBytes(save_soapXML, unpackByte)
+                        File.WriteAllBytes(saveXml, unpackByte)
 
                     End If
 
