@@ -58,8 +58,7 @@ Public Class SYSTools
         Dim b(3) As Byte
         Dim fi As New FileInfo(txtFileInput.Text)
         Dim fileLen As Long = fi.Length
-        Dim lenHex As Long = 0, lenDec As Long = 0
-        Dim obj As Object
+        Dim lenDec As Long = 0
 
 
         txtNumProc.Text = 0
@@ -96,8 +95,7 @@ Public Class SYSTools
 
 
                     Dim binaryFormatter As New BinaryFormatter() With {.Binder = New FontsBinder}
-                    obj = binaryFormatter.Deserialize(memStream)
-                    Dim fenvalin As FENVALINFont = DirectCast(obj, FENVALINFont)
+                    Dim fenvalin As FENVALINFont = DirectCast(binaryFormatter.Deserialize(memStream), FENVALINFont)
 
                     'Writes the uncompressed-Array to 
                     Dim save As String
