@@ -58,8 +58,7 @@ Public Class SYSTools
         Dim b(3) As Byte
         Dim fi As New FileInfo(txtFileInput.Text)
         Dim fileLen As Long = fi.Length
-        Dim lenHex As Long = 0, lenDec As Long = 0
-        Dim obj As Object
+        Dim lenDec As Long = 0
 
 
         txtNumProc.Text = 0
@@ -96,8 +95,7 @@ Public Class SYSTools
 
 
                     Dim binaryFormatter As New BinaryFormatter() With {.Binder = New FontsBinder}
-                    obj = binaryFormatter.Deserialize(memStream)
-                    Dim fenvalin As FENVALINFont = DirectCast(obj, FENVALINFont)
+                    Dim fenvalin As FENVALINFont = DirectCast(binaryFormatter.Deserialize(memStream), FENVALINFont)
 
                     'Writes the uncompressed-Array to 
                     Dim save As String
@@ -131,7 +129,7 @@ Public Class SYSTools
 
                         unpackByte = ms.ToArray()
 
-                        Dim save_soapXML As String = Replace(save, ".tdfx.bin", ".tdfx.xml", 1, 1, CompareMethod.Text)
+                        Dim saveXml As String = Replace(save, ".tdfx.bin", ".tdfx.xml", 1, 1, CompareMethod.Text)
 
                         save = replace(save, ".tdfx.bin", ".tdfx.soap.xml", 1 ,1 , CompareMethod.Text)
 
@@ -149,7 +147,7 @@ Public Class SYSTools
 
                         unpackByte = XmlSerialized_stream.ToArray()
 
-                        File.WriteAllBytes(save_soapXML, unpackByte)
+                        File.WriteAllBytes(saveXml, unpackByte)
 
                     End If
 

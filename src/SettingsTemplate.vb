@@ -31,7 +31,7 @@ Public Class SettingsTemplate
             DirectCast(ass.GetCustomAttributes(GetType( _
                 Reflection.AssemblyTitleAttribute), False)(0),  _
                 Reflection.AssemblyTitleAttribute)
-        _Title = _at.Title.ToString
+        _Title = _at.Title
         ' Title and SubTitle form the storage path, so they must never be saved as settings
         ' themselves.
         m_Ignore.Add("SubTitle")
@@ -66,13 +66,8 @@ Public Class SettingsTemplate
     Public Sub Save()
         Dim bProcessed As Boolean
         Dim o As System.Object = Nothing
-        Dim sMahNamespace As String
-        Dim t As System.Type
         Dim p As Reflection.PropertyInfo = Nothing
         Dim n As String
-        Dim v As Object
-        sMahNamespace = Me.GetType.FullName
-        t = Type.GetType(sMahNamespace)
         bProcessed = False
         For Each p In Me.GetType().GetProperties()
             bProcessed = True
@@ -117,10 +112,6 @@ Public Class SettingsTemplate
         Dim n As String
         Dim pName As Reflection.PropertyInfo
         Dim v As Object = Nothing
-        Dim sMahNamespace As String
-        Dim t As System.Type
-        sMahNamespace = Me.GetType.FullName
-        t = Type.GetType(sMahNamespace)
         bProcessed = False
         For Each p In Me.GetType().GetProperties()
             bProcessed = True
