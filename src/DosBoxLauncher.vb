@@ -53,8 +53,7 @@ Public Class DosBoxLauncher
             AddHandler DOSBOXProcess.Exited, AddressOf ProcFinished
             AddHandler DOSBOXProcess.OutputDataReceived, AddressOf ProcOutputReceived
 
-            Dim swIn As StreamWriter = DOSBOXProcess.StandardInput
-            swIn.AutoFlush = True
+            DOSBOXProcess.StandardInput.AutoFlush = True
 
             ' The output is read in the background into sOutput, so the emulator never blocks on a
             ' full pipe. StandardOutput cannot be read as well once this has started.
