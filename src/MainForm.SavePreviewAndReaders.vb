@@ -166,7 +166,7 @@ Partial Public Class MainForm
             Me.Cursor = Cursors.Default
         End If
     End Sub
-    Private Sub meKeydown(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub Me_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
         ' Esc (character 27) cancels a window drag that is in progress.
         If e.KeyChar = Chr(27) And bMoving = True Then
             bMoving = False

@@ -92,7 +92,7 @@ Public Class ToolTests
         Cursor.Position = New Point(pPress.X + 30, pPress.Y + 20)
         Invoke(oMain, "Me_MouseMove", oMain, New MouseEventArgs(MouseButtons.Left, 0, 430, 30, 0))
         Assert.Equal(New Point(pStart.X + 30, pStart.Y + 20), oMain.Location)
-        Invoke(oMain, "meKeydown", oMain, New KeyPressEventArgs(ChrW(27)))
+        Invoke(oMain, "Me_KeyPress", oMain, New KeyPressEventArgs(ChrW(27)))
         Cursor.Position = New Point(pPress.X + 60, pPress.Y + 60)
         Invoke(oMain, "Me_MouseMove", oMain, New MouseEventArgs(MouseButtons.Left, 0, 460, 70, 0))
         Assert.Equal(New Point(pStart.X + 30, pStart.Y + 20), oMain.Location)
