@@ -313,7 +313,7 @@ Partial Public Class MainForm
         AddHandler btnAbout.Click, AddressOf btnAbout_Click
         AddHandler Me.KeyDown, AddressOf me_Keydown
 
-        AddHandler grdFonts.ColumnHeaderMouseClick, AddressOf D_Sort
+        AddHandler grdFonts.ColumnHeaderMouseClick, AddressOf grdFonts_ColumnHeaderMouseClick
         AddHandler grdFonts.CellMouseMove, AddressOf grdFonts_CellMouseMove
 
         AddHandler selExport.SelectedIndexChanged, New System.EventHandler(AddressOf selExport_SelectedIndexChanged)

@@ -229,7 +229,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub D_Sort(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub grdFonts_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.ColumnIndex = enumFontsGridColumns.Title Then
             ' Mono raises no CellClick for a header, so an open type edit is finished here first.
             gridFiles_CellClick(sender, New DataGridViewCellEventArgs(e.ColumnIndex, -1))

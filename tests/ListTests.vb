@@ -168,7 +168,7 @@ Public Class ListTests
 
         ' A click on a column header finishes the edit as well.
         Invoke(oMain, "grdFonts_CellDoubleClick", oMain.grdFonts, New DataGridViewCellEventArgs(3, 1))
-        Invoke(oMain, "D_Sort", oMain.grdFonts, New DataGridViewCellMouseEventArgs(1, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+        Invoke(oMain, "grdFonts_ColumnHeaderMouseClick", oMain.grdFonts, New DataGridViewCellMouseEventArgs(1, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
         Assert.IsNotType(Of DataGridViewComboBoxCell)(oMain.grdFonts.Rows(1).Cells(3))
     End Sub
 
