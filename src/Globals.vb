@@ -123,7 +123,7 @@ Public Module Globals
     Public CharHeight As Integer = 16
 #End Region
 #Region "GUI Settings"
-    Public bAllocCheckChange As Boolean = False
+    Public bSuppressCheckChange As Boolean = False
     ''' <summary>
     ''' Twenty bytes, whose leading 19 equals the count of bytes that follow it.
     ''' </summary>

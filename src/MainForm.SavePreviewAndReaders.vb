@@ -336,10 +336,10 @@ Partial Public Class MainForm
         End If
     End Sub
     Private Sub CharMapBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If bAllocCheckChange = True Then Exit Sub
+        If bSuppressCheckChange = True Then Exit Sub
         ' Setting Checked below raises CheckedChanged again, and this flag makes that nested call
         ' return at once.
-        bAllocCheckChange = True
+        bSuppressCheckChange = True
         CType(sender, CheckBox).Checked = Not CType(sender, CheckBox).Checked
         If CType(sender, CheckBox).Checked = True Then
             CType(sender, CheckBox).ImageAlign = ContentAlignment.MiddleCenter
@@ -347,7 +347,7 @@ Partial Public Class MainForm
         Else
             CType(sender, CheckBox).Image = Nothing
         End If
-        bAllocCheckChange = False
+        bSuppressCheckChange = False
     End Sub
     Private Sub LoadPreview(ByVal sel As Object)
         Dim ft As FENVALINFont = Nothing
@@ -401,7 +401,7 @@ Partial Public Class MainForm
         preview.Width = iW
         ' Handlers are detached and the flag is raised while the bitmap is rendered, so any
         ' CheckedChanged raised meanwhile is not handled.
-        bAllocCheckChange = True
+        bSuppressCheckChange = True
         For i = 0 To lstCols.Count - 1
             RemoveHandler lstCols(i).CheckedChanged, AddressOf CharMapBox_CheckedChanged
         Next
@@ -413,7 +413,7 @@ Partial Public Class MainForm
         Else
             preview.Image = MediaFiles.ScreenToBitmap(True)
         End If
-        bAllocCheckChange = False
+        bSuppressCheckChange = False
         For i = 0 To lstCols.Count - 1
             AddHandler lstCols(i).CheckedChanged, AddressOf CharMapBox_CheckedChanged
         Next

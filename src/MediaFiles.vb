@@ -384,10 +384,10 @@ Public Module MediaFiles
                 ''Mark the character as used (yellow) without triggering the check handler
                 ' Only the full preview shows the list, and only there is Y a character index.
                 If Globals.oSett.DefaultPreview = "f" Then
-                    Globals.bAllocCheckChange = True
+                    Globals.bSuppressCheckChange = True
                     Globals.oMain.lstChars(Y).Checked = True
                     Globals.oMain.lstChars(Y).ForeColor = Color.FromArgb(255, 255, 0)
-                    Globals.bAllocCheckChange = False
+                    Globals.bSuppressCheckChange = False
                 End If
 
                 ''now grab the character def
@@ -533,13 +533,13 @@ Public Module MediaFiles
                     nextc += fnt.Tabs + CharDef.MaxWidth
                 End If
             Else
-                Globals.bAllocCheckChange = True
+                Globals.bSuppressCheckChange = True
                 Globals.oMain.lstChars(Y).Checked = False
                 Globals.oMain.lstChars(Y).ForeColor = Color.FromArgb(172, 172, 172)
-                Globals.bAllocCheckChange = False
+                Globals.bSuppressCheckChange = False
             End If
         Next
-        Globals.bAllocCheckChange = True
+        Globals.bSuppressCheckChange = True
         For cx As Integer = 0 To 15
             If aColUsage(cx) > 0 Then
                 Globals.oMain.lstCols(cx).Checked = True
@@ -550,7 +550,7 @@ Public Module MediaFiles
                 Globals.oMain.lstCols(cx).Image = Nothing
             End If
         Next
-        Globals.bAllocCheckChange = False
+        Globals.bSuppressCheckChange = False
 
     End Sub
     ''' <summary>
