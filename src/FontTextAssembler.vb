@@ -8,11 +8,11 @@ Namespace Biff
     Public Class FontTextAssembler
 
         ''' <summary>
-        ''' The producer reads the packed fonts of one file into vqueue, and the consumer unpacks
+        ''' The producer reads the packed fonts of one file into PackedQueue, and the consumer unpacks
         ''' them onto MainForm.AddFontQueue.
         ''' </summary>
         Public Class TextFontAssembler
-            Public vqueue As New BlockingCollection(Of Byte())
+            Public PackedQueue As New BlockingCollection(Of Byte())
             Private sFile As String
 
             Public Sub New(ByVal sFileName As String)
@@ -29,16 +29,16 @@ Namespace Biff
                             If iLen <= 0 Or iLen > fs.Length - fs.Position Then Exit While
                             Dim bPacked(iLen - 1) As Byte
                             BinFileReader.ProperRead(fs, bPacked, 0, iLen)
-                            vqueue.Add(bPacked)
+                            PackedQueue.Add(bPacked)
                         End While
                     End Using
                 Finally
-                    vqueue.CompleteAdding()
+                    PackedQueue.CompleteAdding()
                 End Try
             End Sub
 
             Public Sub Consumer()
-                For Each bPacked As Byte() In vqueue.GetConsumingEnumerable()
+                For Each bPacked As Byte() In PackedQueue.GetConsumingEnumerable()
                     Try
                         Using ms As New System.IO.MemoryStream(BinFunctions.DecompressByte(bPacked))
                             Dim oBf As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New FontsBinder}

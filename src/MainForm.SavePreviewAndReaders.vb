@@ -613,7 +613,7 @@ Partial Public Class MainForm
                 End Using
             Finally
                 ' The queue is disposed after both tasks have ended, even when waiting failed.
-                If Not ta.vqueue Is Nothing Then ta.vqueue.Dispose()
+                If Not ta.PackedQueue Is Nothing Then ta.PackedQueue.Dispose()
             End Try
             sw.Stop()
         End If
