@@ -159,7 +159,7 @@ Partial Public Class MainForm
 
     Public Sub LoadFiles(ByVal aFiles() As String)
         If aFiles.Length > 0 Then
-            Dim thr_ReadFile As delReadFile = Nothing
+            Dim dReadFile As delReadFile = Nothing
             Dim bReading As Boolean
 
             ' pLoading is created only in MainForm_Load. Until then it is Nothing, and the overlay
@@ -182,24 +182,24 @@ Partial Public Class MainForm
                 If File.Exists(aFiles(i)) = True Then
                     Application.DoEvents()
 
-                    thr_ReadFile = Nothing
+                    dReadFile = Nothing
                     Select Case Path.GetExtension(aFiles(i)).ToUpper
                         Case ".TDFX"
-                            thr_ReadFile = AddressOf ReadTDFXFile
+                            dReadFile = AddressOf ReadTDFXFile
                         Case ".FENVALIN"
-                            thr_ReadFile = AddressOf ReadFile
+                            dReadFile = AddressOf ReadFile
                         Case ".ATEF"
-                            thr_ReadFile = AddressOf ReadATEFFile
+                            dReadFile = AddressOf ReadATEFFile
                         Case ".FIGLET", ".FIG", ".FLF", ".ZIP"
-                            thr_ReadFile = AddressOf ReadFigletFile
+                            dReadFile = AddressOf ReadFigletFile
                     End Select
 
-                    If thr_ReadFile IsNot Nothing Then
+                    If dReadFile IsNot Nothing Then
                         ' Raise the counter before invoking the reader so it is already above zero
                         ' by the time the reader's work can finish. The wait loop below only ends
                         ' once it drops back to zero.
                         Interlocked.Increment(iItemProc)
-                        thr_ReadFile.Invoke(aFiles(i))
+                        dReadFile.Invoke(aFiles(i))
                     End If
                 End If
 
