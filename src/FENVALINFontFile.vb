@@ -388,32 +388,32 @@ Public Class FENVALINFontFile
                 Dim ReadY, ReadA As Byte
                 Dim bChar As Byte
                 Dim iBlock() As ScreenChar
-                Dim sMaxWidth, sMaxHeight As Byte
+                Dim bMaxWidth, bMaxHeight As Byte
 
                 ' seek start of character data
                 oBin.SetPosition(lFontOff + lOff(iChar))
 
                 ' Offsets are relative to lFontOff, the end of this font's header. Each character
                 ' starts with its width byte and height byte.
-                sMaxWidth = oBin.ReadByte
-                If sMaxWidth > 30 Then sMaxWidth = 30   ' temp fix for chars that cant be understood
-                sMaxHeight = oBin.ReadByte
+                bMaxWidth = oBin.ReadByte
+                If bMaxWidth > 30 Then bMaxWidth = 30   ' temp fix for chars that cant be understood
+                bMaxHeight = oBin.ReadByte
 
-                If sMaxHeight > 12 Then sMaxHeight = 12  ' temp fix for chars that cant be unstood
+                If bMaxHeight > 12 Then bMaxHeight = 12  ' temp fix for chars that cant be unstood
                 ' At least one row is always allocated, so data before the first line break has a
                 ' place to go.
-                If sMaxHeight = 0 Then sMaxHeight = 1
+                If bMaxHeight = 0 Then bMaxHeight = 1
 
-                nAFont.Characters(iChar).MaxWidth = sMaxWidth
-                nAFont.Characters(iChar).MaxHeight = sMaxHeight
-                nAFont.Characters(iChar).CharData = New ArrayList(sMaxHeight)
+                nAFont.Characters(iChar).MaxWidth = bMaxWidth
+                nAFont.Characters(iChar).MaxHeight = bMaxHeight
+                nAFont.Characters(iChar).CharData = New ArrayList(bMaxHeight)
                 nAFont.LetterSpacing = bSpacing
 
                 'define screen block size.
-                For i = 0 To sMaxHeight - 1
-                    ReDim iBlock(0 To sMaxWidth - 1)
+                For i = 0 To bMaxHeight - 1
+                    ReDim iBlock(0 To bMaxWidth - 1)
                     nAFont.Characters(iChar).CharData.Add(iBlock)
-                    For j As Integer = 0 To sMaxWidth - 1
+                    For j As Integer = 0 To bMaxWidth - 1
                         nAFont.Characters(iChar).CharData(i)(j) = New ScreenChar
                     Next
                 Next
@@ -442,11 +442,11 @@ Public Class FENVALINFontFile
                             ' Rows beyond the declared height are added on demand and start blank.
                             nAFont.Characters(iChar).CharData.Capacity += 1
                             nAFont.Characters(iChar).MaxHeight += 1
-                            sMaxHeight += 1
-                            ReDim iBlock(0 To sMaxWidth - 1)
+                            bMaxHeight += 1
+                            ReDim iBlock(0 To bMaxWidth - 1)
                             nAFont.Characters(iChar).CharData.Add(iBlock)
-                            For j As Integer = 0 To sMaxWidth - 1
-                                nAFont.Characters(iChar).CharData(sMaxHeight - 1)(j) = New ScreenChar
+                            For j As Integer = 0 To bMaxWidth - 1
+                                nAFont.Characters(iChar).CharData(bMaxHeight - 1)(j) = New ScreenChar
                             Next
                         End If
                         bColIndex = 1
@@ -477,14 +477,14 @@ Public Class FENVALINFontFile
 
                         'lets ensure anything past the MaxWidth is padded with blanks
                         'or else we'll see color blocks all over the place
-                        If ReadY = 38 AndAlso bColIndex = sMaxWidth Then
+                        If ReadY = 38 AndAlso bColIndex = bMaxWidth Then
                             ReadY = 32
                         End If
 
                         'trap to trunc defined character size
                         If bColIndex <= 30 And bRowIndex <= 12 Then
-                            If bRowIndex <= sMaxHeight Then
-                                If bColIndex <= sMaxWidth Then
+                            If bRowIndex <= bMaxHeight Then
+                                If bColIndex <= bMaxWidth Then
                                     nAFont.Characters(iChar).CharData(bRowIndex - 1)(bColIndex - 1) = New ScreenChar(ReadY, bFore, ReadA, False, False)
                                 End If
                             End If
