@@ -79,14 +79,14 @@ Imports System.IO.Compression
 
             Me.Clear()
             Do Until EOF = True
-                Dim DecompLenBytes() As Byte
-                DecompLenBytes = New Byte(3) {}
-                FS.Read(DecompLenBytes, 0, 4)
-                Dim iDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
+                Dim CompLenBytes() As Byte
+                CompLenBytes = New Byte(3) {}
+                FS.Read(CompLenBytes, 0, 4)
+                Dim iCompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(CompLenBytes))
 
                 Dim data() As Byte
-                data = New Byte(iDecompLen - 1) {}
-                FS.Read(data, 0, iDecompLen)
+                data = New Byte(iCompLen - 1) {}
+                FS.Read(data, 0, iCompLen)
 
                 Dim DeCompd As Byte() = DecompressByte(data)
 
@@ -334,14 +334,14 @@ Imports System.IO.Compression
                 Return Nothing
             End If
 
-            Dim DecompLenBytes() As Byte
-            DecompLenBytes = New Byte(3) {}
-            FS.Read(DecompLenBytes, 0, 4)
-            Dim iDecompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(DecompLenBytes))
+            Dim CompLenBytes() As Byte
+            CompLenBytes = New Byte(3) {}
+            FS.Read(CompLenBytes, 0, 4)
+            Dim iCompLen As Integer = ConvertHexToDec(ConvertByteArrayToHex(CompLenBytes))
 
             Dim data() As Byte
-            data = New Byte(iDecompLen - 1) {}
-            FS.Read(data, 0, iDecompLen)
+            data = New Byte(iCompLen - 1) {}
+            FS.Read(data, 0, iCompLen)
 
             Dim DeCompd As Byte() = DecompressByte(data)
 
